@@ -1,0 +1,53 @@
+Partial Class DORVANEXBrowser
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ProcessToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ViewResultsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents chbRunNB As System.Windows.Forms.CheckBox
+    Friend WithEvents ClearTacResultsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tslCurrenProduct As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents DDLProduct As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents GASToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GASToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DSLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GNVToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Importing20TacticsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PopulateFitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoomMas As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom21 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom20 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom19 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom18 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom17 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom16 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom15 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom14 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom13 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom12 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom11 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoom1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsZoomMenos As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsmThemes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DemandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OutletToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ClearToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IncomeToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HHDensityToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ActualVolToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LocVolToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents SaveAsImageToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
