@@ -8,8 +8,7 @@ Partial Public Module LatinAmerica
 
     Private DSL_ATTD_GRD2_PRICE, MKT_DSL_PRICE_ATTD_GRD2_AVG, MKT_DSL_PRICE_SELF_GRD1_AVG As Object
     Private MKT_DSL_PRICE_SELF_GRD2_AVG, MKT_DSL_SELF_GRD1_HI_PCT, MKT_DSL_SELF_GRD1_LO_PCT As Object
-    Private MKT_DSL_SELF_GRD2_HI_PCT, MKT_DSL_SELF_GRD2_LO_PCT, MKT_PRODUCT_RATIO_DSL_GRD1, MKT_PRODUCT_RATIO_DSL_GRD2 As Object
-    Private MKT_SERVICE_RATIO_ATTD_DSL, MKT_SERVICE_RATIO_SELF_DSL As Object
+    Private MKT_DSL_SELF_GRD2_HI_PCT, MKT_DSL_SELF_GRD2_LO_PCT As Object
 
     ''' <summary>
     ''' Returns one whole-number score for the four diesel offerings. An offering with a price of

@@ -4,21 +4,8 @@ Partial Public Module LatinAmerica
   Private CNG_ADDR2_TRAFF As Object
   Private MKT_CNG_HI_PCT As Object
   Private MKT_CNG_LO_PCT As Object
-  Private SITE_LOCATION As Object
-  Private ACCESS_TO_3RD_STREET As Object
-  Private ADDRESS1_THRU_LANES As Object
-  Private NEAR_FAR_CORNER As Object
-  Private ACCESS_2_PRIMARY_ST As Object
   Private MKT_CNG_PRICE_AVG As Object
-  Private ADDRESS1_NEAR_TRAFFIC_CONTROL As Object
-  Private ADDRESS1_BARRIER As Object
-  Private ADDRESS2_BARRIER As Object
-  Private ADDRESS2_THRU_LANES As Object
-  Private CNG_PRICE As Object
-  Private ADDRESS2_NEAR_TRAFFIC_CONTROL As Object
   Private DSL_BSNS_CREDIT_DAYS As Object
-  Private MKT_PRODUCT_RATIO_CNG As Object
-  Private MKT_SERVICE_RATIO_CNG As Object
 
   Private Function CNG_PriceScore()
     Dim Price As Object = CNG_PRICE

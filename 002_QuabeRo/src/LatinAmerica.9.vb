@@ -6,25 +6,25 @@ Partial Public Module LatinAmerica
 
 
     Private CST_MERCH_RATE, _
-            PMT_EXACT_CHG_AFT_HRS, PMT_CRED_CARD_ACCEPTOR, _
-            QSR_CHAIN1, _
-            QSR_BREAKFAST_SERVED, QSR_LUNCH_SERVED, QSR_DINNER_SERVED, _
-            SERV_ATM, SERV_CHECK_CASHING, _
-            CST_PED_RATE, QSR_EMPANADAS, QSR_SALES, _
-            SERV_RESTAURANT, SERV_KIOSK, _
-            QSR_SANDWICH, _
-            CREDIT_CARD_BANK, PMT_POST_PAY, PMT_PRE_PAY, INTERSTATE_CONVENIENCE_RATING, _
-            HOURS_OPEN_MON_FRI, HOURS_OPEN_SAT, HOURS_OPEN_SUN, HOURS_CST_NOT_OFRD, _
-            P1_OFFR_ANS, _
+            _
+            _
+            _
+            _
+            CST_PED_RATE, _
+            _
+            _
+            _
+            HOURS_CST_NOT_OFRD, _
+            _
             MKT_CST_PRICE_1_AVG, MKT_CST_PRICE_2_AVG, MKT_CST_PRICE_3_AVG, _
-            QSR_DONUTS, QSR_OTHER, _
+            _
             CST_PRICE_Rate, _
             CST_PRICE_1, CST_PRICE_2, CST_PRICE_3, _
-            QSR_CHICKEN, QSR_CHAIN2, QSR_PIZZA, _
-            QSR_HAMBURGER, _
-            PAYMENT_LOCATION, _
+            _
+            _
+            _
             MKT_PRODUCT_RATIO_GAS_GRD1, MKT_PRODUCT_RATIO_GAS_GRD2, MKT_PRODUCT_RATIO_GAS_GRD3, _
-            MKT_QSR_SALES_AVG, MKT_SERVICE_RATIO_ATTD_GAS, MKT_SERVICE_RATIO_SELF_GAS As Object
+            MKT_SERVICE_RATIO_ATTD_GAS, MKT_SERVICE_RATIO_SELF_GAS As Object
 
     Private Function Cst_MerchScore()
         Dim score As Double = 0 'ATTENDED AND SELF GAS

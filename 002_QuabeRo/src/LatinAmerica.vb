@@ -17,40 +17,15 @@ Partial Public Module LatinAmerica
     Private dtMKT As New DataTable
     Private ds As New DataSet
 
-    Private PMT_CRED_CARD_ACCEPTOR
-    Private CST_HOT_DRINKS
-    Private CST_WINE_LIQUOR
     Private FORECOURT_LAYOUT
     Private GNV_FORECOURT_LAYOUT
-    Private QSR_CHAIN1
-    Private QSR_BREAKFAST_SERVED
-    Private QSR_LUNCH_SERVED
-    Private QSR_DINNER_SERVED
-    Private SERV_LUNCH_BAR
     Private CST_SEATS
-    Private SERV_ATM
-    Private SERV_CHECK_CASHING
     Private OUTL_NAME
-    Private CST_PED_RATE
     Private CST_DED_PARK_SPACES
     Private QSR_INSIDE_SEATS
-    Private DSL_SELF_GRD1_PRICE_POST
     Private GAS_OCT1_SFP
-    Private QSR_EMPANADAS
-    Private QSR_SALES
-    Private WSH_VOL
-    Private OIL_CHANGE_VOL
-    Private SERV_RESTAURANT
-    Private SERV_KIOSK
-    Private SERV_TIRE_REPAIR
-    Private QSR_SANDWICH
-    Private DSL_SELF_GRD2_PRICE_POST
-    Private SERV_TBA
-    Private CREDIT_CARD_BANK
     Private GAS_CREDIT_PCT
     Private GAS_CREDIT_DAYS
-    Private PMT_POST_PAY
-    Private PMT_PRE_PAY
     Private GAS_SELF_NOZZLES
     Private GAS_ATTD_CANOPY_FP
     Private GAS_ATTD_NO_CANOPY_FP
@@ -62,54 +37,24 @@ Partial Public Module LatinAmerica
     Private GAS_ATTD_GRD3_PRICE
     Private WSH_FAC_TYPE
     Private GAS_SELF_OCT3_POST
-    Private HOURS_OPEN_MON_FRI
-    Private HOURS_OPEN_SAT
-    Private HOURS_OPEN_SUN
-    Private HOURS_CST_NOT_OFRD
     Private GNV_APPEARANCE
-    Private MKT_CNTRY_CODE
-    Private MKT_CST_PRICE_1_AVG
     Private CNG_CANOPY_SFP
     Private CNG_NO_CANOPY_SFP
-    Private ADDRESS1_TRAFFIC
-    Private ADDRESS2_TRAFFIC
     Private GAS_ATTD_OCT1_POSTED
     Private GAS_ATTD_OCT2_POSTED
-    Private MKT_CST_PRICE_2_AVG
-    Private MKT_CST_PRICE_3_AVG
-    Private MKT_CST_SALES_AVG
-    Private DSL_ATTD_GRD1_PRICE_POST
     Private GAS_OCT2_SFP
     Private GAS_OCT3_SFP
     Private SERV_AUTO_REPAIR_BAYS
-    Private QSR_DONUTS
-    Private QSR_OTHER
-    Private DSL_ATTD_GRD2_PRICE_POST
     Private GAS_SELF_GRD2_PRICE
     Private GAS_SELF_GRD3_PRICE
-    Private CST_STORE_TYPE
     Private GNV_ACCESS_RATE
-    Private DSL_ADR1_AADT_TRAFF
-    Private DSL_ADR2_AADT_TRAFF
-    Private CST_GONDOLAS_SIZE
     Private CST_GONDOLAS
     Private ACCESSIBILITY_RATING
-    Private CNG_PRICE_POST
     Private CNG_NOZ
-    Private CST_PRICE_Rate
-    Private CST_PRICE_1
-    Private CST_PRICE_2
-    Private CST_PRICE_3
     Private GAS_SELF_OCT2_POST
     Private GAS_SELF_GRD1_PRICE
     Private GAS_SELF_CANOPY_FP
     Private GAS_SELF_NO_CANOPY_FP
-    Private QSR_CHICKEN
-    Private QSR_CHAIN2
-    Private HOURS_ATTD_NOT_OFRD
-    Private QSR_PIZZA
-    Private QSR_HAMBURGER
-    Private PAYMENT_LOCATION
     Private MKT_GAS_ATTD_GRD1_HI_PCT
     Private MKT_GAS_ATTD_GRD1_LO_PCT
     Private MKT_GAS_ATTD_GRD2_HI_PCT
@@ -128,15 +73,6 @@ Partial Public Module LatinAmerica
     Private MKT_GAS_SELF_GRD2_LO_PCT
     Private MKT_GAS_SELF_GRD3_HI_PCT
     Private MKT_GAS_SELF_GRD3_LO_PCT
-    Private MKT_OIL_CHANGE_AVG
-    Private MKT_PRODUCT_RATIO_GAS_GRD1
-    Private MKT_PRODUCT_RATIO_GAS_GRD2
-    Private MKT_PRODUCT_RATIO_GAS_GRD3
-    Private MKT_QSR_SALES_AVG
-    Private MKT_SERVICE_RATIO_ATTD_GAS
-    Private MKT_SERVICE_RATIO_SELF_GAS
-    Private MKT_WASH_PRICE_AVG
-    Private MKT_WSH_VOL_AVG
     
     ''' <summary>
     ''' Rows are product (1 gasoline, 2 diesel, 3 C-store, 4 GNV) and columns are score kind (1

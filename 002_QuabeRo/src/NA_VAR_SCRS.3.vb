@@ -674,7 +674,7 @@ Partial Public Module NA_VAR_SCRS
         Dim result As Double
         ' Switch checks the pairs in order and returns the value for the first true condition.
         ' Ratings outside 1..5 fall to the final True and score 0.
-        result = Switch(ACC_RATE = 1, -31, _
+        result = Interaction.Switch(ACC_RATE = 1, -31, _
                      ACC_RATE = 2, -4, _
                      ACC_RATE = 3, 16, _
                      ACC_RATE = 4, 24, _
@@ -685,7 +685,7 @@ Partial Public Module NA_VAR_SCRS
 
     Function Cst_Fac_03_Appear() As Double
         Dim result As Double
-        result = Switch(APP_RATE = 1, -5, _
+        result = Interaction.Switch(APP_RATE = 1, -5, _
                      APP_RATE = 2, 2, _
                      APP_RATE = 3, 9, _
                      APP_RATE = 4, 15, _
@@ -696,7 +696,7 @@ Partial Public Module NA_VAR_SCRS
 
     Function Cst_Fac_02_Vis() As Double
         Dim result As Double
-        result = Switch(VIS_RATE = 1, -5, _
+        result = Interaction.Switch(VIS_RATE = 1, -5, _
                      VIS_RATE = 2, 0, _
                      VIS_RATE = 3, 4, _
                      VIS_RATE = 4, 7, _
@@ -721,7 +721,7 @@ Partial Public Module NA_VAR_SCRS
     Function Cst_Fac_06_SellSpace() As Double
         Dim result As Double
         ' This rating runs from 1 to 7. Anything else scores 0.
-        result = Switch(CST_SELL_AREA_LK = 1, -5, _
+        result = Interaction.Switch(CST_SELL_AREA_LK = 1, -5, _
                      CST_SELL_AREA_LK = 2, 3, _
                      CST_SELL_AREA_LK = 3, 12, _
                      CST_SELL_AREA_LK = 4, 18, _
@@ -741,7 +741,7 @@ Partial Public Module NA_VAR_SCRS
 
     Function Cst_Fac_08_InsideApp() As Double
         Dim result As Double
-        result = Switch(CST_INSIDE_APP_RATE = 1, -5, _
+        result = Interaction.Switch(CST_INSIDE_APP_RATE = 1, -5, _
                      CST_INSIDE_APP_RATE = 2, 0, _
                      CST_INSIDE_APP_RATE = 3, 5, _
                      CST_INSIDE_APP_RATE = 4, 10, _

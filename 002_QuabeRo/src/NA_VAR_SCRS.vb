@@ -21,12 +21,8 @@ Partial Public Module NA_VAR_SCRS
     Dim P2_VOL As Object
     Dim P3_VOL As Object
     Dim OUTLLOC_CORNER_LK As Object
-    Dim GAS_SF_C_FPOS_CNT As Object
     Dim GAS_SF_OCT1_PRC_POST_ANS As Object
     Dim GAS_SF_OCT2_PRC_POST_ANS As Object
-    Dim GAS_SF_NC_FPOS_CNT As Object
-    Dim GAS_AM_C_FPOS_CNT As Object
-    Dim GAS_AM_NC_FPOS_CNT As Object
     Dim WSH_BRUSH_ANS As Object
     Dim GAS_AM_OCT1_PRC_POST_ANS As Object
     Dim D_EMP_CNT As Object
@@ -34,11 +30,9 @@ Partial Public Module NA_VAR_SCRS
     Dim D_ENROLL2_CNT As Object
     Dim D_ENROLL3_CNT As Object
     Dim D_ETH_GRP_LK As Object
-    Dim GAS_AT_NC_FPOS_CNT As Object
     Dim D_AREA As Object
     Dim D_AGE6_CNT As Object
     Dim GAS_AM_OCT3_PRC_POST_ANS As Object
-    Dim CST_FOUNTAIN_DRINK_SPG_CNT As Object
     Dim GAS_SF_OCT3_PRC_AMT As Object
     Dim GAS_SF_OCT2_PRC_AMT As Object
     Dim D_TAXI_CNT As Object
@@ -55,7 +49,6 @@ Partial Public Module NA_VAR_SCRS
     Dim CLNT_OUTL_ANS As Object
     Dim P4_VOL As Object
     Dim P5_VOL As Object
-    Dim P2_OFFR_ANS As Object
     Dim BYPASS_LANE_CNT As Object
     Dim GAS_AT_OCT1_PRC_AMT As Object
     Dim GAS_SF_OCT3_PRC_POST_ANS As Object
@@ -65,8 +58,6 @@ Partial Public Module NA_VAR_SCRS
     Dim GAS_OCT4_TYPE_LK As Object
     Dim GAS_OCT5_TYPE_LK As Object
     Dim OTH_OIL_CARD_ACCPT_ANS As Object
-    Dim AVG_DFC_CREDIT_DIFF_NUM As Object
-    Dim CREDIT_CARD_PCT As Object
     Dim PRE_PAY_ANS As Object
     Dim POST_PAY_ANS As Object
     Dim EXACT_CHG_AFT_HRS_ANS As Object
@@ -83,9 +74,6 @@ Partial Public Module NA_VAR_SCRS
     Dim WSH_WOF_PRC_AMT As Object
     Dim LOT_FRONT_RANGE_LK As Object
     Dim LOT_DEPTH_RANGE_LK As Object
-    Dim ACC_RATE As Object
-    Dim VIS_RATE As Object
-    Dim APP_RATE As Object
     Dim INTERSTATE_AWARE_RATE As Object
     Dim ELECTRONIC_PUMP_ANS As Object
     Dim SNGL_HOSE_MPD_PUMP_ANS As Object
@@ -118,15 +106,12 @@ Partial Public Module NA_VAR_SCRS
     Dim WSH_SHORT_DRV_THRU_ANS As Object
     Dim WSH_LONG_DRV_THRU_ANS As Object
     Dim CST_NEWS_IN_STORE_ANS As Object
-    Dim CST_DELI_ANS As Object
     Dim CST_BAKERY_ANS As Object
     Dim CST_COFFEE_DISP_LK As Object
     Dim CST_CAPPUCCINO_ANS As Object
     Dim CST_HOT_COCOA_ANS As Object
     Dim CST_COLD_BEER_ANS As Object
     Dim CST_CIG_SELF_SERV_ANS As Object
-    Dim CST_INSIDE_APP_RATE As Object
-    Dim CST_COOL_DOOR_CNT As Object
     Dim CST_CIG_PRICE_MP_RATE As Object
     Dim CST_INSIDE_PROMO_RATE As Object
     Dim QSR_INSIDE_SEAT_CNT As Object
@@ -137,7 +122,6 @@ Partial Public Module NA_VAR_SCRS
     Dim BILL_ACPTR_ANS As Object
     Dim DEBT_CARD_ACPTR_ANS As Object
     Dim SAT_HRS As Object
-    Dim CST_SELL_AREA_LK As Object
     Dim CST_STORE_TYPE_LK As Object
     Dim CST_BREAD_RACK_LK As Object
     Dim CST_CAKE_RACK_LK As Object
@@ -156,7 +140,6 @@ Partial Public Module NA_VAR_SCRS
     Dim MONEY_ORDER_ANS As Object
     Dim PAYLOC_LK As Object
     Dim PAY_AT_PUMP_ANS As Object
-    Dim REGISTER_CNT As Object
     Dim WSH_FULL_SERV_ANS As Object
     Dim WSH_HAND_HELD_ANS As Object
     Dim P3_OFFR_ANS As Object
@@ -182,9 +165,7 @@ Partial Public Module NA_VAR_SCRS
     Dim ADDR1_DED_TURN_LANE_ANS As Object
     Dim CST_DED_PARK_CNT As Object
     Dim LOCTYP_LK As Object
-    Dim GAS_AT_C_FPOS_CNT As Object
     Dim GAS_AM_OCT2_PRC_AMT As Object
-    Dim GAS_AM_OCT3_PRC_AMT As Object
     Dim P1VS3_OVRD_VAR_SCR As Object
     Dim P2VS3_OVRD_VAR_SCR As Object
     Dim P3VS3_OVRD_VAR_SCR As Object
@@ -192,7 +173,6 @@ Partial Public Module NA_VAR_SCRS
     Dim P5VS3_OVRD_VAR_SCR As Object
     Dim LATY_NUM As Object
     Dim LONX_NUM As Object
-    Dim OUTL_ID As Object
     Dim SUBURB As Object
     Dim OUTL_NAME As Object
     Dim P1_OVRD_A_SCR As Object
@@ -273,22 +253,14 @@ Partial Public Module NA_VAR_SCRS
     Dim MKT_Gas_Auto_Oct3_Int_Num As Object
     Dim MKT_Gas_Base_AM_Oct1_Prc_AMT As Object
     Dim MKT_Gas_Base_AM_Oct2_Prc_AMT As Object
-    Dim MKT_Gas_Base_AM_Oct3_Prc_AMT As Object
     Dim MKT_Gas_Base_AT_Oct1_Prc_AMT As Object
     Dim MKT_Gas_Base_AT_Oct2_Prc_AMT As Object
     Dim MKT_Gas_Base_AT_Oct3_Prc_AMT As Object
-    Dim MKT_Gas_Base_Prc_Slope_AT_Hi_Num As Object
-    Dim MKT_Gas_Base_Prc_Slope_AT_Low_Num As Object
-    Dim MKT_Gas_Base_Prc_Slope_AT_Mid_Num As Object
-    Dim MKT_Gas_Base_Prc_Slope_SF_Hi_Num As Object
-    Dim MKT_Gas_Base_Prc_Slope_SF_Low_Num As Object
-    Dim MKT_Gas_Base_Prc_Slope_SF_Mid_Num As Object
     Dim MKT_Gas_Base_SF_Oct1_Prc_AMT As Object
     Dim MKT_Gas_Base_SF_Oct2_Prc_AMT As Object
     Dim MKT_Gas_Base_SF_Oct3_Prc_AMT As Object
     Dim MKT_Gas_OCT1_Pct As Object
     Dim MKT_Gas_OCT2_Pct As Object
-    Dim MKT_Gas_OCT3_Pct As Object
     Dim MKT_Gas_Self_Oct1_Int_Num As Object
     Dim MKT_Gas_Self_Oct2_Int_Num As Object
     Dim MKT_Gas_Self_Oct3_Int_Num As Object
@@ -299,8 +271,6 @@ Partial Public Module NA_VAR_SCRS
     Dim MKT_Liter_Gas_Base_Prc_Slope_SF_Hi_Num As Object
     Dim MKT_Liter_Gas_Base_Prc_Slope_SF_Low_Num As Object
     Dim MKT_Liter_Gas_Base_Prc_Slope_SF_Mid_Num As Object
-    Dim MKT_P1_Aggr_Prc_Diff_Num As Object
-    Dim MKT_P1_Aggr_Prc_Slope_Num As Object
     Dim MKT_Wash_Base_Price_With_Fill As Object
     Dim MKT_Wash_Base_Price_Without_Fill As Object
 
@@ -333,7 +303,7 @@ Partial Public Module NA_VAR_SCRS
     ''' string such as "Y" throws InvalidCastException. For example, IIf_Renamed(cnt &gt; 0, 1, 0)
     ''' returns True when cnt is 5 and False when cnt is 0.
     ''' </summary>
-    Function IIf_Renamed(ByRef vBool As Boolean, ByRef vTrue, ByRef vFalse) As Boolean
+    Function IIf_Renamed(ByRef vBool As Boolean, ByRef vTrue As Object, ByRef vFalse As Object) As Boolean
         IIf_Renamed = IIf(vBool, vTrue, vFalse)
     End Function
 
