@@ -4,10 +4,10 @@ Imports System.IO
 ''' Every public call replaces the one shared Cnx with a new connection, so only one call at a time
 ''' can use this module.
 ''' </summary>
-Module BD_ACCESS
-     Dim s, Name, bd, Line As String
-    Private Cnx As OleDbConnection
-    Dim delete As Boolean = False
+Class BD_ACCESS
+     Private Shared s, Name, bd, Line As String
+    Private Shared Cnx As OleDbConnection
+    Private Shared delete As Boolean = False
 
 #Region "Connection Database"
 
@@ -16,7 +16,7 @@ Module BD_ACCESS
     ''' </summary>
     ''' <param name="db"></param>
     ''' <remarks></remarks>
-    Private Sub Connect(Optional ByVal db As String = "FileNotFound.mdb")
+    Private Shared Sub Connect(Optional ByVal db As String = "FileNotFound.mdb")
 
         ' Jet 4.0 reads .mdb files. When no file is given, the default name from the optional
         ' parameter is used.
@@ -30,7 +30,7 @@ Module BD_ACCESS
     ''' Inicia la comicacion con la base de datos [Protegida]
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Open()
+    Private Shared Sub Open()
         Try
             Cnx.Open()
         Catch ex As Exception
@@ -43,14 +43,14 @@ Module BD_ACCESS
     ''' </summary>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Private Function GetConexion() As OleDbConnection
+    Private Shared Function GetConexion() As OleDbConnection
         Return Cnx
     End Function
     ''' <summary>
     ''' Cierrar la conexcion a la BD
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub Close()
+    Private Shared Sub Close()
         Try
             Cnx.Close()
         Catch ex As Exception
@@ -72,7 +72,7 @@ Module BD_ACCESS
     ''' <param name="db">Base de datos a ejecutar</param>
     ''' <returns>DataSet</returns>
     ''' <remarks></remarks>
-    Public Function queryDataSet(ByVal Cadena As String, ByVal db As String) As DataSet
+    Public Shared Function queryDataSet(ByVal Cadena As String, ByVal db As String) As DataSet
         Dim dataSet As New DataSet()
         If db = "" Then
             Connect()
@@ -90,7 +90,7 @@ Module BD_ACCESS
     ''' <param name="db">Base de datos a ejecutar</param>
     ''' <returns>DataTable</returns>
     ''' <remarks></remarks>
-    Public Function queryDataTable(ByVal Cadena As String, ByVal db As String) As DataTable
+    Public Shared Function queryDataTable(ByVal Cadena As String, ByVal db As String) As DataTable
         Dim dataTable As New DataTable()
         If db = "" Then
             Connect()
@@ -107,7 +107,7 @@ Module BD_ACCESS
     ''' <param name="strRealizarConsult">Query</param>
     ''' <returns>DataTable</returns>
     ''' <remarks></remarks>
-    Private Function ExecuteQueryDataTable(ByVal strRealizarConsult As String) As DataTable
+    Private Shared Function ExecuteQueryDataTable(ByVal strRealizarConsult As String) As DataTable
         Try
             Dim dataSet As New DataSet()
             Dim Comando As OleDbCommand
@@ -135,7 +135,7 @@ Module BD_ACCESS
     ''' <param name="strRealizarConsult">Query</param>
     ''' <returns>Dataset</returns>
     ''' <remarks></remarks>
-    Private Function ExecuteQueryDataSet(ByVal strRealizarConsult As String) As DataSet
+    Private Shared Function ExecuteQueryDataSet(ByVal strRealizarConsult As String) As DataSet
         Dim dataSet As New DataSet()
         Dim Comando As OleDbCommand
         Comando = New OleDbCommand(strRealizarConsult, Cnx)
@@ -152,7 +152,7 @@ Module BD_ACCESS
     ''' <param name="strRealizarConsult">Query</param>
     ''' <param name="db">BD a Ejecutar</param>
     ''' <remarks></remarks>
-    Private Sub ExecuteQueryDataSet2(ByRef dts As DataSet, ByVal strRealizarConsult As String, ByVal db As String)
+    Private Shared Sub ExecuteQueryDataSet2(ByRef dts As DataSet, ByVal strRealizarConsult As String, ByVal db As String)
         If db = "" Then
             Connect()
         Else
@@ -174,7 +174,7 @@ Module BD_ACCESS
     ''' <param name="db">Base de datos a ejecutar</param>
     ''' <returns>Integer</returns>
     ''' <remarks></remarks>
-    Public Function ExecuteQuerytAlter(ByVal strrealizarConsult As String, ByVal db As String) As Integer
+    Public Shared Function ExecuteQuerytAlter(ByVal strrealizarConsult As String, ByVal db As String) As Integer
         If db = "" Then
             Connect()
         Else
@@ -203,7 +203,7 @@ Module BD_ACCESS
     ''' <param name="db">Base de datos a ejecutar</param>
     ''' <returns>Integer</returns>
     ''' <remarks></remarks>
-    Public Function ConsultWithOutAlerts(ByVal strrealizarConsult As String, Optional ByVal db As String = "") As Integer
+    Public Shared Function ConsultWithOutAlerts(ByVal strrealizarConsult As String, Optional ByVal db As String = "") As Integer
         If db = "" Then
             Connect()
         Else
@@ -232,7 +232,7 @@ Module BD_ACCESS
     ''' <param name="db">Base de datos a ejeductar</param>
     ''' <returns>Integer</returns>
     ''' <remarks></remarks> 
-    Public Function QueryInsert(ByVal Query As String, Optional ByVal db As String = "") As Integer
+    Public Shared Function QueryInsert(ByVal Query As String, Optional ByVal db As String = "") As Integer
         ' Line is module-level, so it keeps the text of the last statement sent through these
         ' wrappers.
         Line = Query
@@ -245,7 +245,7 @@ Module BD_ACCESS
     ''' <param name="db"></param>
     ''' <returns>Integer</returns>
     ''' <remarks></remarks>
-    Public Function QueryUpdate(ByVal query As String, Optional ByVal db As String = "") As Integer
+    Public Shared Function QueryUpdate(ByVal query As String, Optional ByVal db As String = "") As Integer
         Line = query
         Return ExecuteQuerytAlter(Line, db)
     End Function
@@ -256,7 +256,7 @@ Module BD_ACCESS
     ''' <param name="db"></param>
     ''' <returns>Integer</returns>
     ''' <remarks></remarks>
-    Public Function QueryDelete(ByVal query As String, Optional ByVal db As String = "") As Integer
+    Public Shared Function QueryDelete(ByVal query As String, Optional ByVal db As String = "") As Integer
         delete = True
         Line = query
         Return ExecuteQuerytAlter(Line, db)
@@ -268,7 +268,7 @@ Module BD_ACCESS
     ''' <param name="db"></param>
     ''' <returns>Datatable</returns>
     ''' <remarks></remarks>
-    Public Function QueryView(ByVal query As String, Optional ByVal db As String = "") As DataTable
+    Public Shared Function QueryView(ByVal query As String, Optional ByVal db As String = "") As DataTable
         Return queryDataTable(query, db)
     End Function
     ''' <summary>
@@ -278,7 +278,7 @@ Module BD_ACCESS
     ''' <param name="db"></param>
     ''' <returns>Dataset</returns>
     ''' <remarks></remarks>
-    Public Function QueryViewDataSet(ByVal query As String, Optional ByVal db As String = "") As DataSet
+    Public Shared Function QueryViewDataSet(ByVal query As String, Optional ByVal db As String = "") As DataSet
         Return queryDataSet(query, db)
     End Function
     ''' <summary>
@@ -288,7 +288,7 @@ Module BD_ACCESS
     ''' <param name="query"></param>
     ''' <param name="db"></param>
     ''' <remarks></remarks>
-    Public Sub QueryDataSet2(ByRef dts As DataSet, ByVal query As String, Optional ByVal db As String = "")
+    Public Shared Sub QueryDataSet2(ByRef dts As DataSet, ByVal query As String, Optional ByVal db As String = "")
         ExecuteQueryDataSet2(dts, query, db)
     End Sub
     ''' <summary>
@@ -298,7 +298,7 @@ Module BD_ACCESS
     ''' <param name="db"></param>
     ''' <returns>DataTable</returns>
     ''' <remarks></remarks>
-    Public Function QueryProcedure(ByVal query As String, Optional ByVal db As String = "") As DataTable
+    Public Shared Function QueryProcedure(ByVal query As String, Optional ByVal db As String = "") As DataTable
         ' The name is sent as plain command text, the same way as any other query.
         Line = query
         Return queryDataTable(Line, db)
@@ -311,7 +311,7 @@ Module BD_ACCESS
     ''' <param name="Path">Ruta de la BD</param>
     ''' <param name="DatabaseName">Nombre de la Base de Datos</param>
     ''' <remarks></remarks>
-    Public Sub CompactBD(ByVal Path As String, ByVal DatabaseName As String)
+    Public Shared Sub CompactBD(ByVal Path As String, ByVal DatabaseName As String)
         Dim DBEngine As dao.DBEngine
         Dim OriginalName, FileTemp As String
         Dim oFile As FileInfo
@@ -339,4 +339,4 @@ Module BD_ACCESS
     End Sub
 #End Region
 
-End Module
+End Class

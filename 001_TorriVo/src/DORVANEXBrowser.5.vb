@@ -87,21 +87,21 @@ Partial Public Class DORVANEXBrowser
     Private Sub OnePagerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnePagerToolStripMenuItem.Click
         Dim outletId As Integer = CInt(Me.OUTL_ID(Me.ComboIconOUTL.SelectedIndex))
         ' A model not listed here opens no one-pager.
-        If Utilitarios.Model = "HOCST" Then
+        If QuabeRo.Utilitarios.Model = "HOCST" Then
             Dim frmOnePaG As New frmOnePagerHonduras
             frmOnePaG.iniID(outletId)
             frmOnePaG.Show()
-        ElseIf Utilitarios.Model = "JPCST" Then
+        ElseIf QuabeRo.Utilitarios.Model = "JPCST" Then
             Dim frmOnePaG As New frmRO_JP
             frmOnePaG.iniID(outletId)
             frmOnePaG.Show()
 
-        ElseIf Utilitarios.Model = "LAGAS" Or Utilitarios.Model = "NAGAS" Then
+        ElseIf QuabeRo.Utilitarios.Model = "LAGAS" Or QuabeRo.Utilitarios.Model = "NAGAS" Then
             Dim frmOnePaG As New frmOnePAGER
             frmOnePaG.iniID(outletId)
             frmOnePaG.Show()
 
-        ElseIf Utilitarios.Model = "CLSUPER" Then
+        ElseIf QuabeRo.Utilitarios.Model = "CLSUPER" Then
             Dim frmOnePaG As New frmRO_Super_CL
             frmOnePaG.iniID(outletId)
             frmOnePaG.Show()
@@ -112,9 +112,9 @@ Partial Public Class DORVANEXBrowser
     Private Sub OnePagerPrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnePagerPrintToolStripMenuItem.Click
         Dim outletId As Integer = CInt(Me.OUTL_ID(Me.ComboIconOUTL.SelectedIndex))
         ' Only LAGAS and NAGAS have a print form. Other models do nothing.
-        If Utilitarios.Model = "HOCST" Then
-        ElseIf Utilitarios.Model = "JPCST" Then
-        ElseIf Utilitarios.Model = "LAGAS" Or Utilitarios.Model = "NAGAS" Then
+        If QuabeRo.Utilitarios.Model = "HOCST" Then
+        ElseIf QuabeRo.Utilitarios.Model = "JPCST" Then
+        ElseIf QuabeRo.Utilitarios.Model = "LAGAS" Or QuabeRo.Utilitarios.Model = "NAGAS" Then
             Dim frmOnePaG As New frmOnePAGERprint2
             frmOnePaG.iniID(outletId)
             frmOnePaG.Show()
@@ -152,10 +152,10 @@ Partial Public Class DORVANEXBrowser
             End If
         End If
 
-        Utilitarios.mystatusStripTactic.Visible = True
+        QuabeRo.Utilitarios.mystatusStripTactic.Visible = True
         ' The percentage uses i_address before it is incremented, so the first callback shows 0 %.
         ' For 50 of 200 rows it shows 25 %.
-        Utilitarios.mystatusStripTactic.Text = Honduras_Var.IIf(Language = "Spanish", " Calculando CR: ", " Calculating CR: ") & Math.Round((i_address * 100) / Funciones_Distancia.tbCalcRoute.Rows.Count).ToString & " % "
+        QuabeRo.Utilitarios.mystatusStripTactic.Text = Honduras_Var.IIf(Language = "Spanish", " Calculando CR: ", " Calculating CR: ") & Math.Round((i_address * 100) / Funciones_Distancia.tbCalcRoute.Rows.Count).ToString & " % "
         ' Lets the status text repaint, since the chain never leaves the UI thread between steps.
         Application.DoEvents()
 
@@ -175,13 +175,13 @@ Partial Public Class DORVANEXBrowser
             args2(7) = runMany
             Utilities2.webBrowser.Document.InvokeScript("obtenerRutaDistance", args2)
         Else
-            Utilitarios.mystatusStripTactic.Text = Honduras_Var.IIf(Language = "Spanish", " Subiendo Resultados del CR... ", " Uploading CR... ")
+            QuabeRo.Utilitarios.mystatusStripTactic.Text = Honduras_Var.IIf(Language = "Spanish", " Subiendo Resultados del CR... ", " Uploading CR... ")
             Application.DoEvents()
 
             ' Runs only after the last route. The CR table is uploaded before the simulation that
             ' reads it. The wait cursors are reset only here, so they stay on for the whole chain.
             Funciones_Distancia.BatchUpdate_CR(Funciones_Distancia.tbCalcRouteCR, 0)
-            Modelo.Run_Simulation_2012(Ejecutar_Estrategia, tacID, Utilitarios.MyProgessBarTactic, Utilitarios.mystatusStripTactic, runMany, Language)
+            Modelo.Run_Simulation_2012(Ejecutar_Estrategia, tacID, QuabeRo.Utilitarios.MyProgessBarTactic, QuabeRo.Utilitarios.mystatusStripTactic, runMany, Language)
 
             Me.Cursor = Cursors.Default
             Cursor.Current = Cursors.Default
@@ -219,10 +219,10 @@ Partial Public Class DORVANEXBrowser
         Dim Table As DataTable
         Dim colName As String
 
-        If Utilitarios.Model = "JPCST" Then colName = "EMP_CNT" Else colName = "MED_HH_INC_AMT"
+        If QuabeRo.Utilitarios.Model = "JPCST" Then colName = "EMP_CNT" Else colName = "MED_HH_INC_AMT"
 
         Dim minDmd, Med1AmdMAX, Med2AmdMAX, MedmxAmd As Integer
-        If Utilitarios.Model = "JPCST" Then
+        If QuabeRo.Utilitarios.Model = "JPCST" Then
             minDmd = 640
             Med1AmdMAX = 2240
             Med2AmdMAX = 4620
@@ -235,7 +235,7 @@ Partial Public Class DORVANEXBrowser
         End If
         Dim MedMin_Avg_5 As Integer = 1500
         Dim MedMax_Avg_5 As Integer
-        If Utilitarios.Model = "JPCST" Then
+        If QuabeRo.Utilitarios.Model = "JPCST" Then
             MedMax_Avg_5 = 3500
         Else
             MedMax_Avg_5 = 4700
@@ -331,9 +331,9 @@ Partial Public Class DORVANEXBrowser
     Private Sub chbNewsites_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbNewsites.CheckedChanged
 
         ' The first toggle loads the boundary layer. Later toggles only show or hide it.
-        If Util_Functions1.loadBoundryFlag = False Then
+        If Util_Functions.loadBoundryFlag = False Then
             HTML_Functions.Load_Boundary()
-            Util_Functions1.loadBoundryFlag = True
+            Util_Functions.loadBoundryFlag = True
         Else
             Dim args(1) As Object
             args(0) = Me.chbNewsites.Checked

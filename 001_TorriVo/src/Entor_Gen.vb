@@ -46,7 +46,7 @@ Public Class Entor_Gen
                 .AlternatingRowsDefaultCellStyle.BackColor = ColorTranslator.FromOle(RGB(211, 222, 229))
             End With
             'Cargar el combo producto
-            Utilitarios1.FillComboBox(Producto, BD.QueryView("SELECT DISTINCT PRODS.Ref_PROD, PRODS.PROD_NAME FROM PRODS Where Modeled=1;"), False, "")
+            Utilitarios.FillComboBox(Producto, BD.QueryView("SELECT DISTINCT PRODS.Ref_PROD, PRODS.PROD_NAME FROM PRODS Where Modeled=1;"), False, "")
             ' Setting the index can raise SelectedValueChanged. The Entornos guard stops a grid
             ' fill here because Entornos has no items yet. If the product list is empty, this line
             ' throws.
@@ -56,7 +56,7 @@ Public Class Entor_Gen
                 .Add("General")
                 ' Only LAGAS and NAGAS get the extra views. Every other model has just General, so
                 ' Indice is always 0.
-                If Utilitarios.Model = "LAGAS" Or Utilitarios.Model = "NAGAS" Then
+                If QuabeRo.Utilitarios.Model = "LAGAS" Or QuabeRo.Utilitarios.Model = "NAGAS" Then
                     If Language = "SPANISH" Then
                         .Add("Inversión")
                         .Add("Ubicación")
@@ -78,7 +78,7 @@ Public Class Entor_Gen
             MsgBox(ex.Message)
         End Try
         ' This runs even after a load error.
-        Utilitarios1.endLoadFormShowDialog(Me, DorvanexStyle1, components)
+        Utilitarios.endLoadFormShowDialog(Me, DorvanexStyle1, components)
     End Sub
     ''' <summary>
     ''' The SQL reads Producto.SelectedValue directly, while LAPROd only picks the array slot. Both
@@ -121,7 +121,7 @@ Public Class Entor_Gen
             If CDbl(My.Settings.TA_Source) = 1 Then
                 BD.QueryUpdate(" insert into LatLon_Reference (SITE_ID, LATY_NUM, LONX_NUM, distance) (select TO_OUTL_ID,NULL,NULL,GM from CR inner join VVSR on (CR.TO_OUTL_ID=VVSR.OUTL_ID and VVSR.ref_prod=" & Producto.SelectedValue & " and VVSR.TACTIC_ID=0) where FR_OUTL_ID=" & myOutlID & " and CR.tactic_Id=0 order by  CR.CONV_RATE )")
             Else
-                If Utilitarios.Model = "LAGAS" Or Utilitarios.Model = "NAGAS" Then
+                If QuabeRo.Utilitarios.Model = "LAGAS" Or QuabeRo.Utilitarios.Model = "NAGAS" Then
                     BD.QueryUpdate(" insert into LatLon_Reference (SITE_ID, LATY_NUM, LONX_NUM, distance) (select TO_OUTL_ID,NULL,NULL,ATCF from CR inner join VVSR on (CR.TO_OUTL_ID=VVSR.OUTL_ID and VVSR.ref_prod=" & Producto.SelectedValue & " and VVSR.TACTIC_ID=0) where FR_OUTL_ID=" & myOutlID & " and CR.tactic_Id=0 order by  CR.CONV_RATE )")
                 Else
                     BD.QueryUpdate(" insert into LatLon_Reference (SITE_ID, LATY_NUM, LONX_NUM, distance) (select TO_OUTL_ID,NULL,NULL,ATCF from CR inner join OUTL on (CR.TO_OUTL_ID=OUTL.OUTL_ID) where FR_OUTL_ID=" & myOutlID & " and CR.tactic_Id=0 order by  CR.CONV_RATE )")
@@ -136,7 +136,7 @@ Public Class Entor_Gen
         Dim myFilterBrand As String = ""
         ' Under JPCST the general view also lists rows for Ref_Prod 2. The added Or stays inside
         ' the product parentheses, so the distance limit still applies to those rows.
-        If Utilitarios.Model = "JPCST" Then
+        If QuabeRo.Utilitarios.Model = "JPCST" Then
             myFilterBrand = " Or VVSR.Ref_Prod=2"
         End If
 
@@ -432,10 +432,10 @@ Public Class Entor_Gen
                         With .Item(c, f)
                             ' marca[columna de volumen, registro]
                             If IsNumeric(.Value) Then
-                                If Utilitarios1.NZ(.Value, 0) < Utilitarios1.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
+                                If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
                                     ' anterior [diferencia de columna de atras, mismo registro]
                                     .Style.ForeColor = Color.Red
-                                ElseIf Utilitarios1.NZ(.Value, 0) > Utilitarios1.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
+                                ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
                                     .Style.ForeColor = Color.Blue
                                 Else : .Style.ForeColor = Color.Black
                                 End If
@@ -456,9 +456,9 @@ Public Class Entor_Gen
                                 If c = DataGridView1.ColumnCount - 1 Then
                                     Exit For
                                 End If
-                                If Utilitarios1.NZ(.Value, 0) < Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                     .Style.ForeColor = Color.Red
-                                ElseIf Utilitarios1.NZ(.Value, 0) > Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                     .Style.ForeColor = Color.Blue
                                 Else : .Style.ForeColor = Color.Black
                                 End If
@@ -481,7 +481,7 @@ Public Class Entor_Gen
                                 If c = DataGridView1.ColumnCount - 1 Then
                                     Exit For
                                 End If
-                                If Utilitarios1.NZ(.Value, 0) < Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                     ' In the price view, columns after 6 swap the colours: below
                                     ' average is blue and above average is red. Column 6, Var
                                     ' Price, keeps the normal colours.
@@ -490,7 +490,7 @@ Public Class Entor_Gen
                                     Else
                                         .Style.ForeColor = Color.Red
                                     End If
-                                ElseIf Utilitarios1.NZ(.Value, 0) > Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                     If Indice = 3 And c > 6 Then
                                         .Style.ForeColor = Color.Red
                                     Else
@@ -550,7 +550,7 @@ Public Class Entor_Gen
 
         For f = 0 To Me.DataGridView1.ColumnCount - 1
 
-            Me.DataGridView1.Columns.Item(f).HeaderText = Utilitarios1.Translated_Str(Me.DataGridView1.Columns.Item(f).Name)
+            Me.DataGridView1.Columns.Item(f).HeaderText = Utilitarios.Translated_Str(Me.DataGridView1.Columns.Item(f).Name)
 
         Next
         With Me.DataGridView1
@@ -623,10 +623,10 @@ Public Class Entor_Gen
                             With .Item(c, f)
                                 ' marca[columna de volumen, registro]
                                 If IsNumeric(.Value) Then
-                                    If Utilitarios1.NZ(.Value, 0) < Utilitarios1.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
+                                    If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
                                         ' anterior [diferencia de columna de atras, mismo registro]
                                         .Style.ForeColor = Color.Red
-                                    ElseIf Utilitarios1.NZ(.Value, 0) > Utilitarios1.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
+                                    ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
                                         .Style.ForeColor = Color.Blue
                                     Else : .Style.ForeColor = Color.Black
                                     End If
@@ -645,9 +645,9 @@ Public Class Entor_Gen
                                     If c = DataGridView1.ColumnCount - 1 Then
                                         Exit For
                                     End If
-                                    If Utilitarios1.NZ(.Value, 0) < Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                         .Style.ForeColor = Color.Red
-                                    ElseIf Utilitarios1.NZ(.Value, 0) > Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                         .Style.ForeColor = Color.Blue
                                     Else : .Style.ForeColor = Color.Black
                                     End If
@@ -672,13 +672,13 @@ Public Class Entor_Gen
                                     If c = DataGridView1.ColumnCount - 1 Then
                                         Exit For
                                     End If
-                                    If Utilitarios1.NZ(.Value, 0) < Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                         If IndiceI = 3 And c > 6 Then
                                             .Style.ForeColor = Color.Blue
                                         Else
                                             .Style.ForeColor = Color.Red
                                         End If
-                                    ElseIf Utilitarios1.NZ(.Value, 0) > Utilitarios1.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
                                         If IndiceI = 3 And c > 6 Then
                                             .Style.ForeColor = Color.Red
                                         Else

@@ -17,7 +17,7 @@ Public Class FormSyncfusion
     Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' UNION drops duplicate rows, so the constant row for product 5 appears once even though
         ' it is selected against every PRODS row.
-        Utilitarios1.FillComboBox(Me.cboProducts, BD.QueryView("select REF_PROD, ABREVIACION from PRODS Where MODELED=1 Union Select 5, 'Gas 7 DSl' from PRODS"), False, "")
+        Utilitarios.FillComboBox(Me.cboProducts, BD.QueryView("select REF_PROD, ABREVIACION from PRODS Where MODELED=1 Union Select 5, 'Gas 7 DSl' from PRODS"), False, "")
         cboProducts.SelectedIndex = 0
         cboLabels.SelectedIndex = 1
 
@@ -269,13 +269,13 @@ Public Class FormSyncfusion
         ' Only products 1 to 4 look up a default brand, so product 5 opens with no default brand
         ' preselected.
         If cboProducts.SelectedValue = 1 Then
-            brand = Utilitarios1.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=1;").Rows(0).Item(0), "")
+            brand = Utilitarios.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=1;").Rows(0).Item(0), "")
         ElseIf cboProducts.SelectedValue = 2 Then
-            brand = Utilitarios1.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=2;").Rows(0).Item(0), "")
+            brand = Utilitarios.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=2;").Rows(0).Item(0), "")
         ElseIf cboProducts.SelectedValue = 3 Then
-            brand = Utilitarios1.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=3;").Rows(0).Item(0), "")
+            brand = Utilitarios.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=3;").Rows(0).Item(0), "")
         ElseIf cboProducts.SelectedValue = 4 Then
-            brand = Utilitarios1.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=4;").Rows(0).Item(0), "")
+            brand = Utilitarios.NZ(BD.QueryView("Select CLIENT_NAME FROM PRODS WHERE REF_PROD=4;").Rows(0).Item(0), "")
         End If
 
 
@@ -286,7 +286,7 @@ Public Class FormSyncfusion
         For i As Integer = 0 To dtb.Rows.Count - 1
             cboBrand.Items.Add(dtb.Rows(i).Item("Br_name"))
 
-            If brand = Utilitarios1.NZ(dtb.Rows(i).Item("Br_name"), "") Then
+            If brand = Utilitarios.NZ(dtb.Rows(i).Item("Br_name"), "") Then
                 cboBrand.SelectedIndex = i
             End If
         Next

@@ -167,13 +167,6 @@ Module QCONTROL_JP
     Private LIQUOR_OFFR As Object
 
     ''' <summary>
-    ''' Returns Def for Nothing and also for an empty string, because VB treats "" = Nothing as
-    ''' True.
-    ''' </summary>
-    Public Function Isnothing(ByVal S As Object, ByVal Def As Object) As Object
-        If S = Nothing Then Return Def Else Return S
-    End Function
-    ''' <summary>
     ''' Copies the row's columns into module fields for the check functions. It must run before any
     ''' check, or the checks read the previous record's values. A column missing from the table
     ''' throws ArgumentException. Null columns are stored as DBNull and left for NVL to handle.

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Net
-Module Util_Functions
+Partial Module Util_Functions
     Public ApplicationEmpresaUser As String = "None"
     Public ApplicationUserPassword As String = ""
     Public whereSubmarket As String = ""
@@ -168,26 +168,13 @@ Module Util_Functions
     End Function
 
 
-    Public Sub REFRES_TACTIC_TREE()
-
-        Dim indexForm As Integer
-        ' Only the first matching form found from the end of the list is refreshed.
-        For indexForm = My.Application.OpenForms.Count - 1 To 0 Step -1
-
-            If My.Application.OpenForms.Item(indexForm).Name = "Ejecutar_Estrategia" Then
-
-                Dim Ejecutar As Ejecutar_Estrategia = CType(My.Application.OpenForms.Item(indexForm), Ejecutar_Estrategia)
-
-                Ejecutar.Load_Tree("TACTIC_DATE")
-
-                Exit Sub
 
 
-            End If
-
-        Next
-
-    End Sub
-
-
+    ''' <summary>
+    ''' Returns Def for Nothing and also for an empty string, because VB treats "" = Nothing as
+    ''' True.
+    ''' </summary>
+    Public Function Isnothing(ByVal S As Object, ByVal Def As Object) As Object
+        If S = Nothing Then Return Def Else Return S
+    End Function
 End Module

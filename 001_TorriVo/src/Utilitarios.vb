@@ -53,7 +53,7 @@ Module Utilitarios
         myform.WindowState = FormWindowState.Normal
     End Sub
 
-    Sub endLoadFormShowDialog(ByVal myform, ByVal DorvanexStyle1 As DORVANEXStyle, ByVal myComponents)
+    Sub endLoadFormShowDialog(ByVal myform As Object, ByVal DorvanexStyle1 As DORVANEXStyle, ByVal myComponents As Object)
         Control_Style.Set_BCGS_Style1(myform, "")
         Control_Style.Set_BCGS_Style1(myform, DorvanexStyle1.GetDescription(myform))
 
@@ -1178,4 +1178,8 @@ Module Utilitarios
 
     End Function
 
+    Function AssembleDateTime(ByVal fecha As DateTime) As String
+        ' Same unpadded form, with the hour from 0 to 23, so 9:05:07 becomes "9:5:7".
+        Return fecha.Year & "-" & fecha.Month & "-" & fecha.Day & " " & fecha.Hour & ":" & fecha.Minute & ":" & fecha.Second
+    End Function
 End Module

@@ -58,7 +58,7 @@ Public Class frmGraphicStrategia
 
         Bar_Graphs(Me.zg1)
         SetSize()
-        Utilitarios1.endLoadFormShowDialog(Me, DorvanexStyle1, components)
+        Utilitarios.endLoadFormShowDialog(Me, DorvanexStyle1, components)
     End Sub
     Public Sub setWhere(ByVal where As String, ByVal vas As String)
         Me.whereTactic = where

@@ -14,7 +14,7 @@ Public Class frmNewPotentialSites
 
 
     Private Sub frmNewSites_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Call Utilitarios1.FillComboBox(cboFolder, BCGbd.BD.QueryView("select distinct Level1, Level1 from TACTIC where  TACTIC_ID>0 AND level1 <> '' order by Level1"), True, "")
+        Call Utilitarios.FillComboBox(cboFolder, BCGbd.BD.QueryView("select distinct Level1, Level1 from TACTIC where  TACTIC_ID>0 AND level1 <> '' order by Level1"), True, "")
         ' OUTL_ID is unique and non-null, so adding a second row with an id already in the table
         ' throws ConstraintException.
         Dim col As DataColumn = workTable.Columns.Add("OUTL_ID", Type.GetType("System.Int32"))
@@ -74,7 +74,7 @@ Public Class frmNewPotentialSites
         dgvCmb.ValueMember = "Template"
         DataGridView1.Columns.Add(dgvCmb)
 
-        Call Utilitarios1.endLoadFormShowDialog(Me, BcgStyle1, Me.components)
+        Call Utilitarios.endLoadFormShowDialog(Me, BcgStyle1, Me.components)
 
         ' Header BackColor is ignored while visual styles are on, so this must stay False for the
         ' colours below to show.
@@ -111,7 +111,7 @@ Public Class frmNewPotentialSites
         ' While the combo is still being bound, SelectedValue can be the whole DataRowView instead
         ' of the Level1 text. Loading subfolders then would query with the wrong text.
         If TypeOf (cboFolder.SelectedValue) Is DataRowView Then Exit Sub
-        Call Utilitarios1.FillComboBox(cboSubfolder, BCGbd.BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 like '" & SqlText(cboFolder.SelectedValue) & "' and level2 <> '' order by Level2"), True, "")
+        Call Utilitarios.FillComboBox(cboSubfolder, BCGbd.BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 like '" & SqlText(cboFolder.SelectedValue) & "' and level2 <> '' order by Level2"), True, "")
 
     End Sub
 
@@ -125,7 +125,7 @@ Public Class frmNewPotentialSites
         ' empty table gives 10000, so the first site is 10001. A max of 10042 gives 10043, 10044
         ' and so on. Later ids only count up in memory.
         If ID = 10000 Then
-            ID = Utilitarios1.NZ(BCGbd.BD.QueryView("select max(outl_id) from NEW_SITES").Rows(0).Item(0), 10000)
+            ID = Utilitarios.NZ(BCGbd.BD.QueryView("select max(outl_id) from NEW_SITES").Rows(0).Item(0), 10000)
             ID += 1
         End If
         dr("OUTL_ID") = ID
@@ -172,7 +172,7 @@ Public Class frmNewPotentialSites
 
                         If (CBool(dgvCheck.Value) = True) Then
                             ' Center_GMAP takes longitude first, then latitude.
-                            Utilitarios1.Center_GMAP(DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells("Lon").Value, DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells("lat").Value)
+                            Utilitarios.Center_GMAP(DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells("Lon").Value, DataGridView1.Rows(DataGridView1.CurrentCellAddress.Y).Cells("lat").Value)
                         Else
 
                         End If
@@ -254,7 +254,7 @@ Public Class frmNewPotentialSites
 
         ' The new tactic id is the highest positive TACTIC_ID plus one. With 57 as the max it gets
         ' 58, and with none it gets 1.
-        Dim tacticID As Integer = Utilitarios1.NZ(BCGbd.BD.QueryView("select max(TACTIC_ID) FROM TACTIC WHERE TACTIC_ID>0").Rows(0).Item(0), 0) + 1
+        Dim tacticID As Integer = Utilitarios.NZ(BCGbd.BD.QueryView("select max(TACTIC_ID) FROM TACTIC WHERE TACTIC_ID>0").Rows(0).Item(0), 0) + 1
         BCGbd.BD.QueryInsert("Insert Into TACTIC (UserID,TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2) Values(" & UserID & "," & tacticID.ToString _
                                              & ", '" & SqlText(txtName.Text) _
                                              & "','" & SqlText(cboFolder.Text) _
@@ -334,10 +334,10 @@ Public Class frmNewPotentialSites
                                 Dim rightNow As Date = Now
                                 ' A null date falls back to Now and is skipped, so only real
                                 ' template dates are copied.
-                                If Utilitarios1.NZ(dr_DTData(dc_col.ColumnName), rightNow) <> rightNow Then Update_Str = Update_Str & dc_colBase.ColumnName & "='" & Utilitarios1.AssembleDate(dr_DTData(dc_col.ColumnName)) & "',"
+                                If Utilitarios.NZ(dr_DTData(dc_col.ColumnName), rightNow) <> rightNow Then Update_Str = Update_Str & dc_colBase.ColumnName & "='" & Utilitarios.AssembleDate(dr_DTData(dc_col.ColumnName)) & "',"
                             Else
                                 ' A template value of "-1" is not copied.
-                                If Utilitarios1.NZ(dr_DTData(dc_col.ColumnName).ToString, "-1") <> "-1" Then Update_Str = Update_Str & dc_colBase.ColumnName & "='" & SqlText(dr_DTData(dc_col.ColumnName)) & "',"
+                                If Utilitarios.NZ(dr_DTData(dc_col.ColumnName).ToString, "-1") <> "-1" Then Update_Str = Update_Str & dc_colBase.ColumnName & "='" & SqlText(dr_DTData(dc_col.ColumnName)) & "',"
                             End If
                             ' Removing the matched column keeps it from being matched again.
                             ' DTSchema is built once per call, so the removal holds for later
@@ -376,10 +376,10 @@ Public Class frmNewPotentialSites
 
             ' Thru lanes and access flags default to 0 when empty, while the traffic and barrier
             ' fields above become NULL.
-            Update_Str = Update_Str & "ADDRESS1_THRU_LANES=" & Utilitarios1.NZ(DataGridView1.Rows(rowI).Cells("Thru Lanes Pri.").Value, 0) & ", "
-            Update_Str = Update_Str & "ADDRESS2_THRU_LANES=" & Utilitarios1.NZ(DataGridView1.Rows(rowI).Cells("Thru Lanes Sec.").Value, 0) & ", "
-            Update_Str = Update_Str & "ACCESS_2_PRIMARY_ST=" & Utilitarios1.NZ(DataGridView1.Rows(rowI).Cells("Access 2 PRI.").Value, 0) & ", "
-            Update_Str = Update_Str & "ACCESS_TO_3RD_STREET=" & Utilitarios1.NZ(DataGridView1.Rows(rowI).Cells("Access to 3rd St.").Value, 0) & " "
+            Update_Str = Update_Str & "ADDRESS1_THRU_LANES=" & Utilitarios.NZ(DataGridView1.Rows(rowI).Cells("Thru Lanes Pri.").Value, 0) & ", "
+            Update_Str = Update_Str & "ADDRESS2_THRU_LANES=" & Utilitarios.NZ(DataGridView1.Rows(rowI).Cells("Thru Lanes Sec.").Value, 0) & ", "
+            Update_Str = Update_Str & "ACCESS_2_PRIMARY_ST=" & Utilitarios.NZ(DataGridView1.Rows(rowI).Cells("Access 2 PRI.").Value, 0) & ", "
+            Update_Str = Update_Str & "ACCESS_TO_3RD_STREET=" & Utilitarios.NZ(DataGridView1.Rows(rowI).Cells("Access to 3rd St.").Value, 0) & " "
             Update_Str = Update_Str & " where OUTL_ID= " & OUTL_ID & " and TACTIC_ID=" & tactic_ID
             BCGbd.BD.QueryUpdate(Update_Str)
         Next

@@ -185,7 +185,7 @@ Partial Public Class frmOnePAGERHondurasEdit
                     ' When Version1 > 1 the result has 7 entries; otherwise it has 6. The size
                     ' declared above does not limit it, because the assignment replaces the whole
                     ' array.
-                    If Utilitarios.Version1 > 1 Then
+                    If QuabeRo.Utilitarios.Version1 > 1 Then
                         TYPE_OF_OPERATION3 = TYPE_OF_OPERATION
                     Else
                         TYPE_OF_OPERATION3 = TYPE_OF_OPERATION2
@@ -257,7 +257,7 @@ Partial Public Class frmOnePAGERHondurasEdit
                     ' declared size and the ReDim are replaced by the assignment that follows
                     ' them.
                     Dim FORECOURT_LAYOUT3(3) As String
-                    If Utilitarios.Version1 > 1 Then
+                    If QuabeRo.Utilitarios.Version1 > 1 Then
                         FORECOURT_LAYOUT3 = FORECOURT_VERSION1
                     Else
                         ReDim FORECOURT_LAYOUT3(5)
@@ -272,7 +272,7 @@ Partial Public Class frmOnePAGERHondurasEdit
 
                     ' The same size rule applies here: 4 entries when Version1 > 1, else 6.
                     Dim Disposicion_Islas_GNV_(3) As String
-                    If Utilitarios.Version1 > 1 Then
+                    If QuabeRo.Utilitarios.Version1 > 1 Then
                         Disposicion_Islas_GNV_ = Disposicion_Islas_GNV_VERSION1
                     Else
                         ReDim Disposicion_Islas_GNV_(5)

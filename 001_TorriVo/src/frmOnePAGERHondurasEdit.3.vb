@@ -75,7 +75,7 @@ Partial Public Class frmOnePAGERHondurasEdit
         If TypeOf (cntl) Is ComboDORVANEX Then
 
             combo = cntl
-            Update_Str += combo.Tag & "=" & Util_Functions1.Isnothing(combo.SelectedValue, 0) & ", "
+            Update_Str += combo.Tag & "=" & Util_Functions.Isnothing(combo.SelectedValue, 0) & ", "
 
         ElseIf TypeOf (cntl) Is System.Windows.Forms.ComboBox Then
 

@@ -130,7 +130,7 @@ Partial Public Class frmOnePAGERHondurasEdit
                             Try
                                 ' A translation failure shows its message and the loop moves on to
                                 ' the next control.
-                                k.Text = Utilitarios1.Translated_Str(k.Text)
+                                k.Text = Utilitarios.Translated_Str(k.Text)
                             Catch ex As Exception
                                 MsgBox(ex.Message)
                             End Try
@@ -139,7 +139,7 @@ Partial Public Class frmOnePAGERHondurasEdit
                 Else
                     If TypeName(c) = "Label" Or TypeName(c) = "Button" Or TypeName(c) = "CheckBox" Then
                         Try
-                            c.Text = Utilitarios1.Translated_Str(c.Text)
+                            c.Text = Utilitarios.Translated_Str(c.Text)
                         Catch ex As Exception
                             MsgBox(ex.Message)
                         End Try
@@ -148,7 +148,7 @@ Partial Public Class frmOnePAGERHondurasEdit
             Next
         Next
         ' The title is translated last, after Fill_Form or the new-record branch has set it.
-        Me.Text = Utilitarios1.Translated_Str(Me.Text)
+        Me.Text = Utilitarios.Translated_Str(Me.Text)
 
     End Sub
 

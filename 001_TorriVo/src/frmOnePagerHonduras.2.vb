@@ -124,22 +124,22 @@ Partial Public Class frmOnePagerHonduras
                     End If
                 End If
             ElseIf TypeOf cntl Is ComboBox Then
-                cntl.Text = Utilitarios1.NZ(dr.Item(cntl.Tag), "")
+                cntl.Text = Utilitarios.NZ(dr.Item(cntl.Tag), "")
             ElseIf TypeOf cntl Is TextBox Then
                 If cntl.Tag <> "" And cntl.Tag <> "#" Then
                     ' A leading "#" marks a numeric field. For example, Tag "#ABC" reads field
                     ' "ABC" and shows "0" when it is null. A Tag of "#" alone, or an empty Tag, is
                     ' skipped.
                     If Strings.Left(cntl.Tag, 1) = "#" Then
-                        cntl.Text = Utilitarios1.NZ(dr.Item(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)
+                        cntl.Text = Utilitarios.NZ(dr.Item(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)), 0)
                     Else
-                        cntl.Text = Utilitarios1.NZ(dr.Item(cntl.Tag), "")
+                        cntl.Text = Utilitarios.NZ(dr.Item(cntl.Tag), "")
                     End If
                 End If
             ElseIf TypeOf cntl Is CheckBox Then
                 myCheckbox = cntl
                 ' Only a value of 1 checks the box. Null and every other value leave it unchecked.
-                If Utilitarios1.NZ(dr.Item(myCheckbox.Tag), 0) = 1 Then
+                If Utilitarios.NZ(dr.Item(myCheckbox.Tag), 0) = 1 Then
                     myCheckbox.CheckState = System.Windows.Forms.CheckState.Checked
                 Else
                     myCheckbox.CheckState = System.Windows.Forms.CheckState.Unchecked
@@ -152,7 +152,7 @@ Partial Public Class frmOnePagerHonduras
                     If myRadioButton.Tag.ToString.Substring(0, 1) = "*" Then
                         Exit Sub
                     End If
-                    If Utilitarios1.NZ(dr.Item(myRadioButton.Tag), 0) = 1 Then
+                    If Utilitarios.NZ(dr.Item(myRadioButton.Tag), 0) = 1 Then
                         myRadioButton.Checked = True
                     Else
                         myRadioButton.Checked = False

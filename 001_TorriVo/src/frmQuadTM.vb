@@ -41,7 +41,7 @@ Public Class frmQuadTM
         ' Index 1 is the second row of the union, 'ID'.
         Labels.SelectedIndex = 1
 
-        Utilitarios1.FillComboBox(cboTM, BCGbd.BD.QueryView("Select base_code, CODE_NAME from LK where LK_GRP_NAME like 'JEFE_ZONA' order by CODE_NAME "), False, "")
+        Utilitarios.FillComboBox(cboTM, BCGbd.BD.QueryView("Select base_code, CODE_NAME from LK where LK_GRP_NAME like 'JEFE_ZONA' order by CODE_NAME "), False, "")
 
         'default product
         Bind_Product_Combo()
@@ -63,7 +63,7 @@ Public Class frmQuadTM
             Nombre_Unidad = New String() {"N/A", UMV, UMV, "( $ )", " (M3)", UMV}
         End If
 
-        Call Utilitarios1.endLoadFormShowDialog(Me, BcgStyle1, components)
+        Call Utilitarios.endLoadFormShowDialog(Me, BcgStyle1, components)
     End Sub
 
     Sub Bind_Operacion_Combo()

@@ -136,7 +136,7 @@ Partial Public Class frmRO_JP
     Me.mycomboicon.SelectedIndex = iCombo
 
     Set_Error_Mesages()
-    Utilitarios1.endLoadFormShowDialog(Me, DorvanexStyle1, components)
+    Utilitarios.endLoadFormShowDialog(Me, DorvanexStyle1, components)
 
     ' This runs last so that loading the first record does not set is_Dirty. Later refills, such
     ' as switching stores, do raise these events and mark the form dirty.

@@ -8,8 +8,8 @@ Partial Public Class frmRO_JP
 
         If TypeOf cntl Is ComboDORVANEX Then
             combo = cntl
-            Update_Str = Update_Str & combo.Tag & "=" & Util_Functions1.Isnothing(combo.SelectedValue, 0) & ", "
-            dr_ROData.Item(combo.Tag) = Util_Functions1.Isnothing(combo.SelectedValue, 0)
+            Update_Str = Update_Str & combo.Tag & "=" & Util_Functions.Isnothing(combo.SelectedValue, 0) & ", "
+            dr_ROData.Item(combo.Tag) = Util_Functions.Isnothing(combo.SelectedValue, 0)
 
         ElseIf TypeOf cntl Is ComboBox Then
             RegCombo = cntl
@@ -215,11 +215,11 @@ Partial Public Class frmRO_JP
 
     Private Sub Picture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Picture.Click
         myOutlID = CInt(Val(mycomboicon.Text))
-        If Util_Functions1.Web_Exist(Photos_Dir & myOutlID & "A.JPG") Then
+        If Util_Functions.Web_Exist(Photos_Dir & myOutlID & "A.JPG") Then
             Dim frm As New frmPhotos
             frm.iniID(myOutlID)
             frm.Show()
-        ElseIf Util_Functions1.Web_Exist(Photos_Dir & myOutlID & "A.jpg") Then
+        ElseIf Util_Functions.Web_Exist(Photos_Dir & myOutlID & "A.jpg") Then
             Dim frm As New frmPhotos
             frm.iniID(myOutlID)
             frm.Show()

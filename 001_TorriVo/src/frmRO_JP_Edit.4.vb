@@ -16,8 +16,8 @@ Partial Public Class frmRO_JP_Edit
 
         If TypeOf cntl Is ComboDORVANEX Then
             combo = CType(cntl, ComboDORVANEX)
-            Update_Str &= combo.Tag & "=" & Util_Functions1.Isnothing(combo.SelectedValue, 0) & ", "
-            dr.Item(combo.Tag) = Util_Functions1.Isnothing(combo.SelectedValue, 0)
+            Update_Str &= combo.Tag & "=" & Util_Functions.Isnothing(combo.SelectedValue, 0) & ", "
+            dr.Item(combo.Tag) = Util_Functions.Isnothing(combo.SelectedValue, 0)
 
         ElseIf TypeOf cntl Is ComboBox Then
             comboBox_ = CType(cntl, ComboBox)
@@ -258,7 +258,7 @@ Partial Public Class frmRO_JP_Edit
                         Next
                     Else
                         If Strings.Left(cntl.Tag, 1) = "#" Then
-                            Debug.Print(CStr(Utilitarios1.NZ(dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString), 0)))
+                            Debug.Print(CStr(Utilitarios.NZ(dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString), 0)))
                             Current_Tag = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)
                         Else
                             Current_Tag = cntl.Tag

@@ -34,7 +34,7 @@ Partial Public Class frmRO_Super_CL
                     Dim Tipo_Op_Nuevo = {"N/A", "Independiente", "Franquisiado", "Compañía", "Otro", "Cerrada", "Em Const."}
                     Dim Tipo_Op_Anterior = {"CODO", "COCO", "DODO", "OTHER", "CLOSED", "U Const"}
                     Dim Tipo_Op(3) As String
-                    If Utilitarios.Version1 > 1 Then
+                    If QuabeRo.Utilitarios.Version1 > 1 Then
                         Tipo_Op = Tipo_Op_Nuevo
                     Else
                         Tipo_Op = Tipo_Op_Anterior

@@ -51,9 +51,9 @@ Partial Class frmTraffic
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cboSite1 = New Global.ComboIcon()
-        Me.cboSite2 = New Global.ComboIcon()
-        Me.cboSite3 = New Global.ComboIcon()
+        Me.cboSite1 = New TorriVo.ComboIcon()
+        Me.cboSite2 = New TorriVo.ComboIcon()
+        Me.cboSite3 = New TorriVo.ComboIcon()
         Me.ComboDORVANEX1 = New System.Windows.Forms.ComboBox()
         Me.SuspendLayout()
         '

@@ -1,0 +1,45 @@
+''' <summary>An owner-drawn list box that shows each item's image from ImageList before its text.</summary>
+Public Class ListBoxIcon
+    Inherits ListBox
+    Public Property ImageList As ImageList
+
+    Public Sub New()
+        DrawMode = DrawMode.OwnerDrawFixed
+    End Sub
+
+    Public Sub New(container As IContainer)
+        Me.New()
+        If container IsNot Nothing Then container.Add(Me)
+    End Sub
+
+    Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+        e.DrawBackground()
+        If e.Index >= 0 Then
+            Dim item = Items(e.Index)
+            Dim left = e.Bounds.Left
+            Dim icon = TryCast(item, ListBoxIconItem)
+            If icon IsNot Nothing AndAlso ImageList IsNot Nothing AndAlso icon.ImageIndex >= 0 AndAlso icon.ImageIndex < ImageList.Images.Count Then
+                e.Graphics.DrawImage(ImageList.Images(icon.ImageIndex), left, e.Bounds.Top, e.Bounds.Height, e.Bounds.Height)
+                left += e.Bounds.Height + 2
+            End If
+            TextRenderer.DrawText(e.Graphics, item.ToString(), e.Font, New Point(left, e.Bounds.Top), e.ForeColor)
+        End If
+        e.DrawFocusRectangle()
+        MyBase.OnDrawItem(e)
+    End Sub
+End Class
+
+''' <summary>An item of a ListBoxIcon: its text and the index of its image.</summary>
+Public Class ListBoxIconItem
+    Public Property Text As String
+    Public Property ImageIndex As Integer
+
+    Public Sub New(text As String, imageIndex As Integer)
+        Me.Text = text
+        Me.ImageIndex = imageIndex
+    End Sub
+
+    Public Overrides Function ToString() As String
+        Return Text
+    End Function
+End Class
