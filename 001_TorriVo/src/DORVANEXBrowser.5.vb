@@ -38,7 +38,7 @@ Partial Public Class DORVANEXBrowser
 
                 ' Extra reports open only when their settings are non-zero.
                 If My.Settings.TA_report3 <> 0 Then
-                    Dim frmA2 As New TreeViewCST1
+                    Dim frmA2 As New frmTreeView
                     frmA2.ini_(AREAS_ID)
                     frmA2.Show()
 
