@@ -2,19 +2,19 @@
 Public Class DataLayerTests
     <Fact>
     Public Sub QueryInsertUpdateAndReadBack()
-        BD.QueryDelete("DELETE FROM QUERIES WHERE QUERY_NAME='dl-test'")
-        Assert.Equal(1, BD.QueryInsert("INSERT INTO QUERIES (QUERY_NAME, QUERY_SQL) VALUES ('dl-test', 'select 1')"))
-        Assert.Equal(1, BD.QueryUpdate("UPDATE QUERIES SET QUERY_SQL='select 2' WHERE QUERY_NAME='dl-test'"))
-        Dim dt = BD.QueryView("SELECT QUERY_SQL FROM QUERIES WHERE QUERY_NAME='dl-test'")
+        BD.QueryDelete("DELETE FROM QUERIES WHERE Name='dl-test'")
+        Assert.Equal(1, BD.QueryInsert("INSERT INTO QUERIES (Name, QUERY_TEXT) VALUES ('dl-test', 'select 1')"))
+        Assert.Equal(1, BD.QueryUpdate("UPDATE QUERIES SET QUERY_TEXT='select 2' WHERE Name='dl-test'"))
+        Dim dt = BD.QueryView("SELECT QUERY_TEXT FROM QUERIES WHERE Name='dl-test'")
         Assert.Equal("select 2", dt.Rows(0)(0))
-        Assert.Equal(1, BD.queryDataSet("SELECT * FROM QUERIES WHERE QUERY_NAME='dl-test'").Tables(0).Rows.Count)
-        Assert.Equal(1, BD.QueryDelete("DELETE FROM QUERIES WHERE QUERY_NAME='dl-test'"))
+        Assert.Equal(1, BD.queryDataSet("SELECT * FROM QUERIES WHERE Name='dl-test'").Tables(0).Rows.Count)
+        Assert.Equal(1, BD.QueryDelete("DELETE FROM QUERIES WHERE Name='dl-test'"))
     End Sub
 
     <Fact>
     Public Sub UpdateDataTableWritesChangedRowsByKey()
+        If BD.QueryView("SELECT * FROM SETTINGS").Rows.Count = 0 Then BD.QueryInsert("INSERT INTO SETTINGS (RUNNNG_TACTIC) VALUES (0)")
         Dim dt = BD.queryDataTable("SELECT * FROM SETTINGS")
-        Dim before = dt.Rows(0)("RUNNNG_TACTIC")
         dt.Rows(0)("RUNNNG_TACTIC") = 1
         Assert.True(BD.UpdateDataTable(dt, "SETTINGS"))
         Assert.Equal(1, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))

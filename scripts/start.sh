@@ -1,0 +1,11 @@
+#!/usr/bin/env bash
+# Starts the program under Mono on an X display (Xvfb when none is set), against the database
+# torrivo on this machine; the database is created from the schema the first time.
+set -euo pipefail
+cd "$(dirname "$0")/.."
+export MONO_IOMAP=all
+if ! mysql -uroot -e "use torrivo" >/dev/null 2>&1; then bash scripts/db.sh torrivo; fi
+dotnet build 001_TorriVo/src/TorriVo.vbproj -nologo -v:q
+exe=001_TorriVo/src/bin/Debug/net48/TorriVo.exe
+if [ -n "${DISPLAY:-}" ]; then exec mono "$exe" "$@"; fi
+exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe" "$@"
