@@ -7,5 +7,6 @@ export MONO_IOMAP=all
 exec 9>/tmp/torrivo-test.lock
 flock 9
 bash scripts/db.sh torrivo_test
+mysql -uroot torrivo_test < tests/TorriVo.Tests/SmallMarket.sql
 dotnet build TorriVo.slnx -nologo -v:q
 xvfb-run -a dotnet test tests/TorriVo.Tests/TorriVo.Tests.vbproj --no-build -nologo "$@"

@@ -2,13 +2,13 @@
 Public Class DataLayerTests
     <Fact>
     Public Sub QueryInsertUpdateAndReadBack()
-        BD.QueryDelete("DELETE FROM QUERIES WHERE Name='dl-test'")
-        Assert.Equal(1, BD.QueryInsert("INSERT INTO QUERIES (Name, QUERY_TEXT) VALUES ('dl-test', 'select 1')"))
-        Assert.Equal(1, BD.QueryUpdate("UPDATE QUERIES SET QUERY_TEXT='select 2' WHERE Name='dl-test'"))
-        Dim dt = BD.QueryView("SELECT QUERY_TEXT FROM QUERIES WHERE Name='dl-test'")
-        Assert.Equal("select 2", dt.Rows(0)(0))
-        Assert.Equal(1, BD.queryDataSet("SELECT * FROM QUERIES WHERE Name='dl-test'").Tables(0).Rows.Count)
-        Assert.Equal(1, BD.QueryDelete("DELETE FROM QUERIES WHERE Name='dl-test'"))
+        BD.QueryDelete("DELETE FROM QUERIES WHERE Name LIKE 'dl-test%'")
+        Assert.Equal(1, BD.QueryInsert("INSERT INTO QUERIES (Name) VALUES ('dl-test')"))
+        Assert.Equal(1, BD.QueryUpdate("UPDATE QUERIES SET Name='dl-test 2' WHERE Name='dl-test'"))
+        Dim dt = BD.QueryView("SELECT Name FROM QUERIES WHERE Name LIKE 'dl-test%'")
+        Assert.Equal("dl-test 2", dt.Rows(0)(0))
+        Assert.Equal(1, BD.queryDataSet("SELECT * FROM QUERIES WHERE Name='dl-test 2'").Tables(0).Rows.Count)
+        Assert.Equal(1, BD.QueryDelete("DELETE FROM QUERIES WHERE Name='dl-test 2'"))
     End Sub
 
     <Fact>
