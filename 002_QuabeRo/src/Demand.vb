@@ -112,7 +112,7 @@ Public Module Demand
                 Dim total As Double = 0, DMDjk As Double = 0, Dsk As Double = 0
                 For j = 0 To DMDinDMD.Tables(0).Rows.Count - 1
                     DMDjk = 0
-                    Dsk = Ole_Operations.Distance(DMDinDMD.Tables(0).Rows(j).Item("LONX_NUM"), DMDinDMD.Tables(0).Rows(j).Item("LATY_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LONX_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LATY_NUM"))
+                    Dsk = Funciones_Distancia.Distance(DMDinDMD.Tables(0).Rows(j).Item("LONX_NUM"), DMDinDMD.Tables(0).Rows(j).Item("LATY_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LONX_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LATY_NUM"))
                     ' Demand points farther than 10 add nothing. NZ counts a null demand as 0.
                     If Dsk <= 10 Then
                         Dim exp_dist As Double = Math.Exp(Dsk * DmdAttract)

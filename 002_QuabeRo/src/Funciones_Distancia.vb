@@ -369,7 +369,7 @@ Public Module Funciones_Distancia
             ' 3963 is the Earth's radius in miles, so the result is in miles.
             arc = arc * 3963
 
-            arc = DORVANEXRound(arc, 5)
+            arc = LA_DEMAND.DORVANEXRound(arc, 5)
 
             Distance = arc
 

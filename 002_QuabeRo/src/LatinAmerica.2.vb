@@ -284,8 +284,8 @@ Partial Public Module LatinAmerica
                         Rows(0).Item("Price_SCR") = limit_Var_Range(P2VS6_VAR_SCR_Result())
                         Rows(0).Item("Traffic_SCR") = limit_Var_Range(P2VS7_VAR_SCR_Result())
 
-                        Rows(0).Item("Survey_Vol") = drVarScr("P1_VOL")
-                        Rows(0).Item("Br_Name") = drVarScr("P1_BR_NAME")
+                        Rows(0).Item("Survey_Vol") = drVarScr("P2_VOL")
+                        Rows(0).Item("Br_Name") = drVarScr("P2_BR_NAME")
                     End If
 
                     '*****************************************************
@@ -298,8 +298,8 @@ Partial Public Module LatinAmerica
                         Rows(0).Item("Price_SCR") = limit_Var_Range(P3VS6_VAR_SCR_Result())
                         Rows(0).Item("Traffic_SCR") = limit_Var_Range(P3VS7_VAR_SCR_Result())
 
-                        Rows(0).Item("Survey_Vol") = drVarScr("P1_VOL")
-                        Rows(0).Item("Br_Name") = drVarScr("P1_BR_NAME")
+                        Rows(0).Item("Survey_Vol") = drVarScr("P3_VOL")
+                        Rows(0).Item("Br_Name") = drVarScr("P3_BR_NAME")
                     End If
 
                     '*****************************************************
@@ -312,8 +312,8 @@ Partial Public Module LatinAmerica
                         Rows(0).Item("Price_SCR") = limit_Var_Range(P4VS6_VAR_SCR_Result())
                         Rows(0).Item("Traffic_SCR") = limit_Var_Range(P4VS7_VAR_SCR_Result())
 
-                        Rows(0).Item("Survey_Vol") = drVarScr("P1_VOL")
-                        Rows(0).Item("Br_Name") = drVarScr("P1_BR_NAME")
+                        Rows(0).Item("Survey_Vol") = drVarScr("P4_VOL")
+                        Rows(0).Item("Br_Name") = drVarScr("P4_BR_NAME")
                     End If
                 Catch myex As Exception
                     ' A failure here skips only this outlet's remaining products. The loop then

@@ -292,7 +292,7 @@ Partial Public Module NA_VAR_SCRS
     ''' never assigned here.
     ''' </summary>
     Function NVL(ByRef vVal) As Object
-        NVL = IIf(IsDBNull(vVal), Nothing, vVal)
+        NVL = LA_DEMAND.IIf(IsDBNull(vVal), Nothing, vVal)
     End Function
 
     ''' <summary>
@@ -304,7 +304,7 @@ Partial Public Module NA_VAR_SCRS
     ''' returns True when cnt is 5 and False when cnt is 0.
     ''' </summary>
     Function IIf_Renamed(ByRef vBool As Boolean, ByRef vTrue As Object, ByRef vFalse As Object) As Boolean
-        IIf_Renamed = IIf(vBool, vTrue, vFalse)
+        IIf_Renamed = LA_DEMAND.IIf(vBool, vTrue, vFalse)
     End Function
 
 End Module

@@ -55,39 +55,6 @@ Module Ole_Operations
         obXlsheet = Nothing
     End Sub
 
-    ''' <summary>
-    ''' Great-circle distance between two points given in decimal degrees, using the spherical law
-    ''' of cosines.
-    ''' </summary>
-    Public Function Distance(ByVal fr_lon As Double, ByVal fr_lat As Double, ByVal to_lon As Double, ByVal to_lat As Double) As Double
-
-        Dim Result As Double = 0
-        Dim tmp As Double = 0
-
-        ' This is pi / 180.
-        Dim Deg_to_Rad As Double = 0.01745329252 'Converts decimal degrees into radians
-
-        'If first point is the same as second point, return 0
-        If (fr_lon = to_lon) And (fr_lat = to_lat) Then Return 0
-
-
-        fr_lat = fr_lat * Deg_to_Rad
-        fr_lon = fr_lon * Deg_to_Rad
-        to_lat = to_lat * Deg_to_Rad
-        to_lon = to_lon * Deg_to_Rad
-
-        tmp = (Math.Sin(fr_lat) * Math.Sin(to_lat)) + (Math.Cos(fr_lat) * Math.Cos(to_lat) * Math.Cos(to_lon - fr_lon))
-        ' Arccosine is built from Atan. When tmp < 0 the second term is 3.14 * (2 * tmp) / (2 *
-        ' tmp) = 3.14, which moves the angle past 90 degrees. When tmp > 0 that term is 0.
-        Result = (Math.Atan(Math.Sqrt(1 - (tmp * tmp)) / tmp)) + 3.14 * (tmp - Math.Abs(tmp)) / (2 * tmp)
-
-        ' 3963 is the Earth radius in miles, so the result is in miles.
-        Result = Result * 3963
-        Result = DORVANEXRound(Result, 5)
-
-        Return Result
-
-    End Function
 
 
     ''' <summary>

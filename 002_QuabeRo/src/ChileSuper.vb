@@ -118,10 +118,10 @@ Module ChileSuper
         Dim MyScores(4, 4) As Integer
 
         Try
-            MyScores(1, 1) = Util_Functions.limit_Var_Range(SUPER_Fac_Score_CL())
-            MyScores(1, 2) = Util_Functions.limit_Var_Range(Super_Merchandising_SCORE())
-            MyScores(1, 3) = Util_Functions.limit_Var_Range(Price_Score())
-            MyScores(1, 4) = Util_Functions.limit_Var_Range(CHILE_SUPER_Traffic())
+            MyScores(1, 1) = Utilitarios.limit_Var_Range(SUPER_Fac_Score_CL())
+            MyScores(1, 2) = Utilitarios.limit_Var_Range(Super_Merchandising_SCORE())
+            MyScores(1, 3) = Utilitarios.limit_Var_Range(Price_Score())
+            MyScores(1, 4) = Utilitarios.limit_Var_Range(CHILE_SUPER_Traffic())
         Catch ex As Exception
             MessageBox.Show(ex.ToString, "Error Calculating Variable Scores :-(...")
         End Try

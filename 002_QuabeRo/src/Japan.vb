@@ -286,14 +286,14 @@ Module Japan
         Try
 
             'Facility Variable Scr
-            outScr(1, 1) = Util_Functions.limit_Var_Range(P1VS4_VAR_SCR_Result)
-            outScr(1, 2) = Util_Functions.limit_Var_Range(P1VS5_VAR_SCR_Result)
-            outScr(1, 3) = Util_Functions.limit_Var_Range(P1VS6_VAR_SCR_Result)
-            outScr(1, 4) = Util_Functions.limit_Var_Range(P1VS7_VAR_SCR_Result)
-            outScr(2, 1) = Util_Functions.limit_Var_Range(P1VS4_VAR_SCR_Result)
-            outScr(2, 2) = Util_Functions.limit_Var_Range(P1VS5_VAR_SCR_Result)
-            outScr(2, 3) = Util_Functions.limit_Var_Range(P1VS6_VAR_SCR_Result)
-            outScr(2, 4) = Util_Functions.limit_Var_Range(P1VS7_VAR_SCR_Result)
+            outScr(1, 1) = Utilitarios.limit_Var_Range(P1VS4_VAR_SCR_Result)
+            outScr(1, 2) = Utilitarios.limit_Var_Range(P1VS5_VAR_SCR_Result)
+            outScr(1, 3) = Utilitarios.limit_Var_Range(P1VS6_VAR_SCR_Result)
+            outScr(1, 4) = Utilitarios.limit_Var_Range(P1VS7_VAR_SCR_Result)
+            outScr(2, 1) = Utilitarios.limit_Var_Range(P1VS4_VAR_SCR_Result)
+            outScr(2, 2) = Utilitarios.limit_Var_Range(P1VS5_VAR_SCR_Result)
+            outScr(2, 3) = Utilitarios.limit_Var_Range(P1VS6_VAR_SCR_Result)
+            outScr(2, 4) = Utilitarios.limit_Var_Range(P1VS7_VAR_SCR_Result)
 
 
         Catch ex As Exception
@@ -425,7 +425,7 @@ Module Japan
         If (LOCATION_CORNER = 1) And (SecondaryTraff = 0) Then SecondaryTraff = 2000
 
 
-        If Version >= 3 Then
+        If Version1 >= 3 Then
             tempValue = (1.6 * (PrimaryTraff / 1000) * Lanes_Primary_Mult + (SecondaryTraff / 1000) * Lanes_Secondary_Mult) ^ 0.7
         Else
             tempValue = 1.6 * ((PrimaryTraff / 1000) * Lanes_Primary_Mult) ^ 0.7
@@ -473,7 +473,7 @@ Module Japan
         ' the result is 0 whatever the side street carries.
         If (PrimaryTraff + PrimaryTraff) > 0 Then
 
-            If Version >= 3 Then
+            If Version1 >= 3 Then
                 ' Worked example for Version >= 3. Code 5 (12500) on 2 front lanes (0.9) gives 1.6
                 ' * 12.5 * 0.9 = 18. A corner with no side traffic takes 2000 on 0 side lanes
                 ' (1.0), giving 2. The result is 1.6 * 18^0.7 + 2^0.7, about 12.10 + 1.62 = 13.73.
@@ -761,7 +761,7 @@ Module Japan
     ''' ProduceOff_Pts, DeliOff_Pts and DairyOff_Pts follow the same switch.
     ''' </summary>
     Private Function MeatOff_Pts() As Double
-        If Version >= 5 Then
+        If Version1 >= 5 Then
             If GONDOLA_SIZE_FRESH_MEAT > 0 Then
                 Return 1
             Else
@@ -773,7 +773,7 @@ Module Japan
         End If
     End Function
     Private Function ProduceOff_Pts() As Double
-        If Version >= 5 Then
+        If Version1 >= 5 Then
             If GONDOLA_SIZE_PRODUCE > 0 Then
                 Return 1
             Else
@@ -785,7 +785,7 @@ Module Japan
     End Function
     Private Function DeliOff_Pts() As Double
         Dim tempValue As Double
-        If Version >= 5 Then
+        If Version1 >= 5 Then
             If GONDOLA_SIZE_DELI > 0 Then
                 tempValue = 2.5
             Else
@@ -801,7 +801,7 @@ Module Japan
         Return tempValue
     End Function
     Private Function DairyOff_Pts() As Double
-        If Version >= 5 Then
+        If Version1 >= 5 Then
             If GONDOLA_SIZE_DAIRY > 0 Then
                 Return 1
             Else
@@ -813,7 +813,7 @@ Module Japan
     End Function
     Private Function BreadOff_Pts() As Double
         Dim tempValue As Double
-        If Version >= 5 Then
+        If Version1 >= 5 Then
             ' From Version 5 any bread rating above 0 counts as bread offered.
             If BREAD_PRODUCTS_RATE > 0 Then
                 tempValue = 3.5
@@ -974,7 +974,7 @@ Module Japan
         '   9-Secures low income women, above plus other option: 15
         '--------------------------------------------------------------------------------------------------
         Dim tempValue As Double = 0
-        If Version >= 6 Then
+        If Version1 >= 6 Then
             Select Case PEDESTRIAN_TRAFFIC
                 Case 0
                     tempValue = 0
@@ -1201,7 +1201,7 @@ Module Japan
         Dim tempValue As Double = 0
         Dim PriceChoice
         'only if Version is less than 5
-        If Version < 5 Then
+        If Version1 < 5 Then
             ' Reset so 0 price is changed to average price
             PriceChoice = PRICE_HAPPO_SHU
             If MKT_AVG_PRICE_HAPPOSHU > 0 Then
@@ -1401,7 +1401,7 @@ Module Japan
     'Version 6 implementation
     Function HotChef_Pts()
         Dim total = 0
-        If Version >= 6 Then
+        If Version1 >= 6 Then
             If P1_BR_NAME = "SEICOMART" Then
                 If (HOTCHEF_TYPE > 0) And (HOTCHEF_SALES > 0) Then
                     total = 1
@@ -1439,7 +1439,7 @@ Module Japan
     Function HotChef_Width_Pts()
 
         Dim total
-        If Version >= 6 Then
+        If Version1 >= 6 Then
             If HOTCHEF_TYPE > 0 Then
                 If (HOTCHEF_WIDTH > 0) Then
                     total = (HOTCHEF_WIDTH / MKT_AVG_HOTCHEF_WIDTH) * 3
