@@ -11,7 +11,8 @@ Public Class MapDocument
     Public ReadOnly Calls As New List(Of KeyValuePair(Of String, Object()))
 
     Public Function InvokeScript(scriptName As String, Optional args As Object() = Nothing) As Object
-        Calls.Add(New KeyValuePair(Of String, Object())(scriptName, If(args, New Object() {})))
+        ' The arguments are copied: callers fill one array again for the next call.
+        Calls.Add(New KeyValuePair(Of String, Object())(scriptName, If(args Is Nothing, New Object() {}, CType(args.Clone(), Object()))))
         Return Nothing
     End Function
 End Class

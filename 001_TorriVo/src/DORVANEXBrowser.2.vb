@@ -39,7 +39,7 @@ Partial Public Class DORVANEXBrowser
 
         ' Created before InitializeComponent so the field is not Nothing if the designer code uses
         ' it.
-        webBrowser = New System.Windows.Forms.WebBrowser()
+        webBrowser = New MapBrowser()
         ' This call is required by the designer.
         InitializeComponent()
         webBrowser.ScriptErrorsSuppressed = True

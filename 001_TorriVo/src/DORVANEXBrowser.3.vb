@@ -143,6 +143,20 @@ Partial Public Class DORVANEXBrowser
                 Me.Close()
                 Exit Sub
             End If
+            LoadMarket()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
+        pushSettings()
+
+    End Sub
+
+    ''' <summary>
+    ''' What Load does once the licence check has passed: the brand logos, the market's settings,
+    ''' the map control, the outlets and the window's lists.
+    ''' </summary>
+    Public Sub LoadMarket()
+        Try
             'VERIFICATION TO LOAD THE branches photos (Images)
             Dim tmpBrand As DataTable = BD.queryDataTable("Select distinct upper(BR_NAME) as BR_NAME From Brand;")
             Try
@@ -389,7 +403,6 @@ Partial Public Class DORVANEXBrowser
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
-        pushSettings()
 
     End Sub
 

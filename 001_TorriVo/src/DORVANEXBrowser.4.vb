@@ -83,7 +83,7 @@ Partial Public Class DORVANEXBrowser
         End Try
     End Sub
 
-    Private Sub PrevViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrevViewToolStripMenuItem.Click
+    Private Sub PrevViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrevViewToolStripMenuItem.Click, PreviousViewToolStripMenuItem.Click
         Cursor = Cursors.WaitCursor
         'Selecting last map center and zoom'
         Dim args(2) As Object
@@ -303,6 +303,7 @@ Partial Public Class DORVANEXBrowser
     ''' timeElapsedWrongPwd is set, the map state is saved and the form closes without asking.
     ''' </summary>
     Private Sub DORVANEXBrowser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If VersionUnregister Then Exit Sub
         If Not SwitchingModels Then
             If timeElapsedWrongPwd Then
                 My.Settings.Last_Lat = Last_Lat
@@ -416,14 +417,15 @@ Partial Public Class DORVANEXBrowser
             outlet_row = outlets.Rows(i)
 
             If Model = "LAGAS" Or Model = "NAGAS" Then
-                ' The Latin America and Japan checks take a table, so the outlet's row is copied
-                ' into an empty clone with the same schema. Honduras checks take the row itself.
+                ' For the Latin America and Japan checks the outlet's row is copied into an empty
+                ' clone with the same schema, and they get that copy. Honduras checks take the row
+                ' itself.
                 Dim tbmp As DataTable = outlets.Clone
                 Dim mirow As DataRow() = outlets.Select("outl_id=" & outlets.Rows(i).Item("outl_id"))
                 For Each dr As DataRow In mirow
                     tbmp.ImportRow(dr)
                 Next
-                LogicChecks_Lat(tbmp)
+                LogicChecks_Lat(tbmp.Rows(0), False)
                 For m = 0 To Error_Index_Lat - 1
                     log.WriteLine(ii & "- " & outlet_row("OUTL_ID") & ": " & Errorlist_Lat(m, 1) & "| " & Errorlist_Lat(m, 2))
                     ii += 1
@@ -434,7 +436,7 @@ Partial Public Class DORVANEXBrowser
                 For Each dr As DataRow In mirow
                     tbmp.ImportRow(dr)
                 Next
-                LogicChecks_Japan(tbmp)
+                LogicChecks_Japan(tbmp.Rows(0))
                 For m = 0 To Error_Index_JP - 1
                     log.WriteLine(ii & "- " & outlet_row("OUTL_ID") & ": " & Errorlist_JP(m, 1) & "| " & Errorlist_JP(m, 2))
                     ii += 1

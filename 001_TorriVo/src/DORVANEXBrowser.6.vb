@@ -350,7 +350,7 @@ Partial Public Class DORVANEXBrowser
         End Try
     End Function
 
-    Private Sub ArmarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArmarToolStripMenuItem.Click
+    Private Sub ArmarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArmarToolStripMenuItem.Click, ArmarImagenDelMapaToolStripMenuItem.Click
         webBrowser.Document.InvokeScript("startPhotoMap")
     End Sub
 

@@ -1158,6 +1158,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom14.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom14.Name = "tsZoom14"
         Me.tsZoom14.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom14.Tag = "14"
         Me.tsZoom14.Text = "14"
         Me.tsZoom14.ToolTipText = "Zoom 14"
         '
@@ -1171,6 +1172,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom13.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom13.Name = "tsZoom13"
         Me.tsZoom13.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom13.Tag = "13"
         Me.tsZoom13.Text = "13"
         Me.tsZoom13.ToolTipText = "Zoom 13"
         '
@@ -1184,6 +1186,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom12.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom12.Name = "tsZoom12"
         Me.tsZoom12.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom12.Tag = "12"
         Me.tsZoom12.Text = "12"
         Me.tsZoom12.ToolTipText = "Zoom 12"
         '
@@ -1197,6 +1200,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom11.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom11.Name = "tsZoom11"
         Me.tsZoom11.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom11.Tag = "11"
         Me.tsZoom11.Text = "11"
         Me.tsZoom11.ToolTipText = "Zoom 11"
         '
@@ -1210,6 +1214,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom10.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom10.Name = "tsZoom10"
         Me.tsZoom10.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom10.Tag = "10"
         Me.tsZoom10.Text = "10"
         Me.tsZoom10.ToolTipText = "Zoom 10"
         '
@@ -1223,6 +1228,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom9.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom9.Name = "tsZoom9"
         Me.tsZoom9.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom9.Tag = "9"
         Me.tsZoom9.Text = "9"
         Me.tsZoom9.ToolTipText = "Zoom 9"
         '
@@ -1236,6 +1242,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom8.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom8.Name = "tsZoom8"
         Me.tsZoom8.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom8.Tag = "8"
         Me.tsZoom8.Text = "8"
         Me.tsZoom8.ToolTipText = "Zoom 8"
         '
@@ -1249,6 +1256,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom7.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom7.Name = "tsZoom7"
         Me.tsZoom7.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom7.Tag = "7"
         Me.tsZoom7.Text = "7"
         Me.tsZoom7.ToolTipText = "Zoom 7"
         '
@@ -1262,6 +1270,7 @@ Partial Class DORVANEXBrowser
         Me.tsZoom6.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.tsZoom6.Name = "tsZoom6"
         Me.tsZoom6.Size = New System.Drawing.Size(22, 19)
+        Me.tsZoom6.Tag = "6"
         Me.tsZoom6.Text = "6"
         Me.tsZoom6.ToolTipText = "Zoom 6"
         '

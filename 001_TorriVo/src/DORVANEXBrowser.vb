@@ -180,12 +180,6 @@ Partial Public Class DORVANEXBrowser
 
     Private DIFF() As Integer
 
-    Private P2_Vol_Label
-    Private P3_Vol_Label
-    Private P4_Vol_Label
-    Private P5_Vol_Label
-    Private P6_Vol_Label As String
-
     Private ChartLabelsCount As Integer
 
     ''' <summary>

@@ -356,6 +356,54 @@ Namespace My
                 Me("Setting_Label_font") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Logos")>  _
+        Public Property Logos_Dir() As String
+            Get
+                Return CType(Me("Logos_Dir"),String)
+            End Get
+            Set
+                Me("Logos_Dir") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("None")>  _
+        Public Property User_Empresa() As String
+            Get
+                Return CType(Me("User_Empresa"),String)
+            End Get
+            Set
+                Me("User_Empresa") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
+        Public Property User_ID() As Integer
+            Get
+                Return CType(Me("User_ID"),Integer)
+            End Get
+            Set
+                Me("User_ID") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property User_Password() As String
+            Get
+                Return CType(Me("User_Password"),String)
+            End Get
+            Set
+                Me("User_Password") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
