@@ -1,0 +1,44 @@
+Imports System.Configuration
+''' <summary>
+''' Changes the password of the signed-in user. The program's start reads
+''' ApplicationUserPassword from the settings file (TorriVo.exe.config, appSettings); this form
+''' checks the current password against it, writes the new one there and sets the global, so the
+''' inactivity check asks for the new password at once.
+''' </summary>
+Public Class frmChangePassword
+    Private myUserId As Integer
+
+    Public Sub setUserId(ByVal id As Integer)
+        myUserId = id
+    End Sub
+
+    Private Sub frmChangePassword_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Text = Translated_Str(Me.Text)
+        Call endLoadFormShowDialog(Me, DorvanexStyle1, components)
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If txtOldPassword.Text <> ApplicationUserPassword Then
+            MsgBox(Translated_Str("Wrong password"))
+            Exit Sub
+        End If
+        If txtNewPassword.Text <> txtConfirmPassword.Text Then
+            MsgBox(Translated_Str("The new password and its confirmation differ"))
+            Exit Sub
+        End If
+
+        Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(GetType(frmChangePassword).Assembly.Location)
+        If config.AppSettings.Settings("ApplicationUserPassword") Is Nothing Then
+            config.AppSettings.Settings.Add("ApplicationUserPassword", txtNewPassword.Text)
+        Else
+            config.AppSettings.Settings("ApplicationUserPassword").Value = txtNewPassword.Text
+        End If
+        config.Save(ConfigurationSaveMode.Modified)
+        ConfigurationManager.RefreshSection("appSettings")
+        ApplicationUserPassword = txtNewPassword.Text
+
+        MsgBox(Translated_Str("Password changed"))
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+End Class
