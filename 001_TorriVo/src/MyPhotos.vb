@@ -3,7 +3,7 @@ Imports System.IO
 ''' <summary>
 ''' Shows photos A to G of outlet nSubjectNum from Photos_Dir, one per toolbar button.
 ''' </summary>
-Public Class MyPhotos
+Public Class frmPhotos
     ''' <summary>
     ''' Each holds the path found for its letter, or Nothing if none was found.
     ''' </summary>
@@ -16,15 +16,23 @@ Public Class MyPhotos
     Dim PicG As String
     Public imgOriginal As Image
 
+    ''' <summary>
+    ''' The outlet whose photos are shown. The viewer reads nSubjectNum, which the older callers
+    ''' set before Show.
+    ''' </summary>
+    Public Sub iniID(ByVal ID As Integer)
+        nSubjectNum = ID
+    End Sub
+
     Private Sub MyPhotos_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Me.Text = "OUTLET PHOTOS: "
         ' Upper-case extension is tried before lower-case, since the web folder may treat them as
         ' different names.
         If Web_Exist(Photos_Dir & nSubjectNum & "A.JPG") Then
-            LoadWebImageToPictureBox(PictureBox1, Photos_Dir & nSubjectNum & "A.JPG")
+            LoadWebImageToPictureBox1(PictureBox1, Photos_Dir & nSubjectNum & "A.JPG")
             picA = Photos_Dir & nSubjectNum & "A.JPG"
         ElseIf Web_Exist(Photos_Dir & nSubjectNum & "A.jpg") Then
-            LoadWebImageToPictureBox(PictureBox1, Photos_Dir & nSubjectNum & "A.jpg")
+            LoadWebImageToPictureBox1(PictureBox1, Photos_Dir & nSubjectNum & "A.jpg")
             picA = Photos_Dir & nSubjectNum & "A.jpg"
         Else
             ' Without photo A the picture box stays empty until another button is clicked.
@@ -35,26 +43,26 @@ Public Class MyPhotos
         Timer1.Start()
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
-        LoadWebImageToPictureBox(PictureBox1, picA)
+        LoadWebImageToPictureBox1(PictureBox1, picA)
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
-        LoadWebImageToPictureBox(PictureBox1, picB)
+        LoadWebImageToPictureBox1(PictureBox1, picB)
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
-        LoadWebImageToPictureBox(PictureBox1, picC)
+        LoadWebImageToPictureBox1(PictureBox1, picC)
     End Sub
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
-        LoadWebImageToPictureBox(PictureBox1, picD)
+        LoadWebImageToPictureBox1(PictureBox1, picD)
     End Sub
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
-        LoadWebImageToPictureBox(PictureBox1, picE)
+        LoadWebImageToPictureBox1(PictureBox1, picE)
     End Sub
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
-        LoadWebImageToPictureBox(PictureBox1, picF)
+        LoadWebImageToPictureBox1(PictureBox1, picF)
     End Sub
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton7.Click, _
                 ToolStripButton7.DoubleClick
-        LoadWebImageToPictureBox(PictureBox1, PicG)
+        LoadWebImageToPictureBox1(PictureBox1, PicG)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

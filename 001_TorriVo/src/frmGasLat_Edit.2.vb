@@ -45,11 +45,11 @@ Partial Public Class frmGasLat_Edit
         tabComboDORVANEX = BD.QueryView("select BASE_CODE, if(" & Language & " = '',CODE_NAME," & Language & "),LK_GRP_NAME from LK order by BASE_CODE")
 
         If ApplicationEmpresaUser = "DORVANEX" Then
-            butDORVANEXNext.Visible = True
-            butDORVANEXPrevious.Visible = True
+            butBCGNext.Visible = True
+            butBCGPrevious.Visible = True
         Else
-            butDORVANEXNext.Visible = False
-            butDORVANEXPrevious.Visible = False
+            butBCGNext.Visible = False
+            butBCGPrevious.Visible = False
         End If
         ''---------------- PRINTING
 

@@ -237,7 +237,7 @@ Partial Public Class frmGasLat_Edit
         Set_Error_Mesages()
     End Sub
     Private Sub Set_Error_Mesages()
-        QCONTROL_LA.LogicChecks_Lat(dt)
+        QCONTROL_LA.LogicChecks_Lat(dr, False)
         With DataGridView1
 
             .Columns.Clear()

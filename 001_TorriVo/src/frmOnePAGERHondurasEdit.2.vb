@@ -20,6 +20,8 @@ Partial Public Class frmOnePAGERHondurasEdit
 
     Dim myRadioButton As RadioButton
     Dim dr As DataRow
+    Dim dt As DataTable
+    Dim myOutlID As Integer
     Dim tabComboDORVANEX As DataTable
 
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmOnePAGERHondurasEdit
     Inherits System.Windows.Forms.Form
 
@@ -2786,4 +2787,9 @@ Partial Class frmOnePAGERHondurasEdit
     Friend WithEvents txtLat As System.Windows.Forms.TextBox
     Friend WithEvents txtLon As System.Windows.Forms.TextBox
     Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents ErrorCheck As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PageSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Save As System.Windows.Forms.ToolStripButton
 End Class

@@ -9,6 +9,10 @@ Partial Public Class frmOnePagerHonduras
     Dim comboBox_ As ComboBox
     Dim myRadioButton As RadioButton
     Dim dr As System.Data.DataRow
+    Dim dt As System.Data.DataTable
+    Dim myOutlID As Integer
+    Dim myTacticID As Integer
+    Dim IS_THIS_A_TACTIC As Boolean
     Dim tabComboDORVANEX As System.Data.DataTable
 
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
@@ -119,7 +123,7 @@ Partial Public Class frmOnePagerHonduras
                     If combo.Tag <> "" Then
                         ' A null field becomes 0, so the combo tries to select the item whose ID
                         ' is 0.
-                        combo.SelectedValue = QuabeRo.Honduras_Var.IIf(IsDBNull(dr.Item(combo.Tag)), 0, dr.Item(combo.Tag))
+                        combo.SelectedValue = Honduras_Var.IIf(IsDBNull(dr.Item(combo.Tag)), 0, dr.Item(combo.Tag))
 
                     End If
                 End If

@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class frmOnePagerHonduras
     Inherits System.Windows.Forms.Form
 
@@ -2895,4 +2896,7 @@ Partial Class frmOnePagerHonduras
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents txtName As System.Windows.Forms.TextBox
     Friend WithEvents txtOUTL_ID As System.Windows.Forms.TextBox
+    Friend WithEvents PageSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class

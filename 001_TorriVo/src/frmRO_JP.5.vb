@@ -94,7 +94,7 @@ Partial Public Class frmRO_JP
     End Sub
 
     Private Sub Set_Error_Mesages()
-        LogicChecks_Japan(dt_ROData)
+        LogicChecks_Japan(dr_ROData)
         With DataGridView1
             .Columns.Clear()
             .RowCount = Error_Index_JP

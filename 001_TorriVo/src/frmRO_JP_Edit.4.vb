@@ -174,7 +174,7 @@ Partial Public Class frmRO_JP_Edit
 
     Private Sub Set_Error_Mesages()
 
-        QCONTROL_JP.LogicChecks_Japan(dt)
+        QCONTROL_JP.LogicChecks_Japan(dr)
 
         With DataGridView1
             .Columns.Clear()

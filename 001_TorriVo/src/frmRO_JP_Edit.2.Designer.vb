@@ -1,4 +1,5 @@
-Partial Class frmOnePAGER_JPedit
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmRO_JP_Edit
     Inherits System.Windows.Forms.Form
 
     'NOTE: The following procedure is required by the Windows Form Designer
@@ -7,7 +8,7 @@ Partial Class frmOnePAGER_JPedit
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmOnePAGER_JPedit))
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmRO_JP_Edit))
         Dim DataGridViewCellStyle1 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Dim DataGridViewCellStyle2 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle
         Me.PrintDialog1 = New System.Windows.Forms.PrintDialog
@@ -3605,25 +3606,14 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents cboCVSBrand As System.Windows.Forms.ComboBox
     Friend WithEvents cboEX_KANJI_BRAND As System.Windows.Forms.ComboBox
     Friend WithEvents CheckBox1 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox10 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox13 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox15 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox16 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox17 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox18 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox19 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox20 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox21 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox22 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox23 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox24 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox25 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox26 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox27 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox28 As System.Windows.Forms.CheckBox
-    Friend WithEvents CheckBox29 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox3 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox30 As System.Windows.Forms.CheckBox
     Friend WithEvents CheckBox31 As System.Windows.Forms.CheckBox
@@ -3637,47 +3627,18 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox10 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox11 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox12 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox13 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox14 As System.Windows.Forms.ComboBox
     Friend WithEvents ComboBox15 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox16 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox17 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox18 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox19 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox2 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox20 As System.Windows.Forms.ComboBox
-    Friend WithEvents ComboBox21 As System.Windows.Forms.ComboBox
-    Friend WithEvents ComboBox22 As System.Windows.Forms.ComboBox
-    Friend WithEvents ComboBox29 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox3 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox30 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox31 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox32 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox33 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox34 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox35 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox36 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox37 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboBox38 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox4 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox5 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox6 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox7 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox8 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboBox9 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX10 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX11 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX12 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX13 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboDORVANEX2 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX3 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX4 As TorriVo.ComboDORVANEX
     Friend WithEvents ComboDORVANEX5 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX6 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX7 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX8 As TorriVo.ComboDORVANEX
-    Friend WithEvents ComboDORVANEX9 As TorriVo.ComboDORVANEX
     Private components As System.ComponentModel.IContainer
     Friend WithEvents CVS_OFFERED As System.Windows.Forms.RadioButton
     Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -3688,12 +3649,7 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox15 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox16 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox17 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox19 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
-    Friend WithEvents GroupBox20 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
     Friend WithEvents GroupBox5 As System.Windows.Forms.GroupBox
@@ -3703,44 +3659,12 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents GroupBox9 As System.Windows.Forms.GroupBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents Label100 As System.Windows.Forms.Label
-    Friend WithEvents Label101 As System.Windows.Forms.Label
-    Friend WithEvents Label102 As System.Windows.Forms.Label
-    Friend WithEvents Label103 As System.Windows.Forms.Label
-    Friend WithEvents Label104 As System.Windows.Forms.Label
-    Friend WithEvents Label105 As System.Windows.Forms.Label
-    Friend WithEvents Label106 As System.Windows.Forms.Label
-    Friend WithEvents Label107 As System.Windows.Forms.Label
-    Friend WithEvents Label108 As System.Windows.Forms.Label
-    Friend WithEvents Label109 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents Label110 As System.Windows.Forms.Label
-    Friend WithEvents Label111 As System.Windows.Forms.Label
-    Friend WithEvents Label112 As System.Windows.Forms.Label
     Friend WithEvents Label113 As System.Windows.Forms.Label
-    Friend WithEvents Label114 As System.Windows.Forms.Label
-    Friend WithEvents Label115 As System.Windows.Forms.Label
-    Friend WithEvents Label116 As System.Windows.Forms.Label
-    Friend WithEvents Label117 As System.Windows.Forms.Label
     Friend WithEvents Label118 As System.Windows.Forms.Label
-    Friend WithEvents Label119 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents Label120 As System.Windows.Forms.Label
-    Friend WithEvents Label121 As System.Windows.Forms.Label
-    Friend WithEvents Label122 As System.Windows.Forms.Label
-    Friend WithEvents Label123 As System.Windows.Forms.Label
-    Friend WithEvents Label124 As System.Windows.Forms.Label
-    Friend WithEvents Label125 As System.Windows.Forms.Label
-    Friend WithEvents Label126 As System.Windows.Forms.Label
-    Friend WithEvents Label127 As System.Windows.Forms.Label
-    Friend WithEvents Label128 As System.Windows.Forms.Label
-    Friend WithEvents Label129 As System.Windows.Forms.Label
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    Friend WithEvents Label130 As System.Windows.Forms.Label
-    Friend WithEvents Label131 As System.Windows.Forms.Label
     Friend WithEvents Label132 As System.Windows.Forms.Label
-    Friend WithEvents Label133 As System.Windows.Forms.Label
-    Friend WithEvents Label134 As System.Windows.Forms.Label
     Friend WithEvents Label135 As System.Windows.Forms.Label
     Friend WithEvents Label136 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
@@ -3753,7 +3677,6 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
-    Friend WithEvents Label23 As System.Windows.Forms.Label
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Label25 As System.Windows.Forms.Label
     Friend WithEvents Label26 As System.Windows.Forms.Label
@@ -3768,17 +3691,9 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents Label36 As System.Windows.Forms.Label
     Friend WithEvents Label37 As System.Windows.Forms.Label
-    Friend WithEvents Label38 As System.Windows.Forms.Label
-    Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
-    Friend WithEvents Label40 As System.Windows.Forms.Label
     Friend WithEvents Label41 As System.Windows.Forms.Label
-    Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents Label43 As System.Windows.Forms.Label
-    Friend WithEvents Label44 As System.Windows.Forms.Label
-    Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents Label46 As System.Windows.Forms.Label
-    Friend WithEvents Label47 As System.Windows.Forms.Label
     Friend WithEvents Label48 As System.Windows.Forms.Label
     Friend WithEvents Label49 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
@@ -3794,7 +3709,6 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents Label59 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents Label60 As System.Windows.Forms.Label
-    Friend WithEvents Label61 As System.Windows.Forms.Label
     Friend WithEvents Label62 As System.Windows.Forms.Label
     Friend WithEvents Label63 As System.Windows.Forms.Label
     Friend WithEvents Label64 As System.Windows.Forms.Label
@@ -3805,46 +3719,19 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents Label69 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label70 As System.Windows.Forms.Label
-    Friend WithEvents Label71 As System.Windows.Forms.Label
-    Friend WithEvents Label72 As System.Windows.Forms.Label
-    Friend WithEvents Label73 As System.Windows.Forms.Label
-    Friend WithEvents Label74 As System.Windows.Forms.Label
-    Friend WithEvents Label75 As System.Windows.Forms.Label
-    Friend WithEvents Label76 As System.Windows.Forms.Label
-    Friend WithEvents Label78 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
-    Friend WithEvents Label83 As System.Windows.Forms.Label
-    Friend WithEvents Label84 As System.Windows.Forms.Label
-    Friend WithEvents Label85 As System.Windows.Forms.Label
-    Friend WithEvents Label86 As System.Windows.Forms.Label
-    Friend WithEvents Label87 As System.Windows.Forms.Label
-    Friend WithEvents Label88 As System.Windows.Forms.Label
-    Friend WithEvents Label89 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
-    Friend WithEvents Label90 As System.Windows.Forms.Label
-    Friend WithEvents Label91 As System.Windows.Forms.Label
-    Friend WithEvents Label92 As System.Windows.Forms.Label
-    Friend WithEvents Label93 As System.Windows.Forms.Label
-    Friend WithEvents Label94 As System.Windows.Forms.Label
-    Friend WithEvents Label95 As System.Windows.Forms.Label
-    Friend WithEvents Label96 As System.Windows.Forms.Label
-    Friend WithEvents Label97 As System.Windows.Forms.Label
-    Friend WithEvents Label98 As System.Windows.Forms.Label
-    Friend WithEvents Label99 As System.Windows.Forms.Label
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents NONE_OFFERED As System.Windows.Forms.RadioButton
     Friend WithEvents PPControlToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SUPER_OFFERED As System.Windows.Forms.RadioButton
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
-    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox15 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox16 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox17 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox18 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox26 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox29 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox30 As System.Windows.Forms.TextBox
@@ -3859,18 +3746,11 @@ Partial Class frmOnePAGER_JPedit
     Friend WithEvents TextBox42 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox43 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox57 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox61 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox62 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox63 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox64 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox68 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox69 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox70 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox71 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox73 As System.Windows.Forms.TextBox
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
-    Friend WithEvents txtVol As System.Windows.Forms.TextBox
+    Friend WithEvents ErrorCheck As System.Windows.Forms.ToolStripButton
+    Friend WithEvents PageSetupToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintPreviewToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Save As System.Windows.Forms.ToolStripButton
 End Class

@@ -1,4 +1,4 @@
-Partial Public Class frmOnePAGERgasLatEdit
+Partial Public Class frmGasLat_Edit
     Inherits System.Windows.Forms.Form
 
 #Region "Funções"
@@ -582,7 +582,7 @@ Partial Public Class frmOnePAGERgasLatEdit
     ''' corner of the page. Anything beyond the printable area is cut off. HasMorePages is never
     ''' set, so each job prints exactly one page.
     ''' </summary>
-    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+    Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' The form's background is switched to white only while the page is captured.
         Me.BackColor = Color.White 'Optional; I don't like the blue screen ;)
         Dim bmp As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
