@@ -97,7 +97,8 @@ Partial Public Class DORVANEXBrowser
         HTML_Functions.DrawZones(areas)
 
         Dim highest As Double = NZ(BD.QueryView("select max(HSEHLD_CNT/AREA) from D inner join AREAS on D.DMD_ID=AREAS.DMD_AREA_ID").Rows(0)(0), MedMax_Avg_5)
-        showLegend("HH Density", 0, New Double() {1500, MedMax_Avg_5, Math.Max(highest, MedMax_Avg_5)}, colors)
+        ' The legend shows the three blues as they look over a white map.
+        showLegend("HH Density", 0, New Double() {1500, MedMax_Avg_5, Math.Max(highest, MedMax_Avg_5)}, New String() {"#B7B7FF", "#7F7FFF", "#3333FF"})
     End Sub
 
     ''' <summary>Themes > Outlet > Actual Vol: the outlets coloured by their surveyed volume of the active product.</summary>
@@ -138,6 +139,7 @@ Partial Public Class DORVANEXBrowser
     Private Sub showLegend(ByVal title As String, ByVal low As Double, ByVal limits() As Double, ByVal colors() As String)
         If frmThematic Is Nothing OrElse frmThematic.IsDisposed Then frmThematic = New frmThematic
         frmThematic.ini_(title, low, limits, colors)
+        frmThematic.Text = title
         frmThematic.Show()
     End Sub
 

@@ -1,9 +1,24 @@
-Imports BCGbd
 ''' <summary>
-''' Drawing on the map page of things kept in the database: areas (zones) and the market
-''' boundary.
+''' Drawing of the market's own layers on the map page (Utilities2.webBrowser).
 ''' </summary>
 Public Module HTML_Functions
+
+    ''' <summary>
+    ''' Draws the market boundary from BOUNDARIES, point by point in ID order; the page then shows
+    ''' or hides it with Boundary_on_off.
+    ''' </summary>
+    Public Sub Load_Boundary()
+        Dim DT As DataTable = BCGbd.BD.QueryView("select lat, lon from BOUNDARIES order by ID")
+        Dim args(2) As Object
+        Utilities2.webBrowser.Document.InvokeScript("INI_BOUNDARY")
+        For i As Integer = 0 To DT.Rows.Count - 1
+            args(0) = i
+            args(1) = DT.Rows(i).Item("lon")
+            args(2) = DT.Rows(i).Item("lat")
+            Utilities2.webBrowser.Document.InvokeScript("BOUNDARY", args)
+        Next
+        Utilities2.webBrowser.Document.InvokeScript("END_BOUNDARY")
+    End Sub
 
     ''' <summary>
     ''' Draws one polygon per Area_ID of tb (columns Area_ID, Lat, Lon, Area_Name, Color; rows in
@@ -28,15 +43,4 @@ Public Module HTML_Functions
         Utilities2.webBrowser.Document.InvokeScript("END_ZONES", New Object() {r("Area_ID"), NZ(r("Area_Name"), r("Area_ID")).ToString, NZ(r("Color"), My.Settings.TA_Color)})
     End Sub
 
-    ''' <summary>
-    ''' Draws the market boundary kept in BOUNDARIES, its points in ID order.
-    ''' </summary>
-    Public Sub Load_Boundary()
-        Dim tb As DataTable = BD.QueryView("select lat, lon from BOUNDARIES order by ID")
-        Utilities2.webBrowser.Document.InvokeScript("INI_BOUNDARY")
-        For i As Integer = 0 To tb.Rows.Count - 1
-            Utilities2.webBrowser.Document.InvokeScript("BOUNDARY", New Object() {i, tb.Rows(i)("lon"), tb.Rows(i)("lat")})
-        Next
-        Utilities2.webBrowser.Document.InvokeScript("END_BOUNDARY")
-    End Sub
 End Module

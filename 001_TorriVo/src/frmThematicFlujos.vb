@@ -38,6 +38,10 @@ Public Class frmThematicFlujos
             counts(c) += 1
             limits(5) = Math.Max(limits(5), NZ(Traffic.Rows(k).Item("contTraffic"), 0))
         Next
-        ini_("Traffic - " & productCol, 0, limits, New String() {"#013ADF", "#00FFFF", "#01DF01", "#FFFF00", "#FF8000", "#FF0000"}, counts)
+        ini_(productCol, 0, limits, New String() {"#013ADF", "#00FFFF", "#01DF01", "#FFFF00", "#FF8000", "#FF0000"})
+        For k As Integer = 0 To 5
+            lvLegend.Items(k).Text &= "  (" & counts(k) & ")"
+        Next
+        Text = "Traffic: " & productCol
     End Sub
 End Class
