@@ -24,7 +24,7 @@ Public Module Demand
         Dim DMDinDMD As New DataSet
         Dim OUTL As New DataSet
         OUTL = BCGbd.BD.queryDataSet("Select * From OUTL;")
-        DMDinDMD = BCGbd.BD.queryDataSet("Select DMD_ID,POPULATION_CNT,EMP_CNT,CST_Demand,LATY_NUM,LONX_NUM from D;")
+        DMDinDMD = BCGbd.BD.queryDataSet("Select DMD_ID,POPULATION_CNT,EMP_CNT,CST_Demand,LATY_NUM,LONX_NUM,GAS_Demand,SUPER_DEMAND from D;")
         Dim OutlVol, DmdVol As Double
         Dim Indx As String
         Dim ProdD As String()

@@ -10,9 +10,9 @@ Partial Public Module LatinAmerica
     Private drD As DataRow
     Private drMKT As DataRow
 
-    Private con As New OleDb.OleDbConnection
-    Private cmd As New OleDb.OleDbCommand
-    Private da As New OleDb.OleDbDataAdapter
+    Private con As OleDb.OleDbConnection
+    Private cmd As OleDb.OleDbCommand
+    Private da As OleDb.OleDbDataAdapter
     Private dt As New DataTable
     Private dtMKT As New DataTable
     Private ds As New DataSet

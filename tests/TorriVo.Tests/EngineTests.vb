@@ -1,0 +1,132 @@
+''' <summary>
+''' The scoring engine (QuabeRo) and the tactic run. A LAGAS market of its own near (-33.9, 18.4):
+''' outlets 96001 and 96002 in the base case; tactic 9601 closes 96002 and adds 96003.
+''' </summary>
+Public Class EngineTests
+    Private Shared Sub Exec(ParamArray sql() As String)
+        For Each s In sql
+            Assert.NotEqual(-1, BD.QueryInsert(s))
+        Next
+    End Sub
+
+    Private Shared Sub Market(model As String)
+        QuabeRo.Utilitarios.Model = model
+        If BD.QueryView("SELECT * FROM SETTINGS").Rows.Count = 0 Then Exec("INSERT INTO SETTINGS (RUNNNG_TACTIC) VALUES (0)")
+        If BD.QueryView("SELECT * FROM MKT").Rows.Count = 0 Then Exec("INSERT INTO MKT (VERSION) VALUES (5)")
+        Exec("UPDATE SETTINGS SET AsTheCrowFlies=0, RUNNNG_TACTIC=1",
+             "UPDATE MKT SET VERSION=5, COUNTRY_FIT=0, GAS_PRICE_ATTD_GRD1_AVG=10, GAS_ATTD_GRD1_HI_PCT=1.1, GAS_ATTD_GRD1_LO_PCT=0.9, PRODUCT_RATIO_GAS_GRD1=1, SERVICE_RATIO_ATTD_GAS=1, AVG_FREEZER_DOOR_CNT=1, AVG_REFRIGERATOR_DOOR_CNT=1, AVG_OPEN_CASE_WIDTH=1",
+             "INSERT INTO PRODS (Ref_Prod, Modeled, Closed_Prod) VALUES (1,1,1),(2,0,0),(3,0,0),(4,0,0) ON DUPLICATE KEY UPDATE Modeled=VALUES(Modeled), Closed_Prod=VALUES(Closed_Prod)",
+             "DELETE FROM VVSR WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM OUTL WHERE OUTL_ID BETWEEN 96001 AND 96009",
+             "DELETE FROM OUTL_TAC WHERE TACTIC_ID=9601 OR OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM CR WHERE FR_OUTL_ID BETWEEN 96001 AND 96009",
+             "DELETE FROM D WHERE DMD_ID BETWEEN 96001 AND 96009", "DELETE FROM TACTIC WHERE TACTIC_ID=9601",
+             "INSERT INTO D (DMD_ID, LATY_NUM, LONX_NUM, AUTO_CNT, POPULATION_CNT, SUPER_DEMAND) VALUES (96001,-33.9,18.4,50,500,900),(96002,-33.896,18.396,30,300,600)",
+             "INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME) VALUES (96001,'A',-33.9,18.4,1,3000,'X'),(96002,'B',-33.905,18.405,1,800,'X')",
+             "INSERT INTO VVSR (OUTL_ID, Ref_Prod, OUTL_NAME, BR_NAME, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, Traffic_SCR, Fac_SCR, BA_SCR, BC_SCR, Price_SCR, Merch_SCR, Area_SCR) " &
+             "VALUES (96001,1,'A','X',-33.9,18.4,3000,3000,100,100,100,1,100,100,100),(96002,1,'B','X',-33.905,18.405,800,800,100,100,100,1,100,100,100)",
+             "INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, RAN) VALUES (9601,'engine test',0)",
+             "INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME) VALUES (9601,96002,3,'B',-33.905,18.405,1,800,'X')",
+             "INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME, ACCESSIBILITY_RATING, VISIBILITY_RATING, APPEARANCE_RATING, LOTFRONT, GAS_ATTD_GRD1_PRICE, ADDRESS1_TRAFFIC, HOURS_OPEN_MON_FRI) " &
+             "VALUES (9601,96003,2,'C',-33.895,18.395,1,0,'X',4,4,4,10,10,10000,24)",
+             "INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) VALUES (0,96002,96001,1)")
+    End Sub
+
+    Private Shared Function Vol(outl As Integer, Optional col As String = "CALC_AFT_CIERRE") As Double
+        Return BD.QueryView("SELECT " & col & " FROM VVSR_TAC WHERE TACTIC_ID=9601 AND Ref_Prod=1 AND OUTL_ID=" & outl).Rows(0)(0)
+    End Function
+
+    Private Shared Function Run(runMany As Boolean) As Boolean
+        Dim ok As Boolean
+        Dialogs.Answer(Sub() ok = QuabeRo.Modelo.Run_INI_Convenience_ratings(New Form, New ToolStripProgressBar, New ToolStripStatusLabel, 9601, runMany, 0, "English"))
+        Return ok
+    End Function
+
+    <Fact>
+    Public Sub TacticRunWritesVvsrTacAndCr()
+        Market("LAGAS")
+        Assert.True(Run(True))
+        ' The new outlet's pairs: no road route is found here, so each keeps its straight line.
+        Dim cr = BD.QueryView("SELECT * FROM CR WHERE TACTIC_ID=9601 AND FR_OUTL_ID<>TO_OUTL_ID")
+        Assert.Equal(4, cr.Rows.Count)
+        For Each r As DataRow In cr.Rows
+            Assert.True(r("CONV_RATE") > 0 And r("CONV_RATE") = r("ORIG_CR"))
+        Next
+        ' The closed outlet sells nothing, its neighbour takes its volume and loses some to the new one.
+        Assert.Equal(0, Vol(96002))
+        Dim added = Vol(96003)
+        Assert.True(added > 0)
+        Assert.Equal(3000 + 800, Vol(96001) + added, 0)
+        Assert.Equal(1, CInt(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9601").Rows(0)(0)))
+        ' A batch (runMany) keeps the market locked; a single run frees it.
+        Assert.Equal(1, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
+        Exec("UPDATE OUTL_TAC SET ADDRESS1_TRAFFIC=20000 WHERE OUTL_ID=96003")
+        Assert.True(Run(False))
+        Assert.True(Vol(96003) > added)
+        Assert.Equal(0, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
+    End Sub
+
+    <Fact>
+    Public Sub EachOtherModelScoresItsOutlets()
+        ' NAGAS scores the base case (from OUTL); the other models score the tactic's new outlet.
+        For Each mkt In {"NAGAS", "JPCST", "CLSUPER", "HOCST"}
+            Market(mkt)
+            Assert.True(Run(False))
+            Dim scored = If(mkt = "NAGAS", 96001, 96003)
+            Assert.True(Vol(scored, "Fac_SCR") > 0 And Vol(scored, "Price_SCR") > 0, mkt)
+            Assert.Equal(0, Vol(96002))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ScoresAreHeldBetweenTheirLimits()
+        Assert.Equal(10.0, QuabeRo.Utilitarios.limit_Var_Range(5))
+        Assert.Equal(50.0, QuabeRo.Utilitarios.limit_Var_Range(50))
+        Assert.Equal(599.0, QuabeRo.Utilitarios.limit_Var_Range(700))
+        Assert.Equal(20.0, QuabeRo.Utilitarios.limit_Price_Var_Range(15))
+    End Sub
+
+    Private Shared Function LaScores(ParamArray values() As Object) As Integer(,)
+        Dim dt = BD.QueryView("SELECT * FROM OUTL_TAC LIMIT 0")
+        Dim row = dt.NewRow()
+        For i = 0 To values.Length - 1 Step 2
+            row(values(i)) = values(i + 1)
+        Next
+        Return QuabeRo.LatinAmerica.Calc_LA_Scores_2012(row)
+    End Function
+
+    <Fact>
+    Public Sub GasolineScoresFromAKnownOutlet()
+        Market("LAGAS")
+        Dim s = LaScores("ACCESSIBILITY_RATING", 4, "VISIBILITY_RATING", 4, "APPEARANCE_RATING", 4, "LOTFRONT", 10, "GAS_ATTD_GRD1_PRICE", 10, "ADDRESS1_TRAFFIC", 10000)
+        ' Facility: lot 1.5*10*1.32 = 19.8, access 22, visibility 14, appearance 26: 81.8 gives 82.
+        Assert.Equal(82, s(1, 1))
+        ' Price at the market's average: exp(1.164) = 3.2028, (0.05 + 2.7028/6)*200 = 100.09.
+        Assert.Equal(100, s(1, 3))
+        ' Traffic (version 5): (30*10000/1000)^0.7 = 54.19.
+        Assert.Equal(54, s(1, 4))
+        ' 5% under the average: x = 0.5, band (10-9)*0.62895; exp(0.5*0.66147/0.62895+1.164) = 5.4186,
+        ' (0.05 + 4.9186/6)*200 = 173.95.
+        Assert.Equal(174, LaScores("GAS_ATTD_GRD1_PRICE", 9.5)(1, 3))
+        ' Merchandising: open 24 hours Monday to Friday, 0.65*0.69*(98.5+6*2.5) + 3 - 0.2 = 53.7;
+        ' wine and liquor add 10.
+        Assert.Equal(54, LaScores("HOURS_OPEN_MON_FRI", 24)(1, 2))
+        Assert.Equal(64, LaScores("HOURS_OPEN_MON_FRI", 24, "CST_WINE_LIQUOR", 1)(1, 2))
+    End Sub
+
+    <Fact>
+    Public Sub DistanceIsInMilesAlongTheGreatCircle()
+        ' One degree of latitude: 0.01745329252 * 3963 = 69.1674 miles.
+        Assert.Equal(69.1674, QuabeRo.Funciones_Distancia.Distance(18.4, 0, 18.4, 1), 4)
+        Assert.Equal(0.0, QuabeRo.Funciones_Distancia.Distance(18.4, -33.9, 18.4, -33.9))
+    End Sub
+
+    <Fact>
+    Public Sub JenksBreaksAreTheWidestGaps()
+        Exec("DELETE FROM VVSR_TAC WHERE TACTIC_ID=0")
+        For Each v In {10, 11, 12, 30, 31, 60, 61, 100, 101, 200}
+            Exec("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, CALC_VOL) VALUES (0," & 96100 + v & ",1," & v & ")")
+        Next
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() QuabeRo.Jenks_ClassificationMethod.CreateNatBreaks(QuabeRo.Jenks_ClassificationMethod.moRawGaps, "CALC_VOL"))
+        Assert.Contains("11 -- 30 -- 60 -- 100", Dialogs.Shown(0))
+    End Sub
+End Class
