@@ -3,6 +3,29 @@
 ''' outlets 96001 and 96002 in the base case; tactic 9601 closes 96002 and adds 96003.
 ''' </summary>
 Public Class EngineTests
+    Implements IDisposable
+    ' The market's base rows that the tests change are put back after each test.
+    Private ReadOnly saved As String() = {"SETTINGS", "MKT", "PRODS"}
+    Private ReadOnly before As New List(Of DataTable)
+    Private ReadOnly model As String = QuabeRo.Utilitarios.Model
+
+    Public Sub New()
+        For Each t In saved
+            before.Add(BD.queryDataTable("SELECT * FROM " & t))
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For i = 0 To saved.Length - 1
+            Dim now = BD.queryDataTable("SELECT * FROM " & saved(i))
+            For r = 0 To Math.Min(now.Rows.Count, before(i).Rows.Count) - 1
+                now.Rows(r).ItemArray = before(i).Rows(r).ItemArray
+            Next
+            BD.UpdateDataTable(now, saved(i))
+        Next
+        QuabeRo.Utilitarios.Model = model
+    End Sub
+
     Private Shared Sub Exec(ParamArray sql() As String)
         For Each s In sql
             Assert.NotEqual(-1, BD.QueryInsert(s))
