@@ -45,9 +45,9 @@ Public Class EngineTests
              "INSERT INTO D (DMD_ID, LATY_NUM, LONX_NUM, AUTO_CNT, POPULATION_CNT, SUPER_DEMAND) VALUES (96001,-33.9,18.4,50,500,900),(96002,-33.896,18.396,30,300,600)",
              "INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME) VALUES (96001,'A',-33.9,18.4,1,3000,'X'),(96002,'B',-33.905,18.405,1,800,'X')",
              "INSERT INTO VVSR (OUTL_ID, Ref_Prod, OUTL_NAME, BR_NAME, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, Traffic_SCR, Fac_SCR, BA_SCR, BC_SCR, Price_SCR, Merch_SCR, Area_SCR) " &
-             "VALUES (96001,1,'A','X',-33.9,18.4,3000,3000,100,100,100,1,100,100,100),(96002,1,'B','X',-33.905,18.405,800,800,100,100,100,1,100,100,100)",
+             "VALUES (96001,1,'A','X',-33.9,18.4,3000,3000,10,10,100,1,10,10,100),(96002,1,'B','X',-33.905,18.405,800,800,100,100,100,1,100,100,100)",
              "INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, RAN) VALUES (9601,'engine test',0)",
-             "INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME) VALUES (9601,96002,3,'B',-33.905,18.405,1,800,'X')",
+             "INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME) VALUES (9601,96001,1,'A',-33.9,18.4,1,3000,'X'),(9601,96002,3,'B',-33.905,18.405,1,800,'X')",
              "INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME, ACCESSIBILITY_RATING, VISIBILITY_RATING, APPEARANCE_RATING, LOTFRONT, GAS_ATTD_GRD1_PRICE, ADDRESS1_TRAFFIC, HOURS_OPEN_MON_FRI) " &
              "VALUES (9601,96003,2,'C',-33.895,18.395,1,0,'X',4,4,4,10,10,10000,24)",
              "INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) VALUES (0,96002,96001,1)")
@@ -73,17 +73,22 @@ Public Class EngineTests
         For Each r As DataRow In cr.Rows
             Assert.True(r("CONV_RATE") > 0 And r("CONV_RATE") = r("ORIG_CR"))
         Next
-        ' The closed outlet sells nothing, its neighbour takes its volume and loses some to the new one.
+        ' The closed outlet sells nothing, its neighbour takes its volume and loses some to the new
+        ' one; the changed outlet, scored as in the base case (10 each), keeps its volume.
         Assert.Equal(0, Vol(96002))
         Dim added = Vol(96003)
         Assert.True(added > 0)
         Assert.Equal(3000 + 800, Vol(96001) + added, 0)
+        Assert.Equal(3000, Vol(96001, "CALC_VOL"), 6)
         Assert.Equal(1, CInt(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9601").Rows(0)(0)))
         ' A batch (runMany) keeps the market locked; a single run frees it.
         Assert.Equal(1, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
-        Exec("UPDATE OUTL_TAC SET ADDRESS1_TRAFFIC=20000 WHERE OUTL_ID=96003")
+        ' More traffic at the new outlet, a better access (facility 22 against 10) at the changed one.
+        Dim calc = Vol(96003, "CALC_VOL")
+        Exec("UPDATE OUTL_TAC SET ADDRESS1_TRAFFIC=20000 WHERE OUTL_ID=96003", "UPDATE OUTL_TAC SET ACCESSIBILITY_RATING=4 WHERE OUTL_ID=96001")
         Assert.True(Run(False))
-        Assert.True(Vol(96003) > added)
+        Assert.True(Vol(96003, "CALC_VOL") > calc)
+        Assert.Equal(3000 * 22 / 10, Vol(96001, "CALC_VOL"), 6)
         Assert.Equal(0, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
     End Sub
 
