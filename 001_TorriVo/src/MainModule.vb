@@ -41,4 +41,13 @@ Public Module MainModule
             QuabeRo.Utilitarios.Model = value
         End Set
     End Property
+
+    ''' <summary>
+    ''' Tip of the quad charts (ZedGraph PointValueEvent, shown with IsShowPointValues): the point's
+    ''' curve and tag with its location and actual volume.
+    ''' </summary>
+    Public Function MyPointclickEvent(ByVal sender As ZedGraph.ZedGraphControl, ByVal pane As ZedGraph.GraphPane, ByVal curve As ZedGraph.CurveItem, ByVal iPt As Integer) As String
+        Dim pt As ZedGraph.PointPair = curve(iPt)
+        Return curve.Label.Text & " " & CStr(pt.Tag) & " - Loc: " & pt.X.ToString("#,##0") & " / Actual: " & pt.Y.ToString("#,##0")
+    End Function
 End Module

@@ -27,6 +27,22 @@ Partial Public Class frmTreeView
     End Function
 
 
+    ''' <summary>
+    ''' Opens the tree on an area (its AREAS_ID) or on the whole market (0). Load reads the area
+    ''' from Utilities2.AREAS_ID.
+    ''' </summary>
+    Public Sub ini_(ByVal areaID As Integer)
+        Utilities2.AREAS_ID = areaID
+    End Sub
+
+    ''' <summary>
+    ''' Shows the market summary by brand, as a left click on the root node does. Call it once the
+    ''' form is shown, since Load builds the tree.
+    ''' </summary>
+    Public Sub Market_Summary()
+        TreeView1_NodeMouseClick(TreeView1, New TreeNodeMouseClickEventArgs(TreeView1.Nodes(0), MouseButtons.Left, 1, 0, 0))
+    End Sub
+
     Private Sub TreeView_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' This comparison is case-sensitive; the data-sheet menu compares Market_Name in upper
@@ -461,7 +477,7 @@ Partial Public Class frmTreeView
         ' For example, outlet 1234 gives Photos_Dir & "1234A.JPG".
         Dim fileName As String = Photos_Dir & nSubjectOUTL & "A.JPG"
         Dim found As Boolean = False
-        found = Exist(fileName)
+        found = Web_Exist(fileName)
         If found = True Then
             Dim foto As New MyPhotos
             foto.Show()
@@ -481,9 +497,11 @@ Partial Public Class frmTreeView
         ' The data-sheet form is chosen by market name, compared in upper case.
         If Market_Name.ToUpper = "TEGUCIGALPA" Or Market_Name.ToUpper = "HONDURAS" Then
             formulario = New frmOnePagerHonduras
+            CType(formulario, frmOnePagerHonduras).iniID(nSubjectOUTL)
             formulario.Show()
         ElseIf Market_Name.ToUpper = "SAPPORO" Then
-            formulario = New RO_JP
+            formulario = New frmRO_JP
+            CType(formulario, frmRO_JP).iniID(nSubjectOUTL)
             formulario.Show()
 
         Else
