@@ -416,14 +416,14 @@ Partial Public Class DORVANEXBrowser
             outlet_row = outlets.Rows(i)
 
             If Model = "LAGAS" Or Model = "NAGAS" Then
-                ' The Latin America and Japan checks take a table, so the outlet's row is copied
-                ' into an empty clone with the same schema. Honduras checks take the row itself.
+                ' The outlet's row is copied into an empty clone with the same schema, and the
+                ' clone's row is checked. Honduras checks take the row itself.
                 Dim tbmp As DataTable = outlets.Clone
                 Dim mirow As DataRow() = outlets.Select("outl_id=" & outlets.Rows(i).Item("outl_id"))
                 For Each dr As DataRow In mirow
                     tbmp.ImportRow(dr)
                 Next
-                LogicChecks_Lat(tbmp)
+                LogicChecks_Lat(tbmp.Rows(0), False)
                 For m = 0 To Error_Index_Lat - 1
                     log.WriteLine(ii & "- " & outlet_row("OUTL_ID") & ": " & Errorlist_Lat(m, 1) & "| " & Errorlist_Lat(m, 2))
                     ii += 1
@@ -434,7 +434,7 @@ Partial Public Class DORVANEXBrowser
                 For Each dr As DataRow In mirow
                     tbmp.ImportRow(dr)
                 Next
-                LogicChecks_Japan(tbmp)
+                LogicChecks_Japan(tbmp.Rows(0))
                 For m = 0 To Error_Index_JP - 1
                     log.WriteLine(ii & "- " & outlet_row("OUTL_ID") & ": " & Errorlist_JP(m, 1) & "| " & Errorlist_JP(m, 2))
                     ii += 1

@@ -115,7 +115,7 @@ Partial Public Class DORVANEXBrowser
         If QuabeRo.Utilitarios.Model = "HOCST" Then
         ElseIf QuabeRo.Utilitarios.Model = "JPCST" Then
         ElseIf QuabeRo.Utilitarios.Model = "LAGAS" Or QuabeRo.Utilitarios.Model = "NAGAS" Then
-            Dim frmOnePaG As New frmOnePAGERprint2
+            Dim frmOnePaG As New frmOnePAGERPanama
             frmOnePaG.iniID(outletId)
             frmOnePaG.Show()
 

@@ -388,7 +388,7 @@ Partial Public Class DORVANEXBrowser
         ' SelectedIndex is −1 and this throws. The element must hold numeric text to convert to
         ' Integer.
         Dim MYID As Integer = OUTL_ID(ComboIconOUTL.SelectedIndex)
-        Dim frm2 As New frmOnePAGERColombia
+        Dim frm2 As New frmOnePAGER
         frm2.iniID(MYID)
         frm2.Show()
 

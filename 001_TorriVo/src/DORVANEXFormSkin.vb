@@ -183,13 +183,39 @@ Public Class DORVANEXFormSkin
         End Select
 
         If result <> -1 Then
-            ReleaseCapture()
-            ' Releasing capture first lets Windows treat this as a press on the real window frame
-            ' and run its own resize loop for the given edge. The message goes to the immediate
-            ' parent, so the skin is expected to sit directly on the form.
-            SendMessage(Parent.Handle, WM_NCLBUTTONDOWN, result, 0)
+            ' The edge is dragged here, not by the system's resize loop (ReleaseCapture and
+            ' WM_NCLBUTTONDOWN, which not every platform has): the press keeps the frame part,
+            ' the pointer's screen position and the form's bounds, and Frame_MouseMove follows
+            ' the pointer until the button is released.
+            moveBit = result
+            p1 = Cursor.Position
+            frameStart = ParentForm.Bounds
         End If
 
+    End Sub
+
+    Dim frameStart As Rectangle
+
+    Private Sub Frame_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelParent2.MouseMove, PanelParent3.MouseMove, PanelParent4.MouseMove, pbParent4.MouseMove, pbParent3.MouseMove
+        If moveBit = 0 Then Exit Sub
+        Dim dx As Integer = Cursor.Position.X - p1.X
+        Dim dy As Integer = Cursor.Position.Y - p1.Y
+        Dim b As Rectangle = frameStart
+        If moveBit = HTLEFT Or moveBit = HTTOPLEFT Or moveBit = HTBOTTOMLEFT Then
+            b.X += dx
+            b.Width -= dx
+        End If
+        If moveBit = HTRIGHT Or moveBit = HTTOPRIGHT Or moveBit = HTBOTTOMRIGHT Then b.Width += dx
+        If moveBit = HTTOP Or moveBit = HTTOPLEFT Or moveBit = HTTOPRIGHT Then
+            b.Y += dy
+            b.Height -= dy
+        End If
+        If moveBit = HTBOTTOM Or moveBit = HTBOTTOMLEFT Or moveBit = HTBOTTOMRIGHT Then b.Height += dy
+        ParentForm.Bounds = b
+    End Sub
+
+    Private Sub Frame_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PanelParent2.MouseUp, PanelParent3.MouseUp, PanelParent4.MouseUp, pbParent4.MouseUp, pbParent3.MouseUp
+        moveBit = 0
     End Sub
 
 

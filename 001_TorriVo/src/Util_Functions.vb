@@ -84,6 +84,9 @@ Partial Module Util_Functions
     ''' </summary>
     Public Function Web_Exist(ByVal dir As String) As Boolean
         Dim exist_flag As Boolean
+        ' A path in a folder (Photos_Dir on the LAN) is looked up on disk; the browser's page
+        ' answers for web addresses.
+        If Not dir.ToUpper.StartsWith("HTTP") Then Return IO.File.Exists(dir)
         Try
             Dim browser As New WebBrowser
             Dim componentEnumerator As mshtml.IHTMLDocument2

@@ -244,7 +244,6 @@ Partial Public Class frmGasLat_Edit
             .RowCount = QCONTROL_LA.Error_Index_Lat
             .ColumnCount = 2
             .Columns.Item(0).Width = 450
-            .Columns.Item(1).Width = 0
             For Each myrow As DataGridViewRow In .Rows
                 myrow.Cells(0).Value = QCONTROL_LA.Errorlist_Lat(myrow.Index, 1)
                 myrow.Cells(1).Value = QCONTROL_LA.Errorlist_Lat(myrow.Index, 2)

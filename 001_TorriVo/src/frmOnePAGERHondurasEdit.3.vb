@@ -237,7 +237,6 @@ Partial Public Class frmOnePAGERHondurasEdit
             .ColumnCount = 2
 
             .Columns(0).Width = 450
-            .Columns(1).Width = 0
 
             Dim dgvr As DataGridViewRow
             For Each dgvr In .Rows

@@ -69,7 +69,7 @@ Partial Public Class frmOnePAGERPanama
 
                     combo.SelectedIndex = NZ(dr.Item(combo.Tag), 0)
 
-                ElseIf TypeOf ctrl Is TextBox Then
+                ElseIf TypeOf ctrl Is TextBox And ctrl.Tag <> "" Then
 
                     ' A Tag starting with "#" marks a numeric field, and the column name is the
                     ' Tag without it, e.g. "#LATY_NUM" reads column "LATY_NUM".

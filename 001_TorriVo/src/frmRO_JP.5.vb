@@ -103,7 +103,7 @@ Partial Public Class frmRO_JP
             ' column 1 contains Column Name
             'Changing the width of a DataGridView column...
             .Columns(0).Width = 450
-            .Columns(1).Width = 0
+            .Columns(1).Visible = False
             'Fill Grid with message list
             For Each row As DataGridViewRow In Me.DataGridView1.Rows        ' Traverse the data grid view
                 row.Cells(0).Value = Errorlist_JP(row.Index, 1)             ' Error msg

@@ -114,6 +114,7 @@ Partial Public Class frmRO_JP
     End Sub
 
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+        Entor_Gen.iniID(myOutlID)
         Entor_Gen.Show()
     End Sub
 

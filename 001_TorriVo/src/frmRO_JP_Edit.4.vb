@@ -182,9 +182,6 @@ Partial Public Class frmRO_JP_Edit
             .ColumnCount = 2 'llena la Grilla con los errores encontrados
             .Columns(0).Width = 450
 
-            'esta columa almacena la propiedad Tag del control 
-            .Columns(1).Width = 0
-
             For Each oDataGridRow As DataGridViewRow In .Rows
                 oDataGridRow.Cells(0).Value = QCONTROL_JP.Errorlist_JP(oDataGridRow.Index, 1)
                 oDataGridRow.Cells(1).Value = QCONTROL_JP.Errorlist_JP(oDataGridRow.Index, 2)

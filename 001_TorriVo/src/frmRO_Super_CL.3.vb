@@ -26,7 +26,7 @@ Partial Public Class frmRO_Super_CL
     Private Sub Create_Alter_EDS()
 
 
-        Dim ms As ComboBCG
+        Dim ms As ComboDORVANEX
         Dim mc As ComboBox
         ' The column list and the values list are built side by side. Every branch must append to
         ' both, in the same order, or the insert's column and value counts stop matching.
@@ -43,8 +43,8 @@ Partial Public Class frmRO_Super_CL
                 If TypeName(cntl) = "GroupBox" Then
                     '=== buscar hijos have children
                     For Each childCntl As Control In cntl.Controls
-                        If TypeOf childCntl Is ComboBCG Then
-                            ms = CType(childCntl, ComboBCG)
+                        If TypeOf childCntl Is ComboDORVANEX Then
+                            ms = CType(childCntl, ComboDORVANEX)
                             sInsert = sInsert & ms.Tag & ","
                             sInsert2 = sInsert2 & Isnothing(ms.SelectedValue, 0) & ","
                         ElseIf TypeOf childCntl Is ComboBox Then
@@ -91,9 +91,9 @@ Partial Public Class frmRO_Super_CL
                             End If
                         End If
                     Next
-                ElseIf TypeOf cntl Is ComboBCG Then
+                ElseIf TypeOf cntl Is ComboDORVANEX Then
 
-                    ms = CType(cntl, ComboBCG)
+                    ms = CType(cntl, ComboDORVANEX)
                     sInsert = sInsert & ms.Tag & ","
                     sInsert2 = sInsert2 & "'" & Texto_SQL(Isnothing(ms.SelectedValue, 0)) & "',"
                 ElseIf TypeOf cntl Is ComboBox Then
@@ -260,8 +260,8 @@ Partial Public Class frmRO_Super_CL
             .ColumnCount = 2
 
             .Columns.Item(0).Width = 450
-            ' A width of 0 keeps the second value in the grid but hidden.
-            .Columns.Item(1).Width = 0
+            ' The second value stays in the grid but hidden.
+            .Columns.Item(1).Visible = False
 
 
             Dim dgr As DataGridViewRow

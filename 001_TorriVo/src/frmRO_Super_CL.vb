@@ -13,7 +13,7 @@ Imports System.Globalization
 Partial Public Class frmRO_Super_CL
     Inherits System.Windows.Forms.Form
     Private cntl As Control
-    Private combo As ComboBCG
+    Private combo As ComboDORVANEX
     Private myCheckbox As CheckBox
     Private myRadioButton As RadioButton
     Private dt As DataTable
@@ -224,8 +224,8 @@ Partial Public Class frmRO_Super_CL
 
         Try
 
-            If TypeOf cntl Is ComboBCG Then
-                combo = CType(cntl, ComboBCG)
+            If TypeOf cntl Is ComboDORVANEX Then
+                combo = CType(cntl, ComboDORVANEX)
                 If combo.DataSource Is Nothing Then
                 Else
                     combo.DataSource.Clear()
