@@ -83,7 +83,7 @@ Partial Public Class DORVANEXBrowser
         End Try
     End Sub
 
-    Private Sub PrevViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrevViewToolStripMenuItem.Click
+    Private Sub PrevViewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrevViewToolStripMenuItem.Click, PreviousViewToolStripMenuItem.Click
         Cursor = Cursors.WaitCursor
         'Selecting last map center and zoom'
         Dim args(2) As Object
@@ -303,6 +303,7 @@ Partial Public Class DORVANEXBrowser
     ''' timeElapsedWrongPwd is set, the map state is saved and the form closes without asking.
     ''' </summary>
     Private Sub DORVANEXBrowser_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        If VersionUnregister Then Exit Sub
         If Not SwitchingModels Then
             If timeElapsedWrongPwd Then
                 My.Settings.Last_Lat = Last_Lat
