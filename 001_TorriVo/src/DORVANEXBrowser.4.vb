@@ -417,9 +417,8 @@ Partial Public Class DORVANEXBrowser
             outlet_row = outlets.Rows(i)
 
             If Model = "LAGAS" Or Model = "NAGAS" Then
-                ' For the Latin America and Japan checks the outlet's row is copied into an empty
-                ' clone with the same schema, and they get that copy. Honduras checks take the row
-                ' itself.
+                ' The outlet's row is copied into an empty clone with the same schema, and the
+                ' clone's row is checked. Honduras checks take the row itself.
                 Dim tbmp As DataTable = outlets.Clone
                 Dim mirow As DataRow() = outlets.Select("outl_id=" & outlets.Rows(i).Item("outl_id"))
                 For Each dr As DataRow In mirow
