@@ -113,6 +113,7 @@ Public Class TradeAreaTests
         BD.QueryDelete("delete from D where DMD_ID between 94000 and 94999")
         ' About 0.5 and 4 miles from outlet 94001; TA_Distancia is 1.
         BD.QueryInsert("insert into D (DMD_ID, LATY_NUM, LONX_NUM, HSEHLD_CNT) values (94001, 47.107, 13.4, 10), (94002, 47.158, 13.4, 20)")
+        TorriVo.My.MySettings.Default.TA_Distancia = "1"
         nSubjectNum = 94001
         Dim f As New FrmTradeArea
         f.Show()
