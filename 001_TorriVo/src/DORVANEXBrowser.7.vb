@@ -23,12 +23,16 @@ Partial Public Class DORVANEXBrowser
     End Sub
 
     ''' <summary>
-    ''' Create TA: while it is on, clicks on the map draw a polygon, which TA > Save keeps.
+    ''' Create TA: while it is on, clicks on the map draw a new polygon, which TA > Save keeps as a
+    ''' new area.
     ''' </summary>
     Private Sub cbPlotPoly_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbPlotPoly.CheckedChanged
         flagPoly = cbPlotPoly.Checked
         webBrowser.Document.InvokeScript("PlotPoly", New Object() {IIf(flagPoly, 1, 0)})
-        If flagPoly Then tsmSavePlotPoly.Visible = True
+        If flagPoly Then
+            Edit_Poly = False
+            tsmSavePlotPoly.Visible = True
+        End If
     End Sub
 
     ''' <summary>

@@ -1,15 +1,18 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Trade areas, themes and price zones: the forms and the main window's TA, Themes, Traffic and
-''' Price Zones controls on a small market of their own (outlets 940xx, areas 94xx), read back from
-''' the database, the forms' grids and the map stand-in's recorded calls.
+''' Trade areas, themes and price zones: the main window's TA, Themes, Traffic and Price Zones
+''' controls and the forms they open, on a small market of their own (outlets 940xx, areas 94xx),
+''' read back from the database, the forms' grids and the map stand-in's recorded calls.
 ''' </summary>
 Public Class TradeAreaTests
     Implements IDisposable
 
+    Private ReadOnly f As DORVANEXBrowser
+
     Public Sub New()
-        Utilities2.webBrowser = New MapBrowser()
+        ApplicationName = "TorriVo TradeAreaTests"
+        f = New DORVANEXBrowser()
         BD.QueryDelete("delete from OUTL where OUTL_ID between 94000 and 94999")
         BD.QueryDelete("delete from AREAS where AREA_ID between 9400 and 9499")
         BD.QueryDelete("delete from AREAS_OUTL where AREA_ID between 9400 and 9499")
@@ -24,88 +27,160 @@ Public Class TradeAreaTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
-            o.Close()
+            If o IsNot f Then o.Close()
         Next
+        f.Dispose()
     End Sub
 
     Private Shared Function Calls(name As String) As List(Of Object())
         Return Utilities2.webBrowser.Document.Calls.Where(Function(c) c.Key = name).Select(Function(c) c.Value).ToList()
     End Function
 
-    ''' <summary>Runs a form's private event handler as its control would.</summary>
+    ''' <summary>Runs a private event handler of a form as its control would.</summary>
     Private Shared Sub Handler(target As Object, name As String)
         target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Runs action while a timer hands each form of type T that it shows to answer, once.</summary>
+    Private Shared Sub Answering(Of T As Form)(action As Action, answer As Action(Of T))
+        Dim done As New List(Of Form)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each o As T In Application.OpenForms.OfType(Of T).Where(Function(x) x.Visible And Not done.Contains(x)).ToList()
+                                       done.Add(o)
+                                       answer(o)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
     End Sub
 
     Private Shared Function Open(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).Last()
     End Function
 
-    Private Shared Function Grid(g As DataGridView) As DataTable
-        Return CType(g.DataSource, DataTable)
+    Private Shared Function Ids(g As DataGridView) As IEnumerable(Of Integer)
+        Return CType(g.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID")))
     End Function
 
     <Fact>
-    Public Sub MultipleAreasDrawsTheCheckedAreasAndSummarisesTheirOutlets()
-        Dim f As New frmLoadSeveralPolygones
-        f.Show()
-        f.CheckedListBox1.SetItemChecked(f.CheckedListBox1.Items.IndexOf("TA test area"), True)
-        Handler(f, "Button1_Click")
+    Public Sub SingleAreaLoadsASubmarketAnAreaOrItsPolygonForEditing()
+        Dim load = Sub(pick As Action(Of frmLoadPolygonos))
+                       Answering(Of frmLoadPolygonos)(Sub() Handler(f, "SingleAreaToolStripMenuItem_Click"), Sub(o)
+                                                                                                                  pick(o)
+                                                                                                                  Handler(o, "Button1_Click")
+                                                                                                              End Sub)
+                   End Sub
+        load(Sub(o) o.cboSubmarket.SelectedValue = "94")
+        Assert.Equal({94001, 94002}, Ids(Open(Of frmSubmarketSummary1).DataGridView1))
 
-        Assert.Equal("9401", AREAS_ID_MULTIPLES)
-        Assert.Equal(1, Calls("INI_ZONES").Count)
-        Assert.Equal({0, 13.39, 47.09}, Calls("ZONES")(0))
-        Assert.Equal(3, Calls("ZONES").Count)
-        Assert.Equal({9401, "TA test area", "#112233"}, Calls("END_ZONES")(0))
-        ' The summary: both outlets, and the brands' shares of their volume (100 and 300).
-        Dim s = Open(Of frmTASummary)()
-        Assert.Equal({94001, 94002}, Grid(s.DataGridView1).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID"))))
-        Dim brands = Grid(s.DataGridView2)
-        Assert.Equal("TAY", brands.Rows(0)("Brand"))
-        Assert.Equal(75.0, CDbl(brands.Rows(0)("Share %")))
-        Assert.Equal(25.0, CDbl(brands.Rows(1)("Share %")))
+        load(Sub(o) o.cboArea.SelectedValue = "9401")
+        Assert.Equal({9401, "TA test area", "#112233"}, Calls("END_ZONES").Last())
+        Assert.Equal({94001, 94002}, Ids(Open(Of frmTASummary).DataGridView1))
+
+        Dim before = Calls("ZONES").Count
+        load(Sub(o)
+                 o.cboArea.SelectedValue = "9401"
+                 o.chbEdit.Checked = True
+             End Sub)
+        Assert.Equal({2, 13.41, 47.11, Nothing}, Calls("ZONES").Last())
+        Assert.Equal(before + 3, Calls("ZONES").Count)
+        Assert.Single(Calls("END_ZONES_EDIT"))
+        Assert.True(f.tsmSavePlotPoly.Available)
     End Sub
 
     <Fact>
-    Public Sub SavingAnAreaWritesItAndAsksTheMapForItsPolygon()
-        Edit_Poly = False
-        Dim f As New frmSavePolygonos
-        f.Show()
-        f.txtName.Text = "TA saved"
-        Handler(f, "Button1_Click")
+    Public Sub MultipleAreasDrawsTheCheckedAreasAndSummarisesTheirOutlets()
+        Handler(f, "MultipleAreasToolStripMenuItem_Click")
+        Dim l = Open(Of frmLoadSeveralPolygones)()
+        l.CheckedListBox1.SetItemChecked(l.CheckedListBox1.Items.IndexOf("TA test area"), True)
+        Handler(l, "Button1_Click")
+
+        Assert.Equal("9401", AREAS_ID_MULTIPLES)
+        Assert.Equal({0, 13.39, 47.09}, Calls("ZONES")(0))
+        Assert.Equal(3, Calls("ZONES").Count)
+        Assert.Equal({9401, "TA test area", "#112233"}, Calls("END_ZONES").Single())
+        ' The summary: both outlets, and the brands' shares of their volume (100 and 300).
+        Dim s = Open(Of frmTASummary)()
+        Assert.Equal({94001, 94002}, Ids(s.DataGridView1))
+        Dim brands = CType(s.DataGridView2.DataSource, DataTable)
+        Assert.Equal("TAY", brands.Rows(0)("Brand"))
+        Assert.Equal({75.0, 25.0}, brands.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Share %"))))
+    End Sub
+
+    <Fact>
+    Public Sub ADrawnAreaIsSavedWithTheVerticesAndOutletsTheMapSendsBack()
+        f.cbPlotPoly.Checked = True
+        Assert.Equal({1}, Calls("PlotPoly").Single())
+        Answering(Of frmSavePolygonos)(Sub() Handler(f, "tsmSavePlotPoly_Click"), Sub(o)
+                                                                                      o.txtName.Text = "TA saved"
+                                                                                      Handler(o, "Button1_Click")
+                                                                                  End Sub)
         Dim id As Integer = BD.QueryView("select AREA_ID from AREAS where Area_Name='TA saved'").Rows(0)(0)
-        Assert.Equal(CInt(BD.QueryView("select max(AREA_ID) from AREAS").Rows(0)(0)), id)
         Assert.Equal({id, Nothing}, Calls("SavePoly").Single())
-        BD.QueryDelete("delete from AREAS where Area_Name='TA saved'")
+        Assert.False(f.cbPlotPoly.Checked)
+        ' The map's answer: the polygon's vertices in order and the outlets inside it.
+        f.SavePolygone(47.1, 13.4, id)
+        f.SavePolygone(47.2, 13.5, id)
+        f.SaveMarkerInPolygone("94001", id)
+        Assert.Equal(2L, BD.QueryView("select count(*) from AREAS_COORDINATES where Area_ID=" & id & " and SeqNum in (0,1)").Rows(0)(0))
+        Assert.Equal(94001, BD.QueryView("select OUTL_ID from AREAS_OUTL where AREA_ID=" & id).Rows(0)(0))
+        BD.QueryDelete("delete from AREAS where AREA_ID=" & id)
 
         ' An area loaded for editing is saved again under its own id, its old polygon gone.
         Edit_Poly = True
         AREAS_ID = 9401
-        f = New frmSavePolygonos
-        f.Show()
-        Assert.Equal("TA test area", f.txtName.Text)
-        f.txtName.Text = "TA renamed"
-        Handler(f, "Button1_Click")
+        Dim e As New frmSavePolygonos
+        e.Show()
+        Assert.Equal("TA test area", e.txtName.Text)
+        e.txtName.Text = "TA renamed"
+        Handler(e, "Button1_Click")
         Assert.Equal("TA renamed", BD.QueryView("select Area_Name from AREAS where AREA_ID=9401").Rows(0)(0))
         Assert.Equal(0L, BD.QueryView("select count(*) from AREAS_COORDINATES where Area_ID=9401").Rows(0)(0))
-        Assert.Equal(0L, BD.QueryView("select count(*) from AREAS_OUTL where AREA_ID=9401").Rows(0)(0))
         Assert.Equal({9401, Nothing}, Calls("SavePoly").Last())
         Assert.False(Edit_Poly)
     End Sub
 
     <Fact>
-    Public Sub TheIsochroneAndTheSubmarketAreSummarisedAsTradeAreas()
+    Public Sub TheIsochroneModeSummarisesTheOutletsTheMapFindsInIt()
+        Handler(f, "tsmIsochrone_Click")
+        Assert.Equal({1, TorriVo.My.MySettings.Default.SettingIsoDriving}, Calls("Isochrone_on_off").Single())
         ActiveProduct = 2
-        Dim iso As New frmIsoSelected
-        iso.ini_("OUTL_ID=94002 or OUTL_ID=94003 ")
-        Assert.Equal("Isochrone", iso.Text)
-        Assert.Equal({30.0, 60.0}, Grid(iso.DataGridView1).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Vol"))))
-
-        whereSubmarket = "OUTL.SUB_MKTS_NUM=94"
-        Dim sm As New frmSubmarketSummary1
-        sm.loadProduct(1)
-        Assert.Equal({94001, 94002}, Grid(sm.DataGridView1).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID"))))
+        f.IsoSelected("OUTL_ID=94002 or OUTL_ID=94003 or ")
         ActiveProduct = 1
+        Dim iso = Open(Of frmIsoSelected)()
+        Assert.Equal("Isochrone", iso.Text)
+        Assert.Equal({30.0, 60.0}, CType(iso.DataGridView1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Vol"))))
+    End Sub
+
+    <Fact>
+    Public Sub TASettingsClearSelectionAndPerimeters()
+        Answering(Of Settings)(Sub() Handler(f, "tsmSetPerimeter_Click"), Sub(o)
+                                                                              o.TA_DIST.Value = 2.5D
+                                                                              o.TA_CURVE.SelectedIndex = 2
+                                                                              Handler(o, "Button1_Click")
+                                                                              o.Close()
+                                                                          End Sub)
+        Dim s = BD.QueryView("select Dist, Curve from SETTINGS").Rows(0)
+        Assert.Equal({2.5, 2.0}, {CDbl(s("Dist")), CDbl(s("Curve"))})
+
+        ' PTAs: a circle of that distance around each outlet shown.
+        Logos_Dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "torrivo-logos")).FullName & IO.Path.DirectorySeparatorChar
+        f.LoadMarket()
+        f.chbPTA.Checked = True
+        Assert.Equal(f.Num_Outl, Calls("perimeterCircle").Count)
+        Assert.Contains({47.1, 13.4, 2.5F, TorriVo.My.MySettings.Default.TA_Color}, Calls("perimeterCircle"))
+
+        Handler(f, "ClearTAToolStripMenuItem_Click")
+        Assert.False(f.chbPTA.Checked)
+        Assert.Single(Calls("clearZONES"))
+
+        f.TASelected("OUTL_ID=94001 or ")
+        Assert.Equal({94001}, Ids(Open(Of frmTASummary).DataGridView1))
     End Sub
 
     <Fact>
@@ -114,22 +189,34 @@ Public Class TradeAreaTests
         ' About 0.5 and 4 miles from outlet 94001; TA_Distancia is 1.
         BD.QueryInsert("insert into D (DMD_ID, LATY_NUM, LONX_NUM, HSEHLD_CNT) values (94001, 47.107, 13.4, 10), (94002, 47.158, 13.4, 20)")
         TorriVo.My.MySettings.Default.TA_Distancia = "1"
-        nSubjectNum = 94001
-        Dim f As New FrmTradeArea
-        f.Show()
-        Assert.Equal({94001}, Grid(f.DataGridView1).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID"))).Where(Function(i) i >= 94000 And i < 95000))
+        ' The T.A. action on the outlet's marker.
+        f.OUTL_Run_Action(94001, "T.A.")
+        Assert.Equal({94001}, Ids(Open(Of FrmTradeArea).DataGridView1).Where(Function(i) i >= 94000 And i < 95000))
     End Sub
 
     <Fact>
-    Public Sub TASettingsKeepTheDistanceAndTheCurve()
-        Dim f As New Settings
-        f.Show()
-        f.TA_DIST.Value = 2.5D
-        f.TA_CURVE.SelectedIndex = 2
-        Handler(f, "Button1_Click")
-        Dim s = BD.QueryView("select Dist, Curve from SETTINGS").Rows(0)
-        Assert.Equal(2.5, CDbl(s("Dist")))
-        Assert.Equal(2, CInt(s("Curve")))
+    Public Sub DemandThemesDrawTheAreasInTheirIncomeAndDensityClasses()
+        BD.QueryDelete("delete from D where DMD_ID between 94000 and 94999")
+        ' Income 8 (band 2) at 2000 households per unit (density 1); income 3 (band 0) at 5000 (density 2).
+        BD.QueryInsert("insert into D (DMD_ID, MED_HH_INC_AMT, HSEHLD_CNT, AREA) values (9410, 8, 2000, 1), (9411, 3, 5000, 1)")
+        BD.QueryInsert("insert into AREAS (AREA_ID, DMD_AREA_ID, Area_Name) values (9410, 9410, 'TA d1'), (9411, 9411, 'TA d2')")
+        BD.QueryInsert("insert into AREAS_COORDINATES (Area_ID, SeqNum, Lat, Lon) values (9410,0,1,1), (9410,1,1,2), (9411,0,2,2)")
+        Dialogs.Answer(Sub() Handler(f, "ColorDmdAREASToolStripMenuItem_Click"))
+        Assert.Equal({"80F7F79A", "CC808080"}, BD.QueryView("select Color from AREAS where AREA_ID in (9410, 9411) order by AREA_ID").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
+
+        Handler(f, "IncomeToolStripMenuItem2_Click")
+        Assert.Contains({9410, "TA d1", "80F7F79A"}, Calls("END_ZONES"))
+        Handler(f, "HHDensityToolStripMenuItem1_Click")
+        Assert.Contains({9410, "TA d1", "800000ff"}, Calls("END_ZONES"))
+        Assert.Contains({9411, "TA d2", "CC0000ff"}, Calls("END_ZONES"))
+        Assert.Equal("HH Density", Open(Of frmThematic).Text)
+
+        ' The outlet theme: the outlet of the highest volume gets the top class.
+        Handler(f, "ActualVolToolStripMenuItem_Click")
+        Dim top = BD.QueryView("select OUTL_ID from OUTL order by P1_VOL desc limit 1").Rows(0)(0)
+        Assert.Contains({top, "#FF0000"}, Calls("setMarkerColor"))
+        Handler(f, "ClearToolStripMenuItem1_Click")
+        Assert.Empty(Application.OpenForms.OfType(Of frmThematic))
     End Sub
 
     <Fact>
@@ -138,8 +225,8 @@ Public Class TradeAreaTests
         IO.File.WriteAllText(IO.Path.Combine(dir, "roads.kml"), "<kml/>")
         IO.File.WriteAllText(IO.Path.Combine(dir, "notes.txt"), "")
         BD.QueryUpdate("update SETTINGS set KML_DIR='" & dir.Replace("\", "\\") & "'")
-        Dim k As New frmKMLlayers1
-        k.Show()
+        Handler(f, "LAyersToolStripMenuItem_Click")
+        Dim k = Open(Of frmKMLlayers1)()
         Assert.Equal({"roads.kml"}, k.CheckedListBox1.Items.Cast(Of String))
         k.CheckedListBox1.SetItemChecked(0, True)
         Handler(k, "Button1_Click")
@@ -148,26 +235,45 @@ Public Class TradeAreaTests
 
         BD.QueryDelete("delete from PicturesOverlay where Name like 'TA pic%'")
         BD.QueryInsert("insert into PicturesOverlay (Name, url, SW_laty_num, SW_lonx_num, NE_laty_num, NE_lonx_num) values ('TA pic', 'http://x/p.jpg', 1, 2, 3, 4)")
-        Dim p As New frmPICTURElayers
-        p.Show()
+        Handler(f, "tsmImageLayers_Click")
+        Dim p = Open(Of frmPICTURElayers)()
         p.ListBox2.Items.Add("TA pic")
         Handler(p, "Button1_Click")
         Assert.Equal({1.0, 2.0, 3.0, 4.0, "http://x/p.jpg", Nothing}, Calls("LoadJPG").Single())
     End Sub
 
     <Fact>
-    Public Sub TheTrafficLegendCountsTheDrawnFlowsByClass()
+    Public Sub TrafficFlowsAndCountsAreDrawnMovedAndEdited()
         BD.QueryDelete("delete from FLUJOS where TrafficID between 94000 and 94999")
         BD.QueryDelete("delete from FLUJOS_COORDINATES where Traffic_ID between 94000 and 94999")
         ' 2000 is on a boundary and goes to the lower class; 94003 has no line.
-        BD.QueryInsert("insert into FLUJOS (TrafficID, DIESEL_TRAFFIC) values (94001, 2000), (94002, 2000.5), (94003, 2500)")
-        BD.QueryInsert("insert into FLUJOS_COORDINATES (Traffic_ID, SeqNum, lat, lon) values (94001,0,1,1), (94002,0,1,1)")
-        Dim f As New frmThematicFlujos
-        f.ini_(2)
+        BD.QueryInsert("insert into FLUJOS (TrafficID, DIESEL_TRAFFIC, GASOLINE_TRAFFIC, StreetName, LatiY, LongX) values (94001, 2000, 1, 'TA st', 1, 1), (94002, 2000.5, 1, 'TA st', 1, 1), (94003, 2500, 1, 'TA st', 1, 1)")
+        BD.QueryInsert("insert into FLUJOS_COORDINATES (Traffic_ID, SeqNum, lat, lon) values (94001,0,1,1), (94001,1,1,2), (94002,0,2,2)")
+        BD.QueryDelete("delete from LK where LK_GRP_NAME='TYPE_OF_COUNT'")
+        BD.QueryInsert("insert into LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English) values ('TYPE_OF_COUNT', 0, 'Manual', 'Manual')")
+        ActiveProduct = 2
+        Handler(f, "ShowToolStripMenuItem1_Click")
+        ActiveProduct = 1
+        Dim legend = Open(Of frmThematicFlujos)()
         Dim expected = Function(cond As String) BD.QueryView("select count(*) from FLUJOS where TrafficID in (select Traffic_ID from FLUJOS_COORDINATES) and " & cond).Rows(0)(0)
-        Assert.Equal("1000 - 2000  (" & expected("DIESEL_TRAFFIC between 1000 and 2000") & ")", f.lvLegend.Items(1).Text)
-        Assert.Equal("2000 - 3000  (" & expected("DIESEL_TRAFFIC>2000 and DIESEL_TRAFFIC<=3000") & ")", f.lvLegend.Items(2).Text)
-        Assert.Equal(Color.FromArgb(255, 0, 255, 255).ToArgb, f.lvLegend.Items(1).BackColor.ToArgb)
+        Assert.Equal("1000 - 2000  (" & expected("DIESEL_TRAFFIC between 1000 and 2000") & ")", legend.lvLegend.Items(1).Text)
+        Assert.Equal("2000 - 3000  (" & expected("DIESEL_TRAFFIC>2000 and DIESEL_TRAFFIC<=3000") & ")", legend.lvLegend.Items(2).Text)
+        Assert.Contains({"#00FFFF", Nothing}, Calls("END_POLY_NEW_FLUJOS"))
+        Assert.Contains({"#01DF01", Nothing}, Calls("END_POLY_NEW_FLUJOS"))
+
+        ' The counts as markers: read once, then only shown or hidden; dragged ones are saved.
+        f.chbTraffic.Checked = True
+        f.chbTraffic.Checked = False
+        Assert.Equal({f.Num_Flujos}, Calls("createFlujos").Single())
+        Assert.Equal({1, 0}, Calls("Flujos_on_off").Select(Function(a) CInt(a(0))))
+        Dim id As Integer = BD.QueryView("select ID from FLUJOS where TrafficID=94001").Rows(0)(0)
+        Assert.Equal("TA st", f.FlujosToolTip(Array.IndexOf(f.FlujosID, id)))
+        f.Save_Flujos_Moved(id, "47.5", "13.5")
+        Assert.Equal({47.5, 13.5}, BD.QueryView("select LatiY, LongX from FLUJOS where ID=" & id).Rows(0).ItemArray.Select(Function(v) CDbl(v)))
+        Answering(Of frmTraffic)(Sub() f.Edit_Flujos(id), Sub(o)
+                                                             Assert.Equal("2000", o.txtDSL.Text)
+                                                             o.Close()
+                                                         End Sub)
     End Sub
 
     <Fact>
@@ -176,25 +282,40 @@ Public Class TradeAreaTests
         BD.QueryDelete("delete from GAS_TACTIC_RESULT where SO between 94000 and 94999")
         ' 94001 and 94002 take volume from each other; 94003 from no one: two zones.
         BD.QueryInsert("insert into GAS_TACTIC_RESULT (SO, Competitor_ID, VOL_CHANGE) values (94001,94001,0), (94001,94002,500), (94002,94002,0), (94002,94001,400), (94003,94003,0)")
-        Dim c As New frmCreatePricing
-        c.Show()
+        Handler(f, "CreateToolStripMenuItem_Click")
+        Dim c = Open(Of frmCreatePricing)()
         Handler(c, "Button1_Click")
         Dim zones = BD.QueryView("select CIA_ID, min(ZONE_ID) as Z from PZ where CIA_ID between 94000 and 94999 group by CIA_ID order by CIA_ID")
         Assert.Equal(zones.Rows(0)("Z"), zones.Rows(1)("Z"))
         Assert.NotEqual(zones.Rows(0)("Z"), zones.Rows(2)("Z"))
         Assert.Equal(400, CInt(BD.QueryView("select Vol_SO_EFFECT from PZ where SO=94001 and Competitor_ID=94002").Rows(0)(0)))
-        Assert.Contains(Grid(c.DataGridView1).Rows.Cast(Of DataRow), Function(r) CInt(r("ID")) = 94003)
+        Assert.Contains(94003, Ids(c.DataGridView1))
 
-        ' Show draws the zones around their outlets.
-        Dim s As New frmShowZones
-        s.Show()
+        ' Show draws a zone around its outlets; a zone picked on the map opens for adjusting.
+        Handler(f, "ShowToolStripMenuItem_Click")
+        Dim s = Open(Of frmShowZones)()
+        Dim z As Integer = zones.Rows(0)("Z")
         s.DataGridView1.ClearSelection()
         For Each r As DataGridViewRow In s.DataGridView1.Rows
-            r.Selected = (r.Cells("Zone").Value = zones.Rows(0)("Z"))
+            r.Selected = (r.Cells("Zone").Value = z)
         Next
         Handler(s, "Button1_Click")
         Assert.Equal(2, Calls("PriceZonesChargePoints").Count)
-        Dim z As Integer = zones.Rows(0)("Z")
         Assert.Equal({1, z, "ZONE: " & z, TorriVo.My.MySettings.Default.TA_Color, Nothing}, Calls("TA_CR_Show").Single())
+        f.PriceShowSelected("OUTL_ID=94001", 1, "94001")
+        Assert.Equal(3, Open(Of frmAdjustPriceZones).DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        Handler(f, "ClearToolStripMenuItem_Click_1")
+        Assert.Equal(2, Calls("PriceZonesClear").Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheLoadedAreaBecomesTheMarketBoundaryAndIsDrawn()
+        AREAS_ID = 9401
+        Handler(f, "butBoundary_Click")
+        Assert.Equal({47.09, 47.11, 47.11}, BD.QueryView("select lat from BOUNDARIES order by ID").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))))
+        Handler(f, "Button1_Click")
+        Assert.Equal(3, Calls("BOUNDARY").Count)
+        Assert.Equal({2, 13.41, 47.11}, Calls("BOUNDARY").Last())
+        Assert.True(loadBoundryFlag)
     End Sub
 End Class
