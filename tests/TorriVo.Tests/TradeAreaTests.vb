@@ -215,6 +215,12 @@ Public Class TradeAreaTests
         Handler(f, "ActualVolToolStripMenuItem_Click")
         Dim top = BD.QueryView("select OUTL_ID from OUTL order by P1_VOL desc limit 1").Rows(0)(0)
         Assert.Contains({top, "#FF0000"}, Calls("setMarkerColor"))
+        Answering(Of Form)(Sub() Handler(f, "SetOpacityToolStripMenuItem_Click"), Sub(o)
+                                                                                    If Not o.Controls.OfType(Of TextBox).Any() Then Exit Sub
+                                                                                    o.Controls.OfType(Of TextBox).Single().Text = "0.3"
+                                                                                    o.AcceptButton.PerformClick()
+                                                                                End Sub)
+        Assert.Equal({0.3}, Calls("setOpacity").Single())
         Handler(f, "ClearToolStripMenuItem1_Click")
         Assert.Empty(Application.OpenForms.OfType(Of frmThematic))
     End Sub
@@ -266,6 +272,8 @@ Public Class TradeAreaTests
         f.chbTraffic.Checked = False
         Assert.Equal({f.Num_Flujos}, Calls("createFlujos").Single())
         Assert.Equal({1, 0}, Calls("Flujos_on_off").Select(Function(a) CInt(a(0))))
+        f.chbDragTraffic.Checked = True
+        Assert.Equal({1}, Calls("Flujos_draggable").Single())
         Dim id As Integer = BD.QueryView("select ID from FLUJOS where TrafficID=94001").Rows(0)(0)
         Assert.Equal("TA st", f.FlujosToolTip(Array.IndexOf(f.FlujosID, id)))
         f.Save_Flujos_Moved(id, "47.5", "13.5")
@@ -302,6 +310,11 @@ Public Class TradeAreaTests
         Handler(s, "Button1_Click")
         Assert.Equal(2, Calls("PriceZonesChargePoints").Count)
         Assert.Equal({1, z, "ZONE: " & z, TorriVo.My.MySettings.Default.TA_Color, Nothing}, Calls("TA_CR_Show").Single())
+        ' Outlets picked on the map make one condition.
+        f.setWherePriceZones(94001)
+        f.setWherePriceZones(94002)
+        Dialogs.Answer(Sub() f.endWherePriceZones())
+        Assert.Equal(" OUTL_ID=94001 or OUTL_ID=94002", WherePriceZones)
         f.PriceShowSelected("OUTL_ID=94001", 1, "94001")
         Assert.Equal(3, Open(Of frmAdjustPriceZones).DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
         Handler(f, "ClearToolStripMenuItem_Click_1")
