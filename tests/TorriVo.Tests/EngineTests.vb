@@ -28,7 +28,7 @@ Public Class EngineTests
 
     Private Shared Sub Exec(ParamArray sql() As String)
         For Each s In sql
-            Assert.NotEqual(-1, BD.QueryInsert(s))
+            Assert.True(BD.QueryInsert(s) <> -1, BD.LastError & " in: " & s)
         Next
     End Sub
 
@@ -95,13 +95,23 @@ Public Class EngineTests
     <Fact>
     Public Sub EachOtherModelScoresItsOutlets()
         ' NAGAS scores the base case (from OUTL); the other models score the tactic's new outlet.
-        For Each mkt In {"NAGAS", "JPCST", "CLSUPER", "HOCST"}
-            Market(mkt)
-            Assert.True(Run(False))
-            Dim scored = If(mkt = "NAGAS", 96001, 96003)
-            Assert.True(Vol(scored, "Fac_SCR") > 0 And Vol(scored, "Price_SCR") > 0, mkt)
-            Assert.Equal(0, Vol(96002))
-        Next
+        ' Their markets sell one or two products: the sample market's other products stand aside.
+        Dim aside = BD.queryDataTable("SELECT * FROM VVSR WHERE Ref_Prod>1")
+        Exec("DELETE FROM VVSR WHERE Ref_Prod>1")
+        Try
+            For Each mkt In {"NAGAS", "JPCST", "CLSUPER", "HOCST"}
+                Market(mkt)
+                Assert.True(Run(False), mkt)
+                Dim scored = If(mkt = "NAGAS", 96001, 96003)
+                Assert.True(Vol(scored, "Fac_SCR") > 0 And Vol(scored, "Price_SCR") > 0, mkt)
+                Assert.Equal(0, Vol(96002))
+            Next
+        Finally
+            For Each r As DataRow In aside.Rows
+                r.SetAdded()
+            Next
+            BD.UpdateDataTable(aside, "VVSR")
+        End Try
     End Sub
 
     <Fact>
