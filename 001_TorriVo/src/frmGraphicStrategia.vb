@@ -60,6 +60,21 @@ Public Class frmGraphicStrategia
         SetSize()
         Utilitarios.endLoadFormShowDialog(Me, DorvanexStyle1, components)
     End Sub
+    ''' <summary>
+    ''' Tooltip text of a bar: its series (Gas. or DSL), the tactic-outlet label under it and its
+    ''' volume.
+    ''' </summary>
+    Private Function MyPointValueEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String
+        Return curve.Label.Text & " " & pane.XAxis.Scale.TextLabels(iPt) & ": " & curve.Points(iPt).Y.ToString("#,##0")
+    End Function
+
+    ''' <summary>
+    ''' Number format with the given count of digits after the decimal point, for the bar labels.
+    ''' </summary>
+    Private Function PuntoDecimal(ByVal decimales As Integer) As String
+        Return "N" & decimales.ToString
+    End Function
+
     Public Sub setWhere(ByVal where As String, ByVal vas As String)
         Me.whereTactic = where
         Me.varDisplay = vas

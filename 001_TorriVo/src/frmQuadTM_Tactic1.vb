@@ -41,6 +41,15 @@ Public Class frmQuadTM_Tactic1
     End Sub
 
     ''' <summary>
+    ''' Tooltip text of a point: its label tag (as chosen in Labels), its location volume (X) and its
+    ''' actual volume (Y).
+    ''' </summary>
+    Private Function MyPointclickEvent(ByVal sender As ZedGraphControl, ByVal pane As GraphPane, ByVal curve As CurveItem, ByVal iPt As Integer) As String
+        Dim pt As PointPair = curve.Points(iPt)
+        Return If(pt.Tag, "").ToString & "  Loc: " & pt.X.ToString("#,##0") & "  Act: " & pt.Y.ToString("#,##0")
+    End Function
+
+    ''' <summary>
     ''' Sets the tactic used by the Gas &amp; DSL queries, so it must be called before Refresh.
     ''' Until then it stays 0.
     ''' </summary>

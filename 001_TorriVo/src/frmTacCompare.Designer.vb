@@ -32,6 +32,7 @@ Partial Class frmTacCompare
         Me.Label3 = New System.Windows.Forms.Label
         Me.DataGridView1 = New System.Windows.Forms.DataGridView
         Me.Button1 = New System.Windows.Forms.Button
+        Me.Button3 = New System.Windows.Forms.Button
         Me.DorvanexStyle1 = New DORVANEXStyle(Me.components)
         Me.rbShares = New System.Windows.Forms.RadioButton
         Me.rbVols_Vars = New System.Windows.Forms.RadioButton
@@ -143,6 +144,18 @@ Partial Class frmTacCompare
         Me.Button1.TabIndex = 5
         Me.Button1.UseVisualStyleBackColor = True
         '
+        'Button3
+        '
+        Me.Button3.BackgroundImage = My.Resources.Resources.excel1
+        Me.Button3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Zoom
+        Me.DorvanexStyle1.SetDescription(Me.Button3, "")
+        Me.Button3.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Button3.Location = New System.Drawing.Point(1034, 5)
+        Me.Button3.Name = "Button3"
+        Me.Button3.Size = New System.Drawing.Size(47, 31)
+        Me.Button3.TabIndex = 14
+        Me.Button3.UseVisualStyleBackColor = True
+        '
         'DorvanexStyle1
         '
         Me.DorvanexStyle1.SetDescription(Me.DorvanexStyle1, "")
@@ -187,6 +200,7 @@ Partial Class frmTacCompare
         Me.Controls.Add(Me.rbShares)
         Me.Controls.Add(Me.rbVols_Vars)
         Me.Controls.Add(Me.Button1)
+        Me.Controls.Add(Me.Button3)
         Me.Controls.Add(Me.DataGridView1)
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.cboTactic2)
@@ -208,6 +222,7 @@ Partial Class frmTacCompare
         Me.Controls.SetChildIndex(Me.Label3, 0)
         Me.Controls.SetChildIndex(Me.DataGridView1, 0)
         Me.Controls.SetChildIndex(Me.Button1, 0)
+        Me.Controls.SetChildIndex(Me.Button3, 0)
         Me.Controls.SetChildIndex(Me.rbVols_Vars, 0)
         Me.Controls.SetChildIndex(Me.rbShares, 0)
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
@@ -217,6 +232,7 @@ Partial Class frmTacCompare
     End Sub
     Friend WithEvents cboTactic1 As System.Windows.Forms.ComboBox
     Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents cboProduct As System.Windows.Forms.ComboBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -267,7 +267,7 @@ Public Class frmTacCompare
             .ColumnHeadersHeight = 35
 
             .RowsDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .DataSource = VariantType.Null
+            .DataSource = Nothing
             .DataSource = dsTemp1
 
             ' Base columns stay in the table for the MARKET average but are hidden.
@@ -734,7 +734,7 @@ Public Class frmTacCompare
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim ApExcel As Microsoft.Office.Interop.Excel.Application
         Dim ObjLibro As Microsoft.Office.Interop.Excel.Workbook
         Dim SheetLibro As Microsoft.Office.Interop.Excel.Worksheet

@@ -164,7 +164,7 @@ Partial Public Class frmViewTactic
             .RowsDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.AllCells
             .AutoResizeRows()
-            .DataSource = VariantType.Null
+            .DataSource = Nothing
             .DataSource = dt
             ' These columns only feed the total row's volume difference.
             .Columns("Base_Total_Vol").Visible = False

@@ -7,10 +7,6 @@ Imports Excel = Microsoft.Office.Interop.Excel
 Partial Public Class frmViewTactic
     Inherits frmParent
 
-    Private Const SRCCOPY As Integer = &HCC0020
-    Private Declare Function BitBlt Lib "gdi32.dll" (ByVal hdcDest As IntPtr, ByVal nXDest As Int32, _
-            ByVal nYDest As Int32, ByVal nWidth As Int32, ByVal nHeight As Int32, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, _
-            ByVal nYSrc As Int32, ByVal dwRop As Int32) As Long
     Sub ShowTacticForm(ByVal tacticaID As Integer)
         loadTacticID = tacticaID
     End Sub
@@ -395,7 +391,7 @@ Partial Public Class frmViewTactic
         formGraphics2.ReleaseHdc(dc2)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
 
         Dim oExcel As Excel.Application
         Dim oBook As Excel.Workbook
@@ -411,7 +407,7 @@ Partial Public Class frmViewTactic
         ' Every cell is written as text, so Excel receives strings, not numbers.
         For i = 0 To DataGridView1.RowCount - 2
             For j = 0 To DataGridView1.ColumnCount - 1
-                oSheet.Cells(i + 1, j + 1) = DataGridView1.Item(j, i).Value.ToString
+                oSheet.Cells(i + 1, j + 1) = Convert.ToString(DataGridView1.Item(j, i).Value)
 
             Next
         Next

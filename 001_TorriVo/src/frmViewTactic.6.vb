@@ -79,7 +79,7 @@ Partial Public Class frmViewTactic
             StoSenCond = StoSenCond.Substring(0, StoSenCond.Length - 3)
             ' Doubling apostrophes keeps a product code that contains one inside the SQL literal.
             Dim strSelect As String = "Select LATY_NUM, LONX_NUM   From VVSR_TAC  Where(TACTIC_ID = " & SqlNumber(cboTactic.SelectedValue) & ") and ref_prod = '" & Replace(CStr(cboProduct.SelectedValue), "'", "''") & "' and ( " & StoSenCond & ")"
-            Dim dtPP = QueryView(strSelect)
+            Dim dtPP = BD.QueryView(strSelect)
             Dim offset As Object()
             If dtPP.Rows.Count > 0 Then
                 ' The map is cleared only when rows come back. With no rows the previous zone

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class cr_new
+Partial Class CROverride
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -95,7 +95,7 @@ Partial Class cr_new
         Me.SaveOverrideToolStripMenuItem.Size = New System.Drawing.Size(98, 22)
         Me.SaveOverrideToolStripMenuItem.Text = "Save"
         '
-        'cr_new
+        'CROverride
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -105,8 +105,8 @@ Partial Class cr_new
         Me.Controls.Add(Me.NumericUpDown1)
         Me.Controls.Add(Me.MainMenu1)
         Me.Controls.Add(Me.DataGridView1)
-        Me.Name = "cr_new"
-        Me.Text = "cr_new"
+        Me.Name = "CROverride"
+        Me.Text = "CROverride"
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.MainMenu1.ResumeLayout(False)

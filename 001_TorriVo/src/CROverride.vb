@@ -1,4 +1,4 @@
-Public Class cr_new
+Public Class CROverride
     Dim outl_id As Integer
     ''' <summary>
     ''' Call this before the form is shown: Load builds its query from outl_id, which is otherwise
@@ -30,7 +30,7 @@ Public Class cr_new
 
 
 
-    Private Sub dgvData_CellEndEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvData_CellEndEdit(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellEndEdit
         ' Only rows tagged "Change" are written on save.
         DataGridView1.Rows(e.RowIndex).Tag = "Change"
     End Sub
@@ -43,8 +43,8 @@ Public Class cr_new
                     ' The invariant culture keeps "." as the decimal separator in the SQL text
                     ' whatever the user's locale. An empty Dist is saved as 0.
                     Dim rate As String = CDec(NZ(.Rows(i).Cells("Dist").Value, 0)).ToString(System.Globalization.CultureInfo.InvariantCulture)
-                    Dim fromId As Long = CLng(.Rows(i).Cells("BCGID").Value)
-                    Dim toId As Long = CLng(.Rows(i).Cells("ChainsTO").Value)
+                    Dim fromId As Long = CLng(.Rows(i).Cells("DORVANEX_ID").Value)
+                    Dim toId As Long = CLng(.Rows(i).Cells("TO").Value)
                     'TO
                     BD.QueryUpdate("update CR set CONV_RATE = " & rate & ", " & " OVR_Description= '" & Replace(.Rows(i).Cells("Descrip").Value & "", "'", "''") & "' where FR_OUTL_ID=" & fromId & _
                                    " and TO_OUTL_ID=" & toId)

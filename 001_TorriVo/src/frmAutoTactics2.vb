@@ -5,12 +5,21 @@ Imports QuabeRo.Utilitarios
 ''' For each checked store, files a new "Close" tactic under the chosen folder and subfolder, then
 ''' copies the store's attributes into it.
 ''' </summary>
-Public Class frmAutoTactics1
+Public Class frmAutoTactics2
+    Dim whereOUTL As String = ""
+
+    ''' <summary>
+    ''' Limits the store list to the outlets that the where clause selects, for example
+    ''' " ( OUTL_ID = 12 Or OUTL_ID = 15 )". Without it every outlet is listed.
+    ''' </summary>
+    Public Sub Ini_(ByVal where As String)
+        whereOUTL = where
+    End Sub
 
     Private Sub frmAutoTactics_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         ' Folders are the distinct non-empty Level1 values of tactics with positive IDs.
         FillComboBox(cboFolder, QueryView("select distinct Level1, Level1 from TACTIC where  TACTIC_ID>0 AND level1 <> '' order by Level1"), True, "")
-        DataGridView1.DataSource = QueryView("select OUTL_ID, OUTL_NAME, P1_BR_NAME from OUTL order by OUTL_ID")
+        DataGridView1.DataSource = QueryView("select OUTL_ID, OUTL_NAME, P1_BR_NAME from OUTL " & If(whereOUTL = "", "", "where " & whereOUTL & " ") & "order by OUTL_ID")
         Dim dgvcb As New DataGridViewCheckBoxColumn
         dgvcb.AutoSizeMode = DataGridViewAutoSizeColumnMode.ColumnHeader
         dgvcb.ThreeState = False
