@@ -1,0 +1,181 @@
+Imports System.Reflection
+
+''' <summary>
+''' The start and the main window: the licence check, Load on the small market, the window's
+''' controls over the map (read back from the map stand-in's recorded calls) and the map page's
+''' call-backs that write the database.
+''' </summary>
+Public Class MainWindowTests
+    Implements IDisposable
+
+    Private ReadOnly f As DORVANEXBrowser
+
+    ''' <summary>The window as the program creates it, past the licence check: what Load runs after verify.</summary>
+    Public Sub New()
+        TorriVo.My.MySettings.Default.Reset()
+        ApplicationName = "TorriVo MainWindowTests"
+        Logos_Dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "torrivo-logos")).FullName & IO.Path.DirectorySeparatorChar
+        f = New DORVANEXBrowser()
+    End Sub
+
+    Private Sub Loaded()
+        f.LoadMarket()
+        f.pushSettings()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        f.Dispose()
+    End Sub
+
+    Private Function Calls(name As String) As List(Of Object())
+        Return Utilities2.webBrowser.Document.Calls.Where(Function(c) c.Key = name).Select(Function(c) c.Value).ToList()
+    End Function
+
+    Private Sub Handler(name As String, ParamArray args() As Object)
+        GetType(DORVANEXBrowser).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, args)
+    End Sub
+
+    ''' <summary>Runs action while a timer answers the forms it opens (answer gets each open form).</summary>
+    Private Shared Sub WithForms(action As Action, answer As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   For Each o As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       answer(o)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub UnregisteredTheWindowCloses()
+        Dim key = "HKEY_CURRENT_USER\" & ApplicationName.Replace(" ", "_")
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree(ApplicationName.Replace(" ", "_"), False)
+        ' No key: the licence dialog is cancelled.
+        WithForms(Sub() f.Show(), Sub(o) If TypeOf o Is frmLicense Then CType(o, frmLicense).butCancel.PerformClick())
+        Assert.False(f.Visible)
+        Assert.Null(My.Computer.Registry.GetValue(key, "Key", Nothing))
+
+        ' A wrong key is stored, and refused.
+        Dim g As New DORVANEXBrowser()
+        WithForms(Sub() g.Show(), Sub(o)
+                                      Dim l = TryCast(o, frmLicense)
+                                      If l Is Nothing Then Exit Sub
+                                      l.txtUsername.Text = "tester"
+                                      l.txtKey.Text = "ABCDEFGH23456789"
+                                      l.butOK.PerformClick()
+                                  End Sub)
+        Assert.False(g.Visible)
+        Assert.Equal("ABCDEFGH23456789", My.Computer.Registry.GetValue(key, "Key", Nothing))
+        g.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub LoadFillsTheListsAndAsksForTheMarkers()
+        Loaded()
+        Dim outlets As Integer = BD.QueryView("select count(*) from OUTL").Rows(0)(0)
+        Assert.Equal(outlets, f.ComboIconOUTL.Items.Count)
+        Assert.Equal(outlets, Calls("createMarker").Count)
+        Assert.Contains(Calls("createMarker"), Function(a) a(1) = "103" AndAlso a(2) = 4.6455 AndAlso a(5) = "103")
+        Assert.Equal(4, f.cboLabel.Items.Count)
+        Assert.Equal({"GAS", "DSL", "T-C"}, f.DDLProduct.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray())
+        Assert.Single(Calls("CenterMap"))
+    End Sub
+
+    <Fact>
+    Public Sub FindAnOutletFiltersAndCentresTheMapOnThePick()
+        Loaded()
+        f.ComboIconOUTL.Text = "parque"
+        Handler("ComboIconOUTL_KeyUp", f.ComboIconOUTL, New KeyEventArgs(Keys.E))
+        Assert.Equal({"103 - ALFA Parque"}, f.ListBox1.Items.Cast(Of Object).Select(Function(i) i.ToString()).ToArray())
+        f.ListBox1.SelectedIndex = 0
+        Assert.Equal("103 - ALFA Parque", f.ComboIconOUTL.Text)
+        Assert.Equal(New Object() {4.6455, -74.0622, 0}, Calls("CenterMap").Last())
+        Assert.Equal(103, nSubjectNum)
+    End Sub
+
+    <Fact>
+    Public Sub ZoomButtonsMapTypeAndPreviousViewReachTheMap()
+        Loaded()
+        f.tsZoom14.PerformClick()
+        f.tsZoomMas.PerformClick()
+        Assert.Equal({14, 15}, Calls("zoomMap").Select(Function(a) CInt(a(0))).ToArray())
+        f.MapView.SelectedIndex = 1
+        Assert.Equal("SATELLITE", Calls("setMapType").Last()(0))
+        ' The page reports its centre; the view before the last move is the previous view.
+        f.MapCenter("(4.65, -74.05)")
+        f.MapCenter("4.66,-74.06")
+        f.PreviousViewToolStripMenuItem.PerformClick()
+        Assert.Equal(New Object() {4.65, -74.05}, Calls("CenterMap").Last().Take(2).Select(Function(v) Math.Round(CDbl(v), 4)).Cast(Of Object).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub AnActionRunsForTheOutlet()
+        Loaded()
+        f.selectCombo("101")
+        f.cboActions.SelectedItem = "T.A."
+        Handler("butOpen_Click", f.butOpen, EventArgs.Empty)
+        Dim ta = Application.OpenForms.OfType(Of FrmTradeArea).Single()
+        Assert.Equal(101, nSubjectNum)
+        ta.Close()
+        f.OUTL_Run_Action(102, "Relocate")
+        Assert.Equal(102, Calls("relocateMarker").Single()(0))
+        Assert.Equal("102 - ALFA Norte", f.ComboIconOUTL.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CallBacksOfTheMapWriteTheDatabase()
+        BD.QueryDelete("delete from AREAS_OUTL where AREA_ID=931")
+        BD.QueryDelete("delete from AREAS_COORDINATES where Area_ID=931")
+        BD.QueryInsert("insert into OUTL (OUTL_ID, OUTL_NAME) values (9301, 'mw test')")
+        BD.QueryInsert("insert into FLUJOS (ID, TrafficID) values (9301, 9301)")
+        f.SaveMarkerInPolygone("105,106", 931)
+        f.SavePolygone(4.64, -74.06, 931)
+        f.SavePolygone(4.65, -74.05, 931)
+        f.SaveLatLongFromAddress(9301, "4.7", "-74.1")
+        f.Save_Flujos_Moved(9301, "4.8", "-74.2")
+        f.SelectedHighwayPointsIni(2)
+        f.SelectedHighwayPoints(0, "4.1", "-74.1")
+        f.SelectedHighwayPoints(1, "4.2", "-74.2")
+        f.SelectedHighwayPointsFinish(Nothing, Nothing)
+
+        Assert.Equal(2, BD.QueryView("select count(*) from AREAS_OUTL where AREA_ID=931 and OUTL_ID in (105,106)").Rows(0)(0))
+        Assert.Equal("0 4.64,1 4.65", String.Join(",", BD.QueryView("select concat(SeqNum, ' ', round(Lat,2)) from AREAS_COORDINATES where Area_ID=931 order by SeqNum").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+        Assert.Equal("4.7 -74.1", BD.QueryView("select concat(LATY_NUM, ' ', LONX_NUM) from OUTL where OUTL_ID=9301").Rows(0)(0))
+        Assert.Equal("4.8 -74.2", BD.QueryView("select concat(LatiY, ' ', LongX) from FLUJOS where ID=9301").Rows(0)(0))
+        Assert.Equal("4.1 -74.1,4.2 -74.2", String.Join(",", BD.QueryView("select concat(lat, ' ', lon) from FLUJOS_COORDINATES where Traffic_ID=(select max(Traffic_ID) from FLUJOS_COORDINATES) order by SeqNum").Rows.Cast(Of DataRow).Select(Function(r) r(0))))
+        BD.QueryDelete("delete from OUTL where OUTL_ID=9301")
+        BD.QueryDelete("delete from FLUJOS where ID=9301")
+    End Sub
+
+    <Fact>
+    Public Sub InactivityAsksForThePassword()
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree(ApplicationName.Replace(" ", "_"), False)
+        ApplicationUserPassword = "secret"
+        timebomb = 300
+        Dim asked As Boolean = False
+        Try
+            ' The monitor starts before the licence check; while its dialog waits, the inactivity prompt comes.
+            WithForms(Sub() f.Show(), Sub(o)
+                                          If o.Text = "Inactivity Period" Then
+                                              asked = True
+                                              o.Controls.OfType(Of TextBox).First().Text = "secret"
+                                              o.AcceptButton.PerformClick()
+                                          ElseIf asked AndAlso TypeOf o Is frmLicense Then
+                                              CType(o, frmLicense).butCancel.PerformClick()
+                                          End If
+                                      End Sub)
+        Finally
+            timebomb = 900000
+        End Try
+        Assert.True(asked)
+        ' The right password turned the monitor on again.
+        Dim monitor As UserInactivityMonitoring.IInactivityMonitor = GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+        Assert.True(monitor.Enabled)
+        monitor.Enabled = False
+    End Sub
+End Class
