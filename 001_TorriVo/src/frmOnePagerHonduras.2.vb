@@ -9,6 +9,10 @@ Partial Public Class frmOnePagerHonduras
     Dim comboBox_ As ComboBox
     Dim myRadioButton As RadioButton
     Dim dr As System.Data.DataRow
+    Dim dt As System.Data.DataTable
+    Dim myOutlID As Integer
+    Dim myTacticID As Integer
+    Dim IS_THIS_A_TACTIC As Boolean
     Dim tabComboDORVANEX As System.Data.DataTable
 
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument

@@ -24,7 +24,7 @@ Public Module Demand
         Dim DMDinDMD As New DataSet
         Dim OUTL As New DataSet
         OUTL = BCGbd.BD.queryDataSet("Select * From OUTL;")
-        DMDinDMD = BCGbd.BD.queryDataSet("Select DMD_ID,POPULATION_CNT,EMP_CNT,CST_Demand,LATY_NUM,LONX_NUM from D;")
+        DMDinDMD = BCGbd.BD.queryDataSet("Select DMD_ID,POPULATION_CNT,EMP_CNT,CST_Demand,LATY_NUM,LONX_NUM,GAS_Demand,SUPER_DEMAND from D;")
         Dim OutlVol, DmdVol As Double
         Dim Indx As String
         Dim ProdD As String()
@@ -112,7 +112,7 @@ Public Module Demand
                 Dim total As Double = 0, DMDjk As Double = 0, Dsk As Double = 0
                 For j = 0 To DMDinDMD.Tables(0).Rows.Count - 1
                     DMDjk = 0
-                    Dsk = Ole_Operations.Distance(DMDinDMD.Tables(0).Rows(j).Item("LONX_NUM"), DMDinDMD.Tables(0).Rows(j).Item("LATY_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LONX_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LATY_NUM"))
+                    Dsk = Funciones_Distancia.Distance(DMDinDMD.Tables(0).Rows(j).Item("LONX_NUM"), DMDinDMD.Tables(0).Rows(j).Item("LATY_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LONX_NUM"), DMD_VVSR.Tables(0).Rows(k).Item("LATY_NUM"))
                     ' Demand points farther than 10 add nothing. NZ counts a null demand as 0.
                     If Dsk <= 10 Then
                         Dim exp_dist As Double = Math.Exp(Dsk * DmdAttract)

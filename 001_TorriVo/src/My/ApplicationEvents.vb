@@ -10,7 +10,7 @@ Namespace My
 
             ApplicationEmpresaUser = My.Settings.User_Empresa
             UserID = My.Settings.User_ID
-            ApplicationUserPassword = My.Settings.User_Password
+            ApplicationUserPassword = System.Configuration.ConfigurationManager.AppSettings("ApplicationUserPassword")
         End Sub
 
     End Class
