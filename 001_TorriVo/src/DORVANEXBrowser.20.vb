@@ -297,7 +297,8 @@ Partial Public Class DORVANEXBrowser
             Case "Data"
                 OnePagerToolStripMenuItem_Click(Me, EventArgs.Empty)
             Case "Photo"
-                Dim f As New MyPhotos
+                Dim f As New frmPhotos
+                f.iniID(outletId)
                 f.Show()
             Case "T.A."
                 Dim f As New FrmTradeArea
@@ -479,11 +480,6 @@ Partial Public Class DORVANEXBrowser
         previousZoom = CenterZoom
         Last_Lat = lat
         Last_Lon = lon
-    End Sub
-
-    ''' <summary>An outlet's new position (found from its address or dragged to it).</summary>
-    Public Sub SaveLatLongFromAddress(ByVal Id As Integer, ByVal lat As String, ByVal lon As String) Implements IMapControlInteractable.SaveLatLongFromAddress
-        ExecuteParams("update OUTL set LATY_NUM=@p0, LONX_NUM=@p1 where OUTL_ID=@p2", Val(lat), Val(lon), Id)
     End Sub
 
     ''' <summary>An outlet's marker was picked: it becomes the outlet of the combo.</summary>
