@@ -84,6 +84,30 @@ Public Class MainWindowTests
         Assert.Equal(4, f.cboLabel.Items.Count)
         Assert.Equal({"GAS", "DSL", "T-C"}, f.DDLProduct.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray())
         Assert.Single(Calls("CenterMap"))
+        f.DDLProduct.DropDownItems(1).PerformClick()
+        Assert.Equal(2, ActiveProduct)
+        Assert.Equal(1, Calls("setsinMarca").Single()(0))
+    End Sub
+
+    <Fact>
+    Public Sub LabelsAndLabelThemeRedrawTheMarkers()
+        Loaded()
+        f.chbLabelsBoth.Checked = True
+        Assert.Equal("103 - ALFA Parque", Calls("createMarker").Last(Function(a) a(1) = "103")(5))
+        f.chbThematichMarker.Checked = True
+        Assert.Equal("#013ADF", Calls("createMarker").Last(Function(a) a(1) = "101")(8))
+        Assert.Equal(6, Application.OpenForms.OfType(Of frmThematic).Single().lvLegend.Items.Count)
+        f.chbThematichMarker.Checked = False
+        Assert.Empty(Application.OpenForms.OfType(Of frmThematic))
+    End Sub
+
+    <Fact>
+    Public Sub MapFunctionsPanelOpensAndCloses()
+        Handler("Map_Fnt_Click", f.Map_Fnt, EventArgs.Empty)
+        Assert.Equal("<<", f.Map_Fnt.Text)
+        Assert.Single(Application.OpenForms.OfType(Of Frm_Map_Functions))
+        Handler("Map_Fnt_Click", f.Map_Fnt, EventArgs.Empty)
+        Assert.Empty(Application.OpenForms.OfType(Of Frm_Map_Functions))
     End Sub
 
     <Fact>
