@@ -350,7 +350,7 @@ Partial Public Class DORVANEXBrowser
         End Try
     End Function
 
-    Private Sub ArmarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArmarToolStripMenuItem.Click
+    Private Sub ArmarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ArmarToolStripMenuItem.Click, ArmarImagenDelMapaToolStripMenuItem.Click
         webBrowser.Document.InvokeScript("startPhotoMap")
     End Sub
 
@@ -388,7 +388,7 @@ Partial Public Class DORVANEXBrowser
         ' SelectedIndex is −1 and this throws. The element must hold numeric text to convert to
         ' Integer.
         Dim MYID As Integer = OUTL_ID(ComboIconOUTL.SelectedIndex)
-        Dim frm2 As New frmOnePAGERColombia
+        Dim frm2 As New frmOnePAGER
         frm2.iniID(MYID)
         frm2.Show()
 

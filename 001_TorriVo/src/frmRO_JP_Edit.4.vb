@@ -174,16 +174,13 @@ Partial Public Class frmRO_JP_Edit
 
     Private Sub Set_Error_Mesages()
 
-        QCONTROL_JP.LogicChecks_Japan(dt)
+        QCONTROL_JP.LogicChecks_Japan(dr)
 
         With DataGridView1
             .Columns.Clear()
             .RowCount = QCONTROL_JP.Error_Index_JP
             .ColumnCount = 2 'llena la Grilla con los errores encontrados
             .Columns(0).Width = 450
-
-            'esta columa almacena la propiedad Tag del control 
-            .Columns(1).Width = 0
 
             For Each oDataGridRow As DataGridViewRow In .Rows
                 oDataGridRow.Cells(0).Value = QCONTROL_JP.Errorlist_JP(oDataGridRow.Index, 1)
