@@ -3,10 +3,11 @@ Imports System.IO
 Imports System.Net
 Imports Ionic.Zip
 Imports MySql.Data.MySqlClient
+Imports QuabeRo
 
 ''' <summary>
 ''' Handlers of the Market, Query, Support and DORVANEXBOX menu items that the window lacked, and
-''' the map's answer to Find Address.
+''' the start of the map's routing for frmRouting.
 ''' </summary>
 Partial Public Class DORVANEXBrowser
 
@@ -32,6 +33,24 @@ Partial Public Class DORVANEXBrowser
         ' Scaled down to the printable width, keeping its proportions.
         Dim scale As Single = Math.Min(1, e.MarginBounds.Width / mapImage.Width)
         e.Graphics.DrawImage(mapImage, e.MarginBounds.Left, e.MarginBounds.Top, mapImage.Width * scale, mapImage.Height * scale)
+    End Sub
+
+    ''' <summary>
+    ''' Asks the map for the first route of Funciones_Distancia.tbCalcRoute (frmRouting fills it);
+    ''' SaveCalRout asks for the others, one per answer of the map, for tactic tacID.
+    ''' </summary>
+    Public Sub StartRouting(ByVal tacID As Integer)
+        i_address = 0
+        Dim args2(7) As Object
+        args2(0) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("lat1")
+        args2(1) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("lon1")
+        args2(2) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("LATY_NUM")
+        args2(3) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("LONX_NUM")
+        args2(4) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("fromID")
+        args2(5) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("ToID")
+        args2(6) = tacID
+        args2(7) = False
+        webBrowser.Document.InvokeScript("obtenerRutaDistance", args2)
     End Sub
 
     Private Sub SQLQueryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SQLQueryToolStripMenuItem.Click
@@ -149,23 +168,6 @@ Partial Public Class DORVANEXBrowser
         If Photos_Dir.ToUpper.StartsWith("HTTP") Then Return WEB_Exist(photo & ".JPG") OrElse WEB_Exist(photo & ".jpg")
         Return File.Exists(photo & ".JPG") OrElse File.Exists(photo & ".jpg")
     End Function
-
-    ''' <summary>
-    ''' The map page's answer to frmFindAddress: the position found for the address. The map is
-    ''' centred there; for an outlet (Id not 0) the position is stored in OUTL.
-    ''' </summary>
-    Public Sub SaveLatLongFromAddress(ByVal Id As Integer, ByVal lat As String, ByVal lon As String) Implements MISAVEL.WebControlInWinforms.IMapControlInteractable.SaveLatLongFromAddress
-        If Id <> 0 Then
-            Using cn As New MySqlConnection(BD.getConnecionString), cmd As New MySqlCommand("update OUTL set LATY_NUM=@lat, LONX_NUM=@lon where OUTL_ID=@id", cn)
-                cmd.Parameters.AddWithValue("@lat", Val(lat))
-                cmd.Parameters.AddWithValue("@lon", Val(lon))
-                cmd.Parameters.AddWithValue("@id", Id)
-                cn.Open()
-                cmd.ExecuteNonQuery()
-            End Using
-        End If
-        webBrowser.Document.InvokeScript("CenterMap", New Object() {Val(lat), Val(lon)})
-    End Sub
 
     ''' <summary>The hidden price-sheet box: "..." picks the Excel file to load.</summary>
     Private Sub butOpenOldXLS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles butOpenOldXLS.Click

@@ -2,8 +2,8 @@ Imports BCGbd
 ''' <summary>
 ''' Finds an address on the map. Picking an outlet puts its address in the box; Find asks the
 ''' map page to geocode the address (FindAddress, with the outlet's OUTL_ID, or 0 for a typed
-''' address). The page answers through the main window's SaveLatLongFromAddress, which centres
-''' the map there and, for an outlet, stores the position found in OUTL.
+''' address). The page shows the place found and answers through the main window's
+''' SaveLatLongFromAddress, which stores an outlet's position in OUTL.
 ''' </summary>
 Public Class frmFindAddress
 

@@ -1,10 +1,12 @@
 Imports BCGbd
+Imports QuabeRo
 Imports MySql.Data.MySqlClient
 ''' <summary>
 ''' Road distances for the competitor pairs (CR) of one tactic, through the map: Start hands the
-''' pairs to Funciones_Distancia and asks the map for the first route (obtenerRutaDistance).
-''' The map answers each route through the main window's SaveCalRout, which stores the distance,
-''' asks for the next pair, and after the last one uploads CR and runs the tactic's simulation.
+''' pairs to Funciones_Distancia and the main window asks the map for the first route
+''' (StartRouting). The map answers each route through the window's SaveCalRout, which stores
+''' the distance, asks for the next pair, and after the last one uploads CR and runs the tactic's
+''' simulation.
 ''' </summary>
 Public Class frmRouting
     Private tacticID As Integer
@@ -43,18 +45,7 @@ Public Class frmRouting
         End If
         Funciones_Distancia.tbCalcRouteCR = QueryTactic("select TACTIC_ID,FR_OUTL_ID,TO_OUTL_ID,CONV_RATE,GM, ORIG_CR from CR where TACTIC_ID=@tac")
 
-        ' SaveCalRout goes on from i_address, one pair per answer of the map.
-        i_address = 0
-        Dim args2(7) As Object
-        args2(0) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("lat1")
-        args2(1) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("lon1")
-        args2(2) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("LATY_NUM")
-        args2(3) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("LONX_NUM")
-        args2(4) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("fromID")
-        args2(5) = Funciones_Distancia.tbCalcRoute.Rows(i_address).Item("ToID")
-        args2(6) = tacticID
-        args2(7) = False
-        Utilities2.webBrowser.Document.InvokeScript("obtenerRutaDistance", args2)
+        DORVANEXBrowser.StartRouting(tacticID)
     End Sub
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
