@@ -1,0 +1,145 @@
+Imports System.Reflection
+Imports TorriVo
+''' <summary>The Market, Query and Support menu items of the main window (issue 5), through its handlers.</summary>
+Public Class MenuWindowTests
+    Private Shared Function NewWindow() As Object
+        Return Activator.CreateInstance(GetType(frmQueryBuilder).Assembly.GetType("TorriVo.DORVANEXBrowser"))
+    End Function
+
+    Private Shared Sub Click(w As Object, handler As String, Optional e As EventArgs = Nothing)
+        w.GetType().GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(w, New Object() {Nothing, If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Sub Outlet(id As Integer)
+        BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID=" & id)
+        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM) VALUES (" & id & ", 'Mnu " & id & "', 10.5, -66.9)")
+    End Sub
+
+    Private Shared Function TempFolder() As String
+        Dim d = IO.Path.Combine(IO.Path.GetTempPath(), "mnu" & Guid.NewGuid.ToString("N")) & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    <Fact>
+    Public Sub SwitchMarketClosesTheOtherFormsButKeepsTheAboutBox()
+        Dim w = NewWindow()
+        Dim other As New LanguageTranslator
+        other.Show()
+        Dim about As New DORVANEXAboutBox
+        about.Show()
+        Dialogs.Answer(Sub() Click(w, "CambiarMercadoToolStripMenuItem_Click"), DialogResult.Yes)
+        Assert.True(other.IsDisposed)
+        Assert.False(about.IsDisposed)
+        Assert.True(Utilitarios.SwitchingModels)
+        about.Close()
+        Utilitarios.SwitchingModels = False
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAsksAndThenSavesTheMapState()
+        Dim w = NewWindow()
+        w.GetType().GetField("Last_Lat", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(w, 4.65!)
+        Dim e As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Dialogs.Answer(Sub() Click(w, "DORVANEXBrowser_FormClosing", e), DialogResult.No)
+        Assert.True(e.Cancel)
+        e = New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Dialogs.Answer(Sub() Click(w, "DORVANEXBrowser_FormClosing", e), DialogResult.Yes)
+        Assert.False(e.Cancel)
+        Assert.Equal(4.65, CDbl(Val(TorriVo.My.MySettings.Default.Last_Lat)), 5)
+    End Sub
+
+    <Fact>
+    Public Sub CalculateBAScoresTheBrandAgainstTheMarket()
+        BD.QueryDelete("DELETE FROM VVSR WHERE BR_NAME='TERPEL'")
+        BD.QueryDelete("DELETE FROM VVSR_TAC WHERE BR_NAME='TERPEL'")
+        BD.QueryInsert("INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol) VALUES (95901, 1, 'TERPEL', 1000), (95902, 1, 'TERPEL', 3000), (95901, 2, 'TERPEL', 500)")
+        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol, CALC_VOL, Fac_SCR) VALUES (1, 95901, 1, 'TERPEL', 1000, 1000, 50), (1, 95902, 1, 'TERPEL', 3000, 3000, 50), (1, 95901, 2, 'TERPEL', 500, 500, 50)")
+        Dialogs.Answer(Sub() Click(NewWindow(), "CalculateBAToolStripMenuItem_Click"))
+        For Each k In {1, 2}
+            Dim mkt = BD.QueryView("SELECT Sum(Survey_Vol), Count(OUTL_ID) FROM VVSR WHERE Survey_Vol>0 AND Ref_Prod=" & k).Rows(0)
+            Dim vol = If(k = 1, 4000.0, 500.0), n = If(k = 1, 2, 1)
+            Dim share = 100 * vol / CDbl(mkt(0)), eff = Math.Min(32, 16 * (vol / CDbl(mkt(0))) / (n / CDbl(mkt(1))))
+            Dim ba = BD.QueryView("SELECT Total_Vol, N_Sites, MS, Mkt_Efft, BA_SCR FROM BA_CALC_TB WHERE BR_NAME='TERPEL' AND Ref_Prod=" & k).Rows(0)
+            Assert.Equal({vol, n}, {CDbl(ba(0)), CDbl(ba(1))})
+            Assert.Equal(share, CDbl(ba(2)), 3)
+            Assert.Equal(eff / 16, CDbl(ba(3)), 3)
+            ' One site: the plain ba score, 8.5 x sqrt(10 x share + 10) + market efficiency.
+            If n = 1 Then Assert.Equal(Math.Round(8.5 * Math.Sqrt(10 * share + 10) + eff), CDbl(ba(4)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub IEPatchRaisesTheScriptLimitInTheRegistry()
+        Dialogs.Answer(Sub() Click(NewWindow(), "IEPatchToolStripMenuItem_Click"))
+        Assert.Equal(-1, CInt(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\Microsoft\Internet Explorer\Styles", "MaxScriptStatements", 0)))
+    End Sub
+
+    <Fact>
+    Public Sub CheckPhotosListsTheOutletsWithoutAndWithPhotos()
+        Outlet(95601) : Outlet(95602)
+        Dim folder = TempFolder()
+        IO.File.WriteAllText(folder & "95601A.jpg", "") : IO.File.WriteAllText(folder & "95601C.jpg", "")
+        MainModule.Photos_Dir = folder
+        TorriVo.My.MySettings.Default.SettingPermissFolder = folder
+        Dim w = NewWindow()
+        Dialogs.Answer(Sub() Click(w, "CheckPhotosToolStripMenuItem_Click"))
+        Dialogs.Answer(Sub() Click(w, "CheckExistingPhotosToolStripMenuItem_Click"))
+        Dim missing = IO.File.ReadAllText(folder & "Missing_Photos.txt"), existing = IO.File.ReadAllText(folder & "Existing_Photos.txt")
+        Assert.Contains("95602: Mnu 95602", missing)
+        Assert.DoesNotContain("95601:", missing)
+        Assert.Contains("95601: Mnu 95601 | AC", existing)
+        Assert.DoesNotContain("95602:", existing)
+    End Sub
+
+    <Fact>
+    Public Sub ZipFilesPacksThePickedFiles()
+        Dim folder = TempFolder()
+        IO.File.WriteAllText(folder & "mnu1.txt", "one") : IO.File.WriteAllText(folder & "mnu2.txt", "two")
+        NewWindow().ZipFiles(New String() {folder & "mnu1.txt", folder & "mnu2.txt"}, folder & "pack.zip")
+        Dim zip = IO.File.ReadAllText(folder & "pack.zip")
+        Assert.StartsWith("PK", zip)
+        Assert.Contains("mnu1.txt", zip)
+        Assert.Contains("mnu2.txt", zip)
+    End Sub
+
+    <Fact>
+    Public Sub LoadPhotosSendsTheFilesToTheFtpServer()
+        Dim served = TempFolder(), folder = TempFolder()
+        IO.File.WriteAllText(folder & "95601B.jpg", "photo")
+        Dim server = Process.Start(New ProcessStartInfo("/usr/bin/python3", "-m pyftpdlib -i 127.0.0.1 -p 2121 -w -d " & served) With {.UseShellExecute = False, .RedirectStandardError = True})
+        Try
+            Threading.Thread.Sleep(1500)
+            NewWindow().UploadFiles(New String() {folder & "95601B.jpg"}, "ftp://127.0.0.1:2121/", "anonymous", "mnu")
+            Assert.Equal("photo", IO.File.ReadAllText(served & "95601B.jpg"))
+        Finally
+            server.Kill()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RoutingAsksTheMapForTheFirstRouteOfTheTactic()
+        Outlet(95701) : Outlet(95702)
+        BD.QueryDelete("DELETE FROM CR WHERE TACTIC_ID=9571")
+        BD.QueryInsert("INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) VALUES (9571, 95701, 95702, 1), (9571, 95701, 95701, 0)")
+        Dim f As Form = Activator.CreateInstance(GetType(frmQueryBuilder).Assembly.GetType("TorriVo.frmRouting"))
+        CObj(f).ini_(9571)
+        f.Show()
+        CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+        f.Close()
+        Dim c = Utilities2.webBrowser.Document.Calls.Last
+        Assert.Equal("obtenerRutaDistance", c.Key)
+        Assert.Equal({10.5, -66.9, 10.5, -66.9, 95701, 95702, 9571, 0}, c.Value.Select(Function(v) CDbl(v)).ToArray)
+    End Sub
+
+    <Fact>
+    Public Sub CreateKMLWritesTheOutletsAsPointsOfInterest()
+        Outlet(95801)
+        Dim folder = TempFolder()
+        Dim w = NewWindow()
+        w.GetType().GetField("KML_DIR", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(w, folder)
+        Dialogs.Answer(Sub() Click(w, "CreateKMLWithOUTLToolStripMenuItem_Click"))
+        Dim kml = IO.File.ReadAllText(folder & "OUTL_POI.kml")
+        Assert.Contains("<Placemark><name>95801</name><description>Mnu 95801 - </description><Point><coordinates>-66.9,10.5,0</coordinates></Point></Placemark>", kml)
+    End Sub
+End Class
