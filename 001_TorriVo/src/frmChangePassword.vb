@@ -1,9 +1,7 @@
-Imports System.Configuration
 ''' <summary>
-''' Changes the password of the signed-in user. The program's start reads
-''' ApplicationUserPassword from the settings file (TorriVo.exe.config, appSettings); this form
-''' checks the current password against it, writes the new one there and sets the global, so the
-''' inactivity check asks for the new password at once.
+''' Changes the password of the signed-in user. The program's start reads ApplicationUserPassword
+''' from the settings (User_Password); this form checks the current password against it, saves
+''' the new one there and sets the global, so the inactivity check asks for the new one at once.
 ''' </summary>
 Public Class frmChangePassword
     Private myUserId As Integer
@@ -27,14 +25,8 @@ Public Class frmChangePassword
             Exit Sub
         End If
 
-        Dim config As Configuration = ConfigurationManager.OpenExeConfiguration(GetType(frmChangePassword).Assembly.Location)
-        If config.AppSettings.Settings("ApplicationUserPassword") Is Nothing Then
-            config.AppSettings.Settings.Add("ApplicationUserPassword", txtNewPassword.Text)
-        Else
-            config.AppSettings.Settings("ApplicationUserPassword").Value = txtNewPassword.Text
-        End If
-        config.Save(ConfigurationSaveMode.Modified)
-        ConfigurationManager.RefreshSection("appSettings")
+        My.Settings.User_Password = txtNewPassword.Text
+        My.Settings.Save()
         ApplicationUserPassword = txtNewPassword.Text
 
         MsgBox(Translated_Str("Password changed"))

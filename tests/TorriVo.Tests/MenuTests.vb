@@ -1,4 +1,3 @@
-Imports System.Configuration
 Imports TorriVo
 ''' <summary>The Market, Query and Support menus of the main window (issue 5).</summary>
 Public Class MenuTests
@@ -40,8 +39,7 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub ChangePasswordWritesTheSettingsFileOnlyWithTheRightPassword()
-        Dim exe = GetType(frmChangePassword).Assembly.Location
+    Public Sub ChangePasswordSavesTheNewPasswordOnlyAfterTheRightOne()
         Util_Functions.ApplicationUserPassword = "old"
         Dim f As New frmChangePassword
         f.setUserId(7)
@@ -54,10 +52,9 @@ Public Class MenuTests
         f.txtOldPassword.Text = "old"
         Dialogs.Answer(Sub() f.Button1.PerformClick())
         Assert.Equal("new1", Util_Functions.ApplicationUserPassword)
-        Dim config = ConfigurationManager.OpenExeConfiguration(exe)
-        Assert.Equal("new1", config.AppSettings.Settings("ApplicationUserPassword").Value)
-        config.AppSettings.Settings("ApplicationUserPassword").Value = ""
-        config.Save()
+        ' The start reads the password from here.
+        Assert.Equal("new1", TorriVo.My.MySettings.Default.User_Password)
+        TorriVo.My.MySettings.Default.User_Password = ""
     End Sub
 
     <Fact>
