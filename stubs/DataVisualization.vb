@@ -390,9 +390,12 @@ Namespace System.Windows.Forms.DataVisualization.Charting
                     End If
                     Dim text = If(p.Label <> "", p.Label, If(p.IsValueShownAsLabel, p.YValues(0).ToString("#,##0"), ""))
                     If text <> "" Then
+                        Dim size = g.MeasureString(text, Font)
                         Dim at As New PointF(pts(i).X + rad + 4, pts(i).Y - rad - 14)
+                        ' A smart label that would leave the plot area goes to the other side of its point.
+                        If s.SmartLabelStyle.Enabled AndAlso at.X + size.Width > r.Right Then at.X = pts(i).X - rad - 4 - size.Width
+                        If s.SmartLabelStyle.Enabled AndAlso at.Y < r.Top Then at.Y = pts(i).Y + rad
                         If s.SmartLabelStyle.Enabled AndAlso s.SmartLabelStyle.CalloutStyle = LabelCalloutStyle.Box Then
-                            Dim size = g.MeasureString(text, Font)
                             Using pen As New Pen(s.SmartLabelStyle.CalloutLineColor, s.SmartLabelStyle.CalloutLineWidth)
                                 g.DrawLine(pen, pts(i).X + rad * 0.7F, pts(i).Y - rad * 0.7F, at.X, at.Y + size.Height)
                                 g.DrawRectangle(pen, at.X, at.Y, size.Width, size.Height)

@@ -562,7 +562,7 @@ Public Class frmQuad1
         For p = 0 To mycurve.NPts - 1
             Dim pt As PointPair = mycurve.Points(p)
             ' Create a text label from the point's tag
-            Dim text As New TextObj(CStr(pt.Tag), pt.X, pt.Y + sc, CoordType.AxisXY2Scale, AlignH.Left, AlignV.Center)
+            Dim text As New TextObj(CStr(pt.Tag), pt.X, pt.Y + sc, CoordType.AxisXYScale, AlignH.Left, AlignV.Center)
 
             With text
                 .ZOrder = ZOrder.H_BehindAll
@@ -583,7 +583,7 @@ Public Class frmQuad1
         For p = 0 To mycurve.NPts - 1
             Dim pt As PointPair = mycurve.Points(p)
             ' Create an empty text label at the point
-            Dim text As New TextObj("", pt.X, pt.Y + sc, CoordType.AxisXY2Scale, AlignH.Left, AlignV.Center)
+            Dim text As New TextObj("", pt.X, pt.Y + sc, CoordType.AxisXYScale, AlignH.Left, AlignV.Center)
 
             With text
                 .ZOrder = ZOrder.H_BehindAll

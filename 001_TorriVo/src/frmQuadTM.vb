@@ -218,7 +218,7 @@ Public Class frmQuadTM
                 For i = 0 To dt1.Rows.Count - 1
                     ' X is the per-outlet sum of Loc_Vol and Y the sum of Calc_Vol over products 1
                     ' and 2. Only outlets with positive volume are included.
-                    Dim SqlString As String = "Select VVSR.OUTL_ID,CLIENT_ID, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, sum(" & Vol_field & ") As Calc_Vol1, FAC_SCR ,  sum(Loc_Vol) as Loc_Vol,(select avg(sum1) from (select sum(Loc_Vol) as sum1 from VVSR where (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as`AVG`, VVSR.OUTL_NAME" _
+                    Dim SqlString As String = "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, sum(" & Vol_field & ") As Calc_Vol1, FAC_SCR ,  sum(Loc_Vol) as Loc_Vol,(select avg(sum1) from (select sum(Loc_Vol) as sum1 from VVSR where (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as`AVG`, VVSR.OUTL_NAME" _
                     & " " _
                     & " From VVSR " _
                     & "INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID " _
@@ -241,7 +241,7 @@ Public Class frmQuadTM
 
                 Dim dt1 As DataTable = BCGbd.BD.queryDataTable(SqlString)
 
-                SqlString = "Select VVSR.OUTL_ID,CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & Vol_field & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, ((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, VVSR.OUTL_NAME, VVSR.FL_VOL, " _
+                SqlString = "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & Vol_field & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, ((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, VVSR.OUTL_NAME, VVSR.FL_VOL, " _
                 & " VVSR.PRICE_VOL, VVSR.OPER_VOL " _
                 & " From " _
                 & "  VVSR " _
@@ -259,7 +259,7 @@ Public Class frmQuadTM
 
                 dt1 = BCGbd.BD.queryDataTable(SqlString)
 
-                SqlString = "Select VVSR.OUTL_ID,CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & Vol_field & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, ((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, VVSR.OUTL_NAME, VVSR.FL_VOL, " _
+                SqlString = "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & Vol_field & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, ((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, VVSR.OUTL_NAME, VVSR.FL_VOL, " _
                 & " VVSR.PRICE_VOL, VVSR.OPER_VOL " _
                 & " From " _
                 & "  VVSR " _

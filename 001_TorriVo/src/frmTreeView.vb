@@ -479,7 +479,8 @@ Partial Public Class frmTreeView
         Dim found As Boolean = False
         found = Web_Exist(fileName)
         If found = True Then
-            Dim foto As New MyPhotos
+            Dim foto As New frmPhotos
+            foto.iniID(nSubjectOUTL)
             foto.Show()
 
         ElseIf found = False Then

@@ -1,4 +1,4 @@
-Module Honduras_Var
+Public Module Honduras_Var
     ''' <summary>
     ''' These module-level fields hold the state of one scoring run. Two runs at the same time would
     ''' overwrite each other's outlet values.

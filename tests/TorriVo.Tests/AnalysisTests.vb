@@ -1,43 +1,40 @@
 Imports System.Reflection
-Imports System.Windows.Forms.DataVisualization.Charting
+Imports MSChart = System.Windows.Forms.DataVisualization.Charting
+Imports Syncfusion.Windows.Forms.Chart
 Imports TorriVo
 Imports ZedGraph
 
-''' <summary>The Analyze menu's screens on a small market: gas outlets 9001-9004 of AZUL and PUMA.</summary>
+''' <summary>
+''' The Analyze menu's screens on the small market (gas: ALFA 101-103, BRAVO 104-105, CIMA 106;
+''' average CALC_VOL 29,317). Outlets 9001-9009 are this class's own and are removed after each test.
+''' </summary>
 Public Class AnalysisTests
-    ' Outlet, brand, type of operation, LOC_VOL, CALC_VOL, Fac_SCR. The average CALC_VOL is 200:
-    ' 9001 low potential / high performance, 9002 high / high, 9003 low / low, 9004 high / low.
-    Private Shared ReadOnly Outlets(,) As Object = {{9001, "AZUL", 1, 100, 300, 80}, {9002, "AZUL", 3, 300, 250, 60},
-                                                   {9003, "PUMA", 1, 50, 100, 40}, {9004, "PUMA", 3, 350, 150, 20}}
+    Implements IDisposable
 
     Public Sub New()
         Model = "LAGAS"
         Language = "English"
-        Market_Name = "TESTMKT"
+        Market_Name = "Small Market"
         Logos_Dir = IO.Path.GetTempPath() & "analysis_logos/"
         IO.Directory.CreateDirectory(Logos_Dir)
         Using b As New Bitmap(16, 16)
             b.Save(Logos_Dir & "Pumpicon.bmp")
         End Using
         Utilities2.webBrowser = New MapBrowser
-        BD.QueryDelete("DELETE FROM VVSR")
-        BD.QueryDelete("DELETE FROM Brand")
-        BD.QueryDelete("DELETE FROM PRODS")
-        BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 9001 AND 9009")
-        BD.QueryInsert("INSERT INTO SETTINGS (VOLUME_UNIT) SELECT 'Gal' FROM DUAL WHERE NOT EXISTS (SELECT 1 FROM SETTINGS)")
-        BD.QueryInsert("INSERT INTO PRODS (Ref_Prod, PROD_NAME, Abreviacion, CLIENT_NAME, Modeled) VALUES (1,'Gasolina','GAS','AZUL',1)")
-        BD.QueryInsert("INSERT INTO Brand (BR_NAME, Ref_Prod, Total_Vol, N_Sites) VALUES ('AZUL',1,550,2),('PUMA',1,250,2)")
-        For i = 0 To 3
-            Add(Outlets(i, 0), Outlets(i, 1), Outlets(i, 2), Outlets(i, 3), Outlets(i, 4), Outlets(i, 5))
-        Next
+        Utilities2.AREAS_ID = 0
     End Sub
 
-    Private Shared Sub Add(id As Integer, brand As String, typeOp As Integer, locVol As Double, calcVol As Double, fac As Double)
-        BD.QueryInsert(String.Format("INSERT INTO VVSR (OUTL_ID, Ref_Prod, OUTL_NAME, BR_NAME, TYPE_OF_OPERATION, LOC_VOL, CALC_VOL, OPER_VOL, Fac_SCR, Merch_SCR) " &
-                                     "VALUES ({0},1,'Site {0}','{1}',{2},{3},{4},{4},{5},{5})", id, brand, typeOp, locVol, calcVol, fac))
-        BD.QueryInsert(String.Format("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, P1_BR_NAME, P1_VOL, TYPE_OF_OPERATION, P1_OFFR_ANS, JEFE_ZONA_ID, LATY_NUM, LONX_NUM, " &
-                                     "SALES_TWO_YEARS_AGO, SALES_LAST_YEAR, ACCESSIBILITY_RATING, SERV_ATM) VALUES ({0},'Site {0}','{1}',{4},{2},1,7,4.{0},-74.{0},{3},{5},{5},{2} MOD 3)",
-                                     id, brand, typeOp, locVol, calcVol, fac))
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+            f.Close()
+        Next
+        BD.QueryDelete("DELETE FROM VVSR WHERE OUTL_ID BETWEEN 9001 AND 9009")
+        BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 9001 AND 9009")
+    End Sub
+
+    Private Shared Sub AddVVSR(id As Integer, brand As String, locVol As Double, calcVol As Double, fac As Double)
+        BD.QueryInsert(String.Format("INSERT INTO VVSR (OUTL_ID, Ref_Prod, OUTL_NAME, BR_NAME, TYPE_OF_OPERATION, LOC_VOL, CALC_VOL, OPER_VOL, Fac_SCR) " &
+                                     "VALUES ({0},1,'Site {0}','{1}',1,{2},{3},{3},{4})", id, brand, locVol, calcVol, fac))
     End Sub
 
     Private Shared Function Ctl(Of T)(f As Control, name As String) As T
@@ -49,98 +46,117 @@ Public Class AnalysisTests
     End Sub
 
     Private Shared Function Points(curve As CurveItem) As String
-        Return String.Join(" ", Enumerable.Range(0, curve.NPts).Select(Function(i) curve(i).X & "," & curve(i).Y))
+        Return String.Join(" ", Enumerable.Range(0, curve.NPts).Select(Function(i) Math.Round(curve(i).X) & "," & Math.Round(curve(i).Y)))
     End Function
 
-    Private Shared Function Grid(f As Control, name As String) As String
-        Return String.Join(" | ", Ctl(Of DataGridView)(f, name).Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(",", r.Cells.Cast(Of DataGridViewCell).Select(Function(c) c.FormattedValue))))
+    ''' <summary>The grid's rows as shown (cells joined by ";"), or only the named columns.</summary>
+    Private Shared Function Grid(f As Control, name As String, ParamArray columns As String()) As String
+        Dim g = Ctl(Of DataGridView)(f, name)
+        Dim cols = If(columns.Length > 0, columns, g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name).ToArray())
+        Return String.Join(" | ", g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(";", cols.Select(Function(c) r.Cells(c).FormattedValue))))
     End Function
 
     <Fact>
     Public Sub QuadAnalysisPlotsEachBrandAgainstTheAverageLinesAndAClickCentresTheMap()
-        Using f As New frmQuad1
-            f.Show()
-            Dim brands = Ctl(Of CheckedListBox)(f, "CheckedListBox1")
-            Assert.Equal({"AZUL"}, brands.CheckedItems.Cast(Of String))
-            Handler(f, "Button1_Click_1") ' Select all
-            Handler(f, "Button1_Click")
-            Dim pane = Ctl(Of ZedGraphControl)(f, "zg1").GraphPane
-            Assert.Equal("100,300 300,250", Points(pane.CurveList("AZUL")))
-            Assert.Equal("50,100 350,150", Points(pane.CurveList("PUMA")))
-            Assert.Equal("0,200 175,200 700,200", Points(pane.CurveList("Avg Loc Vol- 200")))
-            Assert.Equal("200,0 200,150 200,600", Points(pane.CurveList("Avg Actual Vol- 200")))
-            Assert.Equal(400, pane.XAxis.Scale.Max)
+        Dim f As New frmQuad1
+        f.Show()
+        Dim brands = Ctl(Of CheckedListBox)(f, "CheckedListBox1")
+        Assert.Equal({"ALFA"}, brands.CheckedItems.Cast(Of String)) ' The client's brand.
+        Handler(f, "Button1_Click_1") ' Select all
+        Handler(f, "Button1_Click")
+        Dim pane = Ctl(Of ZedGraphControl)(f, "zg1").GraphPane
+        Assert.Equal("48100,43700 32000,29100 29700,27000", Points(pane.CurveList("ALFA")))
+        Assert.Equal("22200,20200", Points(pane.CurveList("CIMA")))
+        Assert.Equal("0,29317 24050,29317 96200,29317", Points(pane.CurveList("Avg Loc Vol- 29,317")))
+        Assert.Equal("29317,0 29317,21850 29317,87400", Points(pane.CurveList("Avg Actual Vol- 29,317")))
+        Assert.Equal(58633, Math.Round(pane.XAxis.Scale.Max))
 
-            Dim pt = pane.GeneralTransform(100, 300, CoordType.AxisXYScale)
-            Handler(f, "zedGraphControl2_MouseClick", New MouseEventArgs(MouseButtons.Left, 1, CInt(pt.X), CInt(pt.Y), 0))
-            Dim centre = Utilities2.webBrowser.Document.Calls.Last()
-            Assert.Equal("CenterMap", centre.Key)
-            Assert.Equal({4.9001, -74.9001}, centre.Value.Select(Function(v) Math.Round(CDbl(v), 4)))
-        End Using
+        Dim pt = pane.GeneralTransform(48100, 43700, CoordType.AxisXYScale)
+        Handler(f, "zedGraphControl2_MouseClick", New MouseEventArgs(MouseButtons.Left, 1, CInt(pt.X), CInt(pt.Y), 0))
+        Dim centre = Utilities2.webBrowser.Document.Calls.Last()
+        Assert.Equal("CenterMap", centre.Key)
+        Assert.Equal({4.6512, -74.0583}, centre.Value.Select(Function(v) Math.Round(CDbl(v), 4)))
     End Sub
 
     <Fact>
     Public Sub QuadAnalysisByTMDrawsTheTMsDealerAndCompanyOutlets()
-        BD.QueryDelete("DELETE FROM LK WHERE LK_GRP_NAME='JEFE_ZONA'")
-        BD.QueryInsert("INSERT INTO LK (BASE_CODE, LK_GRP_NAME, CODE_NAME) VALUES (7,'JEFE_ZONA','TM Siete')")
-        Using f As New frmQuadTM
-            f.Show()
-            Handler(f, "Button1_Click")
-            Dim pane = Ctl(Of ZedGraphControl)(f, "zg1").GraphPane
-            Assert.Equal("100,300", Points(pane.CurveList(" Dealer Blue")))
-            Assert.Equal("300,250", Points(pane.CurveList("Company - Black")))
-        End Using
+        Dim f As New frmQuadTM
+        f.Show()
+        Handler(f, "Button1_Click")
+        Dim pane = Ctl(Of ZedGraphControl)(f, "zg1").GraphPane
+        Assert.Equal("48100,43700 32000,29100", Points(pane.CurveList(" Dealer Blue")))
+        Assert.Equal("29700,27000", Points(pane.CurveList("Company - Black")))
     End Sub
 
     <Fact>
-    Public Sub QuadByBrandGroupsTheBrandsByQuadrantAndAButtonListsTheQuadrantsOutlets()
-        Add(9005, "AZUL", 1, 150, 320, 50)
-        Add(9006, "PUMA", 1, 224, 224, 50) ' On the new average: the bounds are strict, so it falls in no quadrant.
-        Using f As New frmQuadAllBrands
-            f.Show()
-            ' Average CALC_VOL 224: 9001 and 9005 low potential / high performance.
-            Assert.Equal("AZUL,2,100,620,112.7", Grid(f, "DataGridView1"))
-            Assert.Equal("AZUL,1,50,250,45.5", Grid(f, "DataGridView2"))
-            Assert.Equal("PUMA,1,50,100,40", Grid(f, "DataGridView3"))
-            Assert.Equal("PUMA,1,50,150,60", Grid(f, "DataGridView4"))
-            Handler(f, "Button1_Click")
-            Dim list = Application.OpenForms.OfType(Of frmQuadList).Single()
-            Assert.Equal("Low Potencial / High Performance", list.Text)
-            Assert.Equal({9001, 9005}, Ctl(Of DataGridView)(list, "DataGridView1").Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CInt(r.Cells("OUTL_ID").Value)))
-            list.Close()
-        End Using
+    Public Sub QuadByBrandGroupsTheBrandsOfEachQuadrantAndAButtonListsItsOutlets()
+        AddVVSR(9001, "ALFA", 40000, 34100, 5)
+        AddVVSR(9002, "ALFA", 30000, 30000, 5) ' On the new average, 30,000: the bounds are strict, so in no quadrant.
+        Dim f As New frmQuadAllBrands
+        f.Show()
+        Dim products = Ctl(Of ComboBox)(f, "cboProducts")
+        products.SelectedIndex = 1 ' The user picks a product: gas, after diesel.
+        products.SelectedIndex = 0
+        Assert.Equal("", Grid(f, "DataGridView1"))
+        Assert.Equal("ALFA;2;66.7;77,800;78 | BRAVO;1;50;36,100;64.6", Grid(f, "DataGridView2"))
+        Assert.Equal(3, Ctl(Of DataGridView)(f, "DataGridView3").RowCount)
+        Assert.Equal("ALFA;1;33.3;29,100;29.2", Grid(f, "DataGridView4"))
+        Handler(f, "Button2_Click")
+        Dim list = Application.OpenForms.OfType(Of frmQuadList).Single()
+        Assert.Equal("High Potencial / High Performance", list.Text)
+        Assert.Equal("101 | 9,001 | 104", Grid(list, "DataGridView1", "OUTL_ID"))
     End Sub
 
     <Fact>
-    Public Sub VariableDetailByBrandAveragesTheScoresAndVariablesPerBrandAndMarket()
-        Using f As New Frm_FAC_MERCH
-            f.Show()
-            Assert.Equal("AZUL,2,275,70,0,0,0,0,70,0,0,0,0 | PUMA,2,125,30,0,0,0,0,30,0,0,0,0 | MARKET,4,200,50,0,0,0,0,50,0,0,0,0", Grid(f, "DataGridView1"))
-            Ctl(Of ComboBox)(f, "Variables").SelectedIndex = 1
-            Assert.Equal("Var P Comer", Ctl(Of DataGridView)(f, "DataGridView1").Columns(3).Name)
-            Assert.Equal("50", Ctl(Of DataGridView)(f, "DataGridView1").Rows(0).Cells("Cajero %").FormattedValue)
-        End Using
+    Public Sub VariableDetailByBrandAveragesTheScoresAndVariablesOfEachBrandAndTheMarket()
+        Dim f As New Frm_FAC_MERCH
+        f.Show()
+        Assert.Equal("CIMA;1;20,200;8;3;5;3 | ALFA;3;33,267;6.7;4;4;3.7 | BRAVO;2;27,950;6.5;4.5;3.5;3.5 | MARKET;6;29,317;6.8;4;4;3.5",
+                     Grid(f, "DataGridView1", "Brand", "# EDS", "Vol Actual", "Var Fac", "Acc", "Apa", "Vis"))
+        Ctl(Of ComboBox)(f, "Variables").SelectedIndex = 1
+        Assert.Equal("BRAVO;6.5", Grid(f, "DataGridView1", "Brand", "Var P Comer").Split("|"c)(0).Trim())
     End Sub
 
     <Fact>
     Public Sub DataVisualizationGivesTheChartPumasBubblesAndTheAverageLines()
-        Using f As New Form1DataVisualization
-            f.Show()
-            Dim chart = f.Controls.OfType(Of Chart).Single()
-            Assert.Equal("50,100,40,9003 350,150,20,9004", String.Join(" ", chart.Series(0).Points.Select(Function(p) p.XValue & "," & String.Join(",", p.YValues) & "," & p.Tag)))
-            Assert.Equal("9003 / Site 9003", chart.Series(0).Points(0).Label)
-            Assert.Equal("200,0 200,200 200,350", String.Join(" ", chart.Series("Vert_line").Points.Select(Function(p) p.XValue & "," & p.YValues(0))))
-            Assert.Equal("0,200 200,200 350,200", String.Join(" ", chart.Series("Horiz_line").Points.Select(Function(p) p.XValue & "," & p.YValues(0))))
-        End Using
+        AddVVSR(9003, "PUMA", 45000, 40000, 60)
+        AddVVSR(9004, "PUMA", 9000, 8100, 30) ' Average CALC_VOL now 28,000.
+        Dim f As New Form1DataVisualization
+        f.Show()
+        Dim chart = f.Controls.OfType(Of MSChart.Chart).Single()
+        Assert.Equal("45000,40000,60,9003 9000,8100,30,9004", String.Join(" ", chart.Series(0).Points.Select(Function(p) p.XValue & "," & String.Join(",", p.YValues) & "," & p.Tag)))
+        Assert.Equal("9003 / Site 9003", chart.Series(0).Points(0).Label)
+        Assert.Equal("28000,0 28000,28000 28000,48100", String.Join(" ", chart.Series("Vert_line").Points.Select(Function(p) p.XValue & "," & p.YValues(0))))
+        Assert.Equal("0,28000 28000,28000 48100,28000", String.Join(" ", chart.Series("Horiz_line").Points.Select(Function(p) p.XValue & "," & p.YValues(0))))
+    End Sub
+
+    <Fact>
+    Public Sub BubbleChartGivesTheChartTheBrandsCompanyAndDealerBubblesAndAClickShowsThePointsTip()
+        Dim f As New FormSyncfusion
+        f.Show()
+        Assert.Equal("ALFA", Ctl(Of ComboBox)(f, "cboBrand").Text)
+        Handler(f, "Button1_Click")
+        Dim chart = Ctl(Of ChartControl)(f, "ChartControl1")
+        Dim pts = Function(s As String) String.Join(" ", chart.Series(s).Points.Select(Function(p) p.X & "," & String.Join(",", p.YValues)))
+        Assert.Equal("48100,43700,7 32000,29100,8", pts("Company"))
+        Assert.Equal("29700,27000,5", pts("Dealer"))
+        Assert.Equal("29317,0 29317,29317 29317,43700", pts("LOC_VOL_AVG"))
+        Assert.Equal("101", chart.Series("Company").Styles(0).Text)
+
+        Ctl(Of ComboBox)(f, "cboAction").SelectedIndex = 0 ' None: the tip
+        Dim region As New ChartRegion With {.SeriesIndex = 1, .PointIndex = 0}
+        Handler(f, "ChartControl1_ChartRegionClick", New ChartRegionMouseEventArgs(region, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+        Assert.True(chart.Series("Dealer").FancyToolTip.Visible)
     End Sub
 
     <Fact>
     Public Sub TrendDrawsEachBrandsSalesOverTheYears()
-        Using f As New frmTrend
-            f.Show()
-            Dim pane = Ctl(Of ZedGraphControl)(f, "zg1").GraphPane
-            Assert.Equal("1,400 2,140 3,550", Points(pane.CurveList("AZUL")))
-            Assert.Equal("1,400 2,60 3,250", Points(pane.CurveList("PUMA")))
-        End Using
+        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, P1_BR_NAME, SALES_TWO_YEARS_AGO, SALES_LAST_YEAR, P1_VOL) VALUES (9005,'T1','TRENDY',1000,1500,2000),(9006,'T2','TRENDY',500,700,900)")
+        Dim f As New frmTrend
+        f.Show()
+        Dim pane = Ctl(Of ZedGraphControl)(f, "zg1").GraphPane
+        Assert.Equal("1,1500 2,2200 3,2900", Points(pane.CurveList("TRENDY")))
+        Assert.Equal("1,0 2,0 3,97000", Points(pane.CurveList("ALFA")))
+        Assert.Equal("ALFA", pane.CurveList(0).Label.Text)
     End Sub
 End Class
