@@ -37,6 +37,7 @@ Public Class AnalysisTests
         Next
         BD.QueryDelete("DELETE FROM VVSR WHERE OUTL_ID BETWEEN 9001 AND 9009")
         BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 9001 AND 9009")
+        Utilities2.AREAS_ID = 0
     End Sub
 
     Private Shared Sub AddVVSR(id As Integer, brand As String, locVol As Double, calcVol As Double, fac As Double)
