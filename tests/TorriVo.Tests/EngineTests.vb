@@ -1,3 +1,6 @@
+Imports System.Reflection
+Imports TorriVo
+
 ''' <summary>
 ''' The scoring engine (QuabeRo) and the tactic run. A LAGAS market of its own near (-33.9, 18.4):
 ''' outlets 96001 and 96002 in the base case; tactic 9601 closes 96002 and adds 96003.
@@ -8,6 +11,7 @@ Public Class EngineTests
     Private ReadOnly saved As String() = {"SETTINGS", "MKT", "PRODS"}
     Private ReadOnly before As New List(Of DataTable)
     Private ReadOnly model As String = QuabeRo.Utilitarios.Model
+    Private ReadOnly atcf As Integer = TorriVo.My.MySettings.Default.ATCF
 
     Public Sub New()
         For Each t In saved
@@ -24,6 +28,7 @@ Public Class EngineTests
             BD.UpdateDataTable(now, saved(i))
         Next
         QuabeRo.Utilitarios.Model = model
+        TorriVo.My.MySettings.Default.ATCF = atcf
     End Sub
 
     Private Shared Sub Exec(ParamArray sql() As String)
@@ -34,9 +39,11 @@ Public Class EngineTests
 
     Private Shared Sub Market(model As String)
         QuabeRo.Utilitarios.Model = model
+        ' Road distances are asked for, as the market's load sets ATCF from AsTheCrowFlies=0.
+        TorriVo.My.MySettings.Default.ATCF = 0
         If BD.QueryView("SELECT * FROM SETTINGS").Rows.Count = 0 Then Exec("INSERT INTO SETTINGS (RUNNNG_TACTIC) VALUES (0)")
         If BD.QueryView("SELECT * FROM MKT").Rows.Count = 0 Then Exec("INSERT INTO MKT (VERSION) VALUES (5)")
-        Exec("UPDATE SETTINGS SET AsTheCrowFlies=0, RUNNNG_TACTIC=1",
+        Exec("UPDATE SETTINGS SET AsTheCrowFlies=0, RUNNNG_TACTIC=0",
              "UPDATE MKT SET VERSION=5, COUNTRY_FIT=0, GAS_PRICE_ATTD_GRD1_AVG=10, GAS_ATTD_GRD1_HI_PCT=1.1, GAS_ATTD_GRD1_LO_PCT=0.9, PRODUCT_RATIO_GAS_GRD1=1, SERVICE_RATIO_ATTD_GAS=1, AVG_FREEZER_DOOR_CNT=1, AVG_REFRIGERATOR_DOOR_CNT=1, AVG_OPEN_CASE_WIDTH=1",
              "INSERT INTO PRODS (Ref_Prod, Modeled, Closed_Prod) VALUES (1,1,1),(2,0,0),(3,0,0),(4,0,0) ON DUPLICATE KEY UPDATE Modeled=VALUES(Modeled), Closed_Prod=VALUES(Closed_Prod)",
              "DELETE FROM VVSR WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM OUTL WHERE OUTL_ID BETWEEN 96001 AND 96009",
@@ -46,7 +53,7 @@ Public Class EngineTests
              "INSERT INTO OUTL (OUTL_ID, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME) VALUES (96001,'A',-33.9,18.4,1,3000,'X'),(96002,'B',-33.905,18.405,1,800,'X')",
              "INSERT INTO VVSR (OUTL_ID, Ref_Prod, OUTL_NAME, BR_NAME, LATY_NUM, LONX_NUM, Survey_Vol, CALC_VOL, Traffic_SCR, Fac_SCR, BA_SCR, BC_SCR, Price_SCR, Merch_SCR, Area_SCR) " &
              "VALUES (96001,1,'A','X',-33.9,18.4,3000,3000,10,10,100,1,10,10,100),(96002,1,'B','X',-33.905,18.405,800,800,100,100,100,1,100,100,100)",
-             "INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, RAN) VALUES (9601,'engine test',0)",
+             "INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, RAN) VALUES (9601,'engine test','Engine','Tests',0)",
              "INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME) VALUES (9601,96001,1,'A',-33.9,18.4,1,3000,'X'),(9601,96002,3,'B',-33.905,18.405,1,800,'X')",
              "INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, Tac_Type, OUTL_NAME, LATY_NUM, LONX_NUM, P1_OFFR_ANS, P1_VOL, P1_BR_NAME, ACCESSIBILITY_RATING, VISIBILITY_RATING, APPEARANCE_RATING, LOTFRONT, GAS_ATTD_GRD1_PRICE, ADDRESS1_TRAFFIC, HOURS_OPEN_MON_FRI) " &
              "VALUES (9601,96003,2,'C',-33.895,18.395,1,0,'X',4,4,4,10,10,10000,24)",
@@ -57,16 +64,37 @@ Public Class EngineTests
         Return BD.QueryView("SELECT " & col & " FROM VVSR_TAC WHERE TACTIC_ID=9601 AND Ref_Prod=1 AND OUTL_ID=" & outl).Rows(0)(0)
     End Function
 
-    Private Shared Function Run(runMany As Boolean) As Boolean
-        Dim ok As Boolean
-        Dialogs.Answer(Sub() ok = QuabeRo.Modelo.Run_INI_Convenience_ratings(New Form, New ToolStripProgressBar, New ToolStripStatusLabel, 9601, runMany, 0, "English"))
-        Return ok
+    Private Shared Function Tactic(nodes As TreeNodeCollection) As TreeNode
+        For Each n As TreeNode In nodes
+            If n.Level = 3 AndAlso n.Tag = 9601 Then Return n
+            Dim inner = Tactic(n.Nodes)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>
+    ''' Opens the tactic window, right-clicks tactic 9601 in its tree and answers Yes to Run (or,
+    ''' with the tactic checked, to Run Selected); tells whether the tactic ran.
+    ''' </summary>
+    Private Shared Function Run(Optional selected As Boolean = False) As Boolean
+        MainModule.Language = "English"
+        Dim f As New Ejecutar_Estrategia
+        Dialogs.Answer(Sub()
+                           f.Show()
+                           Dim n = Tactic(f.TreeView1.Nodes)
+                           f.GetType().GetMethod("TreeView1_NodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, New TreeNodeMouseClickEventArgs(n, MouseButtons.Right, 1, 0, 0)})
+                           n.Checked = selected
+                           f.GetType().GetMethod(If(selected, "RunSelectedToolStripMenuItem1_Click", "EjecutarToolStripMenuItem_Click"), BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
+                           f.Close()
+                       End Sub, DialogResult.Yes)
+        Return CInt(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9601").Rows(0)(0)) = 1
     End Function
 
     <Fact>
-    Public Sub TacticRunWritesVvsrTacAndCr()
+    Public Sub TacticRunFromTheWindowWritesVvsrTacAndCr()
         Market("LAGAS")
-        Assert.True(Run(True))
+        Assert.True(Run())
         ' The new outlet's pairs: no road route is found here, so each keeps its straight line.
         Dim cr = BD.QueryView("SELECT * FROM CR WHERE TACTIC_ID=9601 AND FR_OUTL_ID<>TO_OUTL_ID")
         Assert.Equal(4, cr.Rows.Count)
@@ -80,13 +108,12 @@ Public Class EngineTests
         Assert.True(added > 0)
         Assert.Equal(3000 + 800, Vol(96001) + added, 0)
         Assert.Equal(3000, Vol(96001, "CALC_VOL"), 6)
-        Assert.Equal(1, CInt(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9601").Rows(0)(0)))
-        ' A batch (runMany) keeps the market locked; a single run frees it.
-        Assert.Equal(1, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
-        ' More traffic at the new outlet, a better access (facility 22 against 10) at the changed one.
+        Assert.Equal(0, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
+        ' Run Selected, after more traffic at the new outlet and a better access (facility 22
+        ' against 10) at the changed one; the batch frees the market at its end.
         Dim calc = Vol(96003, "CALC_VOL")
-        Exec("UPDATE OUTL_TAC SET ADDRESS1_TRAFFIC=20000 WHERE OUTL_ID=96003", "UPDATE OUTL_TAC SET ACCESSIBILITY_RATING=4 WHERE OUTL_ID=96001")
-        Assert.True(Run(False))
+        Exec("UPDATE OUTL_TAC SET ADDRESS1_TRAFFIC=20000 WHERE OUTL_ID=96003", "UPDATE OUTL_TAC SET ACCESSIBILITY_RATING=4 WHERE OUTL_ID=96001", "UPDATE TACTIC SET RAN=0 WHERE TACTIC_ID=9601")
+        Assert.True(Run(True))
         Assert.True(Vol(96003, "CALC_VOL") > calc)
         Assert.Equal(3000 * 22 / 10, Vol(96001, "CALC_VOL"), 6)
         Assert.Equal(0, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
@@ -101,7 +128,7 @@ Public Class EngineTests
         Try
             For Each mkt In {"NAGAS", "JPCST", "CLSUPER", "HOCST"}
                 Market(mkt)
-                Assert.True(Run(False), mkt)
+                Assert.True(Run(), mkt)
                 Dim scored = If(mkt = "NAGAS", 96001, 96003)
                 Assert.True(Vol(scored, "Fac_SCR") > 0 And Vol(scored, "Price_SCR") > 0, mkt)
                 Assert.Equal(0, Vol(96002))
@@ -112,6 +139,15 @@ Public Class EngineTests
             Next
             BD.UpdateDataTable(aside, "VVSR")
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub ASecondStartFindsTheMarketLocked()
+        Market("LAGAS")
+        Exec("UPDATE SETTINGS SET RUNNNG_TACTIC=1")
+        Dialogs.Shown.Clear()
+        Assert.False(Run())
+        Assert.Contains(Dialogs.Shown, Function(m) m.Contains("Another user is running a tactic"))
     End Sub
 
     <Fact>
