@@ -482,6 +482,11 @@ Partial Public Class DORVANEXBrowser
         Last_Lon = lon
     End Sub
 
+    ''' <summary>An outlet's new position (found from its address or dragged to it).</summary>
+    Public Sub SaveLatLongFromAddress(ByVal Id As Integer, ByVal lat As String, ByVal lon As String) Implements IMapControlInteractable.SaveLatLongFromAddress
+        ExecuteParams("update OUTL set LATY_NUM=@p0, LONX_NUM=@p1 where OUTL_ID=@p2", Val(lat), Val(lon), Id)
+    End Sub
+
     ''' <summary>An outlet's marker was picked: it becomes the outlet of the combo.</summary>
     Public Sub selectCombo(ByVal outlet As String) Implements IMapControlInteractable.selectCombo
         selectOutlet(Val(outlet))
