@@ -9,4 +9,4 @@ flock 9
 bash scripts/db.sh torrivo_test
 mysql -uroot torrivo_test < tests/TorriVo.Tests/SmallMarket.sql
 dotnet build TorriVo.slnx -nologo -v:q
-xvfb-run -a dotnet test tests/TorriVo.Tests/TorriVo.Tests.vbproj --no-build -nologo "$@"
+xvfb-run -a dotnet test tests/TorriVo.Tests/TorriVo.Tests.vbproj --no-build -nologo --blame-hang-timeout 3min --blame-hang-dump-type none "$@"
