@@ -75,6 +75,16 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub AKeyOffTheMaskOrTheAlphabetIsRefused()
+        Dim l As New License
+        ' None; too short; "I" is not in the alphabet; a check that does not fit; the mask's "-" missing.
+        For Each k In {"", "ABC", "ABCDEFGH2345678I", "ABCDEFGH23456789"}
+            Assert.False(l.IsGoodKey("TorriVo", "tester", k, "&&&&&&&&&&&&&&&&", "0123456789ABCDEFGHJKLMNPQRSTUVWXYZ"))
+        Next
+        Assert.False(l.IsGoodKey("TorriVo", "tester", "ABCDXEFGH", "&&&&-&&&&", "0123456789ABCDEFGHJKLMNPQRSTUVWXYZ"))
+    End Sub
+
+    <Fact>
     Public Sub LoadFillsTheListsAndAsksForTheMarkers()
         Loaded()
         Dim outlets As Integer = BD.QueryView("select count(*) from OUTL").Rows(0)(0)
