@@ -10,7 +10,7 @@ Namespace My
 
             ApplicationEmpresaUser = My.Settings.User_Empresa
             UserID = My.Settings.User_ID
-            ApplicationUserPassword = System.Configuration.ConfigurationManager.AppSettings("ApplicationUserPassword")
+            ApplicationUserPassword = My.Settings.User_Password
         End Sub
 
     End Class

@@ -392,6 +392,18 @@ Namespace My
                 Me("User_ID") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property User_Password() As String
+            Get
+                Return CType(Me("User_Password"),String)
+            End Get
+            Set
+                Me("User_Password") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
