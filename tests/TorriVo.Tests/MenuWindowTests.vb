@@ -39,6 +39,8 @@ Public Class MenuWindowTests
     <Fact>
     Public Sub ClosingAsksAndThenSavesTheMapState()
         Dim w = NewWindow()
+        ' As in a registered run, past the licence check of the start.
+        w.GetType().GetField("VersionUnregister", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(w, False)
         w.GetType().GetField("Last_Lat", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(w, 4.65!)
         Dim e As New FormClosingEventArgs(CloseReason.UserClosing, False)
         Dialogs.Answer(Sub() Click(w, "DORVANEXBrowser_FormClosing", e), DialogResult.No)
@@ -47,6 +49,22 @@ Public Class MenuWindowTests
         Dialogs.Answer(Sub() Click(w, "DORVANEXBrowser_FormClosing", e), DialogResult.Yes)
         Assert.False(e.Cancel)
         Assert.Equal(4.65, CDbl(Val(TorriVo.My.MySettings.Default.Last_Lat)), 5)
+    End Sub
+
+    <Fact>
+    Public Sub PrintAsksForThePrinterThenPrintsTheMap()
+        Dim asked As Boolean = False
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Text = "Print")
+                                   If d IsNot Nothing Then asked = True : d.DialogResult = DialogResult.OK : d.Close()
+                               End Sub
+        timer.Start()
+        ' No printer is installed here, so the map's page stops at the printer.
+        Dim ex = Assert.Throws(Of TargetInvocationException)(Sub() Click(NewWindow(), "tsmPrint_Click"))
+        timer.Dispose()
+        Assert.True(asked)
+        Assert.IsType(Of Printing.InvalidPrinterException)(ex.InnerException)
     End Sub
 
     <Fact>
