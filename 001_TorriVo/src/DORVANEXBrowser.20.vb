@@ -297,7 +297,8 @@ Partial Public Class DORVANEXBrowser
             Case "Data"
                 OnePagerToolStripMenuItem_Click(Me, EventArgs.Empty)
             Case "Photo"
-                Dim f As New MyPhotos
+                Dim f As New frmPhotos
+                f.iniID(outletId)
                 f.Show()
             Case "T.A."
                 Dim f As New FrmTradeArea
