@@ -1122,7 +1122,7 @@ Public Class Ejecutar_Estrategia
             BD.QueryDelete("Delete From OUTL_TAC Where TACTIC_ID=" + MY_TACTIC_ID.ToString)
             BD.QueryDelete("Delete From VVSR_TAC Where TACTIC_ID=" + MY_TACTIC_ID.ToString)
             BD.QueryDelete("Delete From TACTIC Where TACTIC_ID=" + MY_TACTIC_ID.ToString)
-            TreeView1.Nodes.Remove(Nodetodelete)
+            Nodetodelete.Remove()
 
         End If
         CopyTacticTable.Dispose()

@@ -236,7 +236,7 @@ Public Class frmQuadTM_Tactic1
                     " Where TACTIC_ID= " & myTacID & ")"
                     ' For Gas & DSL, each outlet's volumes for products 1 and 2 are summed into
                     ' one point, and FAC_SCR is averaged over those rows.
-                    mySelect = "SELECT  VVSR_TAC.OUTL_ID ,  Client_ID , VVSR_TAC.OUTL_NAME, " & _
+                    mySelect = "SELECT  VVSR_TAC.OUTL_ID ,  o1.Client_ID , VVSR_TAC.OUTL_NAME, " & _
                     " convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, AVG(FAC_SCR) as FAC_SCR, " & _
                      " Sum(VVSR_TAC.LOC_Vol) AS `Loc_Vol`,   " & _
                      " Sum(VVSR_TAC.CALC_AFT_CIERRE) as Calc_Vol1    " & _
@@ -260,7 +260,7 @@ Public Class frmQuadTM_Tactic1
                 myDatareader = queryDataTable(sql2)
 
                 Dim mySelect As String = _
-                               "Select VVSR.OUTL_ID ,CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & avgField & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, " & _
+                               "Select VVSR.OUTL_ID ,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & avgField & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, " & _
                                "((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, " & _
                                "VVSR.OUTL_NAME, VVSR.FL_VOL, " & _
                                " VVSR.PRICE_VOL, VVSR.OPER_VOL " & _
@@ -281,7 +281,7 @@ Public Class frmQuadTM_Tactic1
                 ' Black curve is operation type 3 when "ALL" is chosen. With a specific type, this
                 ' query uses the same type as the blue one.
                 Dim mySelect3 As String = _
-                                "Select VVSR.OUTL_ID,CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & avgField & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, " & _
+                                "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & avgField & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, " & _
                     "((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, " & _
                     "VVSR.OUTL_NAME, VVSR.FL_VOL, " & _
                      " VVSR.PRICE_VOL, VVSR.OPER_VOL " & _

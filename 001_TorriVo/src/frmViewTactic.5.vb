@@ -453,27 +453,32 @@ Partial Public Class frmViewTactic
 
     ''' <summary>
     ''' Copies the control's on-screen pixels. Parts that are covered or off screen come out as
-    ''' whatever is shown there.
+    ''' whatever is shown there. Where the system has no gdi32 (Mono), the control draws itself
+    ''' into the bitmap.
     ''' </summary>
     Function CaptureControl(ByVal c As Control) As Bitmap
         Dim bmp As New Bitmap(c.Width - 0, c.Height)
-        Using gr As Graphics = c.CreateGraphics()
-            Using grBmp = Graphics.FromImage(bmp)
-                Dim dc1 As IntPtr = gr.GetHdc()
-                Try
-                    ' GetHdc locks each Graphics object until ReleaseHdc. The nested Finally
-                    ' blocks release both handles in reverse order even if BitBlt fails.
-                    Dim dc2 As IntPtr = grBmp.GetHdc()
+        Try
+            Using gr As Graphics = c.CreateGraphics()
+                Using grBmp = Graphics.FromImage(bmp)
+                    Dim dc1 As IntPtr = gr.GetHdc()
                     Try
-                        BitBlt(dc2, 0, 0, c.Width, c.Height, dc1, 0, 0, SRCCOPY)
+                        ' GetHdc locks each Graphics object until ReleaseHdc. The nested Finally
+                        ' blocks release both handles in reverse order even if BitBlt fails.
+                        Dim dc2 As IntPtr = grBmp.GetHdc()
+                        Try
+                            BitBlt(dc2, 0, 0, c.Width, c.Height, dc1, 0, 0, SRCCOPY)
+                        Finally
+                            grBmp.ReleaseHdc(dc2)
+                        End Try
                     Finally
-                        grBmp.ReleaseHdc(dc2)
+                        gr.ReleaseHdc(dc1)
                     End Try
-                Finally
-                    gr.ReleaseHdc(dc1)
-                End Try
+                End Using
             End Using
-        End Using
+        Catch ex As Exception When TypeOf ex Is EntryPointNotFoundException Or TypeOf ex Is DllNotFoundException
+            c.DrawToBitmap(bmp, New Rectangle(0, 0, c.Width, c.Height))
+        End Try
         Return bmp
     End Function
 

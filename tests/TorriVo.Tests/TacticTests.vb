@@ -3,8 +3,8 @@ Imports TorriVo
 
 ''' <summary>
 ''' The tactic window and the tactic result screens, on a small market of three outlets (7101-7103,
-''' brands TACBR1/TACBR2) and two tactics: 7101 alters 7101 and adds 7103 as a new build, 7102 closes
-''' 7102.
+''' brands TACBR1/TACBR2) and two tactics in folder TacFolder/TacSub: 7101 alters 7101 and adds 7103
+''' as a new build, 7102 closes 7102.
 ''' </summary>
 Public Class TacticTests
     Shared Sub New()
@@ -12,7 +12,7 @@ Public Class TacticTests
         MainModule.Language = "English"
         MainModule.Market_Name = "TacMarket"
         MainModule.Logos_Dir = IO.Path.GetTempPath()
-        For Each logo In {"INDEPENDIENTE.BMP", "PUMPICON.BMP"}
+        For Each logo In {"INDEPENDIENTE.BMP", "PUMPICON.BMP", "Pumpicon.bmp"}
             Using b As New Bitmap(16, 16)
                 b.Save(IO.Path.Combine(MainModule.Logos_Dir, logo))
             End Using
@@ -25,14 +25,14 @@ Public Class TacticTests
         For Each t In {"TACTIC", "OUTL_TAC", "VVSR_TAC", "CR"}
             BD.QueryDelete("DELETE FROM " & t & " WHERE TACTIC_ID BETWEEN 7101 AND 7199")
         Next
-        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, P1_BR_NAME, LATY_NUM, LONX_NUM) VALUES (7101,'Tac Alpha','TACBR1',10.01,-84.01),(7102,'Tac Beta','TACBR2',10.02,-84.02),(7103,'Tac Gamma','TACBR1',10.03,-84.03)")
-        BD.QueryInsert("INSERT IGNORE INTO PRODS (Ref_Prod, PROD_NAME, Abreviacion, Modeled) VALUES (1,'Gasoline','GAS',1)")
-        BD.QueryInsert("INSERT IGNORE INTO TAC_DESCRIPTION (Code, Abbrev) VALUES (1,'B'),(2,'N'),(3,'C')")
-        BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, RAN) VALUES (7101,'TacTest One','TacFolder','TacSub',1),(7102,'TacTest Two','TacFolder','TacSub',1)")
-        BD.QueryInsert("INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, OUTL_NAME, P1_BR_NAME, LATY_NUM, LONX_NUM, Tac_Type) VALUES (7101,7101,'Tac Alpha','TACBR1',10.01,-84.01,1),(7101,7103,'Tac Gamma','TACBR1',10.03,-84.03,2),(7102,7102,'Tac Beta','TACBR2',10.02,-84.02,3)")
-        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, Tac_Type, OUTL_NAME, BR_NAME, Survey_Vol, LOC_VOL, CALC_VOL, CALC_AFT_CIERRE, Diff) VALUES " &
-                       "(7101,7101,1,1,'Tac Alpha','TACBR1',1000,1200,900,900,-100),(7101,7102,1,1,'Tac Beta','TACBR2',1000,800,1000,1000,0),(7101,7103,1,2,'Tac Gamma','TACBR1',0,700,500,500,500)," &
-                       "(7102,7101,1,1,'Tac Alpha','TACBR1',1000,1200,1100,1100,100),(7102,7102,1,3,'Tac Beta','TACBR2',1000,800,0,0,-1000)")
+        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, P1_BR_NAME, LATY_NUM, LONX_NUM, JEFE_ZONA_ID) VALUES (7101,'Tac Alpha','TACBR1',10.01,-84.01,1),(7102,'Tac Beta','TACBR2',10.02,-84.02,1),(7103,'Tac Gamma','TACBR1',10.03,-84.03,1)")
+        BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, RAN) VALUES (7101,'TacTest One','TacFolder','TacSub',1),(7102,'TacTest Another','TacFolder','TacSub',1)")
+        BD.QueryInsert("INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, OUTL_NAME, P1_BR_NAME, LATY_NUM, LONX_NUM, JEFE_ZONA_ID, Tac_Type) VALUES (7101,7101,'Tac Alpha','TACBR1',10.01,-84.01,1,1),(7101,7103,'Tac Gamma','TACBR1',10.03,-84.03,1,2),(7102,7102,'Tac Beta','TACBR2',10.02,-84.02,1,3)")
+        ' Tac_Type 0 is an outlet the tactic leaves as it is (B), 1 altered, 2 new build, 3 closed.
+        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, Tac_Type, OUTL_NAME, BR_NAME, LATY_NUM, LONX_NUM, Survey_Vol, LOC_VOL, CALC_VOL, CALC_AFT_CIERRE, Diff) VALUES " &
+                       "(7101,7101,1,1,'Tac Alpha','TACBR1',10.01,-84.01,1000,1200,900,900,-100),(7101,7102,1,0,'Tac Beta','TACBR2',10.02,-84.02,1000,800,1000,1000,0)," &
+                       "(7101,7103,1,2,'Tac Gamma','TACBR1',10.03,-84.03,0,700,500,500,500),(7101,7103,2,2,'Tac Gamma','TACBR1',10.03,-84.03,0,300,200,200,200)," &
+                       "(7102,7101,1,1,'Tac Alpha','TACBR1',10.01,-84.01,1000,1200,1100,1100,100),(7102,7102,1,3,'Tac Beta','TACBR2',10.02,-84.02,1000,800,0,0,-1000)")
         BD.QueryInsert("INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) VALUES (7101,7101,7103,1.5),(7101,7103,7101,1.5)")
     End Sub
 
@@ -47,6 +47,326 @@ Public Class TacticTests
     Private Shared Function Column(grid As DataGridView, name As String) As List(Of String)
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToList
     End Function
+
+    Private Shared Function Window() As Ejecutar_Estrategia
+        Dim w As New Ejecutar_Estrategia
+        w.Show()
+        Return w
+    End Function
+
+    Private Shared Iterator Function All(nodes As TreeNodeCollection) As IEnumerable(Of TreeNode)
+        For Each n As TreeNode In nodes
+            Yield n
+            For Each c In All(n.Nodes)
+                Yield c
+            Next
+        Next
+    End Function
+
+    Private Shared Function Node(w As Ejecutar_Estrategia, text As String) As TreeNode
+        Return All(w.TreeView1.Nodes).First(Function(n) n.Text = text)
+    End Function
+
+    ''' <summary>Clicks a tree node, as the user does before choosing a command of its menu.</summary>
+    Private Shared Sub Click(w As Ejecutar_Estrategia, n As TreeNode, Optional button As MouseButtons = MouseButtons.Right)
+        Run(w, "TreeView1_NodeMouseClick", New TreeNodeMouseClickEventArgs(n, button, 1, 0, 0))
+    End Sub
+
+    ''' <summary>Runs action while each form of type T that it opens (a dialog) is handed to answer.</summary>
+    Private Shared Sub WhenOpen(Of T As Form)(action As Action, answer As Action(Of T))
+        Dim seen As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.OfType(Of T).Where(Function(x) x.GetType() Is GetType(T) AndAlso x.Visible).ToList()
+                                       If seen.Add(f) Then answer(f)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
+
+    ''' <summary>Types text into the InputBox that action opens and presses OK.</summary>
+    Private Shared Sub Input(action As Action, text As String)
+        WhenOpen(Of Form)(action, Sub(f)
+                                      f.Controls.OfType(Of TextBox).First().Text = text
+                                      f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                  End Sub)
+    End Sub
+
+    Private Shared Function Opened(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T).Last()
+    End Function
+
+    Private Shared Function MapCalls() As List(Of String)
+        Return Utilities2.webBrowser.Document.Calls.Select(Function(c) c.Key & "(" & String.Join(",", c.Value) & ")").ToList
+    End Function
+
+    <Fact>
+    Public Sub TacticTreeHoldsFoldersTacticsAndOutletsInTheChosenOrder()
+        Dim w = Window()
+        Dim tactic = Node(w, "TacTest One")
+        Assert.Equal({3, 2, 1}, {tactic.Level, tactic.Parent.Level, tactic.Parent.Parent.Level})
+        Assert.Equal("TacFolder\TacSub", tactic.Parent.Parent.Text & "\" & tactic.Parent.Text)
+        Assert.Equal({"Tac Alpha / 7101", "Tac Gamma / 7103"}, tactic.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Dim mine = Function() Node(w, "TacSub").Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).Where(Function(t) t = "TacTest One" Or t = "TacTest Another")
+        Run(w, "NameToolStripMenuItem_Click")
+        Assert.Equal({"TacTest Another", "TacTest One"}, mine())
+        Run(w, "TacticIDToolStripMenuItem_Click")
+        Assert.Equal({"TacTest One", "TacTest Another"}, mine())
+        Run(w, "OnToolStripMenuItem_Click")
+        Assert.True(w.TreeView1.CheckBoxes)
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub RenameChangesTheTacticName()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest Another"))
+        Dialogs.Answer(Sub() Input(Sub() Run(w, "CambiarNombreToolStripMenuItem1_Click"), "TacTest Renamed"), DialogResult.Yes)
+        Assert.Equal("TacTest Renamed", Value("SELECT TACTIC_DESC FROM TACTIC WHERE TACTIC_ID=7102"))
+        Assert.Equal(7102, Node(w, "TacTest Renamed").Tag)
+        BD.QueryUpdate("UPDATE TACTIC SET TACTIC_DESC='TacTest Another' WHERE TACTIC_ID=7102")
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub CopyOfATacticCopiesItsOutletsIntoItsFolder()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One"))
+        Dialogs.Answer(Sub() Input(Sub() Run(w, "CopiarToolStripMenuItem1_Click"), "TacTest Copy"))
+        Dim id = Value("SELECT TACTIC_ID FROM TACTIC WHERE TACTIC_DESC='TacTest Copy' AND LEVEL1='TacFolder' AND LEVEL2='TacSub'")
+        Assert.Equal("7101,7103", Value("SELECT GROUP_CONCAT(OUTL_ID ORDER BY OUTL_ID) FROM OUTL_TAC WHERE TACTIC_ID=" & id))
+        Assert.Equal(2, Node(w, "TacTest Copy").Nodes.Count)
+        BD.QueryDelete("DELETE FROM OUTL_TAC WHERE TACTIC_ID=" & id)
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_ID=" & id)
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DeleteOfATacticRemovesItsOutletsAndResults()
+        BD.QueryInsert("INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2) VALUES (7150,'TacTest Doomed','TacFolder','TacSub')")
+        BD.QueryInsert("INSERT INTO OUTL_TAC (TACTIC_ID, OUTL_ID, OUTL_NAME) VALUES (7150,7101,'Tac Alpha')")
+        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod) VALUES (7150,7101,1)")
+        Dim w = Window()
+        Click(w, Node(w, "TacTest Doomed"))
+        Dialogs.Answer(Sub() Run(w, "EliminarToolStripMenuItem1_Click"), DialogResult.Yes)
+        Assert.Equal(0, CInt(Value("SELECT (SELECT count(*) FROM TACTIC WHERE TACTIC_ID=7150)+(SELECT count(*) FROM OUTL_TAC WHERE TACTIC_ID=7150)+(SELECT count(*) FROM VVSR_TAC WHERE TACTIC_ID=7150)")))
+        Assert.DoesNotContain("TacTest Doomed", All(w.TreeView1.Nodes).Select(Function(n) n.Text))
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AStoreIsCopiedPastedIntoAnotherTacticAndDeleted()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One").Nodes(0))
+        Run(w, "COPYOUTLToolStripMenuItem_Click")
+        Click(w, Node(w, "TacTest Another"))
+        Dialogs.Answer(Sub() Run(w, "PegarOUTLToolStripMenuItem_Click"))
+        Assert.Equal("Tac Alpha", Value("SELECT OUTL_NAME FROM OUTL_TAC WHERE TACTIC_ID=7102 AND OUTL_ID=7101"))
+        Dim pasted = Node(w, "TacTest Another").Nodes.Cast(Of TreeNode).First(Function(n) n.Tag = "7101")
+        Click(w, pasted)
+        Dialogs.Answer(Sub() Run(w, "DeleteOUTLToolStripMenuItem_Click"), DialogResult.Yes)
+        Assert.Equal(0, CInt(Value("SELECT count(*) FROM OUTL_TAC WHERE TACTIC_ID=7102 AND OUTL_ID=7101")))
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ChangeFolderMovesTheTactic()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest Another"))
+        WhenOpen(Of frmTacticChangeFolder)(Sub() Run(w, "ChangeFolderToolStripMenuItem_Click"),
+                                           Sub(f)
+                                               f.cboFolder.Text = "TacMoved"
+                                               f.cboSubfolder.Text = "Sub2"
+                                               f.Save.PerformClick()
+                                           End Sub)
+        Assert.Equal("TacMoved/Sub2", Value("SELECT CONCAT(LEVEL1,'/',LEVEL2) FROM TACTIC WHERE TACTIC_ID=7102"))
+        Assert.Equal("Sub2", Node(w, "TacTest Another").Parent.Text)
+        BD.QueryUpdate("UPDATE TACTIC SET LEVEL1='TacFolder', LEVEL2='TacSub' WHERE TACTIC_ID=7102")
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AlterTacticAndTacticChangesOpenTheOutletRecordOfTheTactic()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One").Nodes(0))
+        Dialogs.Answer(Sub() Run(w, "EditarToolStripMenuItem_Click"))
+        Dialogs.Answer(Sub() Run(w, "TacticChangesToolStripMenuItem_Click"))
+        For Each f As Form In {Opened(Of frmGasLat)(), Opened(Of frmOnePAGER)()}
+            Dim field = Function(name As String) f.GetType().GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f)
+            Assert.Equal({7101, 7101}, {field("myTacticID"), field("myOutlID")})
+            f.Close()
+        Next
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub VisualizeAndMapShowTheTacticOnTheMap()
+        Dim w = Window()
+        Utilities2.webBrowser.Document.Calls.Clear()
+        Click(w, Node(w, "TacTest One"))
+        Run(w, "Visualizar_Tactica_Click")
+        Click(w, Node(w, "TacTest One").Nodes(1))
+        Run(w, "MapaToolStripMenuItem_Click")
+        Assert.Equal({"ShowMarkersTactic(7101,)", "CenterMap(10.03,-84.03)"}, MapCalls())
+        Assert.Equal(7101, Util_Functions.SelectecTacticID)
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ViewResultsShowsTheTacticAgainstTheBaseCase()
+        Dim w = Window()
+        w.TreeView1.SelectedNode = Node(w, "TacTest One")
+        Dialogs.Answer(Sub() Run(w, "ToolStripButton2_Click"))
+        Dim f = Opened(Of frmViewTactic)()
+        Run(f, "Timer1_Tick")
+        Assert.Equal("Tactic Results: TacTest One", f.Text)
+        ' The new build first, then the altered outlet; the unchanged 7102 is left out.
+        Assert.Equal({"7103", "7101"}, Column(f.DataGridView1, "STORE"))
+        Assert.Equal({"500", "-100"}, Column(f.DataGridView1, "Diff"))
+        f.Close()
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub GraphResultsChartsTheVolumeStepsOfAnOutlet()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One").Nodes(0))
+        Run(w, "tsmGraphResults_Click")
+        Dim f = Opened(Of frmGraphTacticResults)()
+        Run(f, "Timer1_Tick")
+        Dim pane = f.zg1.GraphPane
+        Assert.Equal({"Loc", "Inver", "Brand", "Price", "Oper", "Real"}, pane.CurveList.Select(Function(c) c.Label.Text))
+        Assert.Equal(900, pane.CurveList("Real").Points(0).Y)
+        f.Close()
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LocationAndRealChartTheNewBuildsOfTheCheckedTactics()
+        Dim w = Window()
+        Run(w, "OnToolStripMenuItem_Click")
+        Node(w, "TacTest One").Checked = True
+        Run(w, "LocationToolStripMenuItem_Click")
+        Run(w, "RealToolStripMenuItem_Click")
+        Dim charts = Application.OpenForms.OfType(Of frmGraphicStrategia).ToList
+        ' New build 7103: location volume 700 gasoline and 300 diesel, actual 500 and 200.
+        Assert.Equal({700.0, 300, 500, 200}, charts.SelectMany(Function(c) c.zg1.MasterPane.PaneList(0).CurveList.Select(Function(k) k.Points(0).Y)))
+        Assert.Equal("7101-Tac Gamma", charts(0).zg1.MasterPane.PaneList(0).XAxis.Scale.TextLabels(0))
+        charts.ForEach(Sub(c) c.Close())
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TacticSummarySumsNewBuildsAndTheOthersChange()
+        Dim w = Window()
+        Run(w, "OnToolStripMenuItem_Click")
+        Node(w, "TacTest One").Checked = True
+        Run(w, "TacticSummaryToolStripMenuItem_Click")
+        Dim f = Opened(Of FRM_NB_SUMMARY)()
+        Dim gas = f.DataGridView1.Rows(0)
+        Assert.Equal(2, f.DataGridView1.RowCount)
+        Assert.Equal({1.0, 500, -100, 400}, {"N NB", "NB Vol", "Others Diff", "Net Vol"}.Select(Function(c) CDbl(gas.Cells(c).Value)))
+        f.Close()
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub QuadAnalysisPlotsTheTacticOutletsOfTheZone()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One"))
+        Run(w, "TSM_QUAD_ANALYSIS_TACTIC_Click")
+        Dim f = Opened(Of frmQuadTM_Tactic1)()
+        f.cboProducto.SelectedValue = "5"
+        f.cboTM.SelectedValue = "1"
+        Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        Dim outlets = f.zg1.GraphPane.CurveList.Where(Function(c) c.Label.Text = " Dealer Blue").SelectMany(Function(c) Enumerable.Range(0, c.NPts).Select(Function(i) c.Points(i)))
+        ' Gas and diesel summed per outlet of the tactic: 7103 has 500 + 200 actual volume.
+        Assert.Contains(outlets, Function(p) CStr(p.Tag) = "7103" AndAlso p.Y = 700 AndAlso p.X = 1000)
+        f.Close()
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub QuadPositionListPlacesEachOutletAgainstTheAverage()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One"))
+        Run(w, "TSM_QuadPositionList_Click")
+        Dim f = Opened(Of frmQuadPPsositionList)()
+        ' Average actual volume in tactic 7101: 800 for gasoline, 200 for diesel.
+        Assert.Equal({"7101", "7102", "7103", "7103"}, Column(f.DataGridView1, "OUTL_ID"))
+        Assert.Equal({"HP & HP", "HP & LP", "LP & LP", "LP & HP"}, Column(f.DataGridView1, "Position"))
+        f.Close()
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub DistanceOverrideWritesTheOverrideBothWaysAndFlushDeletesTheDistances()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One"))
+        WhenOpen(Of tacticCROverride)(Sub() Run(w, "DistanceOverrideToolStripMenuItem_Click"),
+                                      Sub(f)
+                                          f.DataGridView1.Rows(0).Cells("Override").Value = 0.8
+                                          Run(f, "DataGridView1_CellEndEdit", New DataGridViewCellEventArgs(3, 0))
+                                          f.SaveOverrideToolStripMenuItem.PerformClick()
+                                          f.Close()
+                                      End Sub)
+        Assert.Equal(2, CInt(Value("SELECT count(*) FROM CR WHERE TACTIC_ID=7101 AND OVR_CR=0.8 AND CONV_RATE=1.5")))
+        Dialogs.Answer(Sub() Run(w, "DistanceFlushToolStripMenuItem_Click"))
+        Assert.Equal(0, CInt(Value("SELECT count(*) FROM CR WHERE TACTIC_ID=7101")))
+        BD.QueryInsert("INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) VALUES (7101,7101,7103,1.5),(7101,7103,7101,1.5)")
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TacticAnalysisTreeShowsBrandsAndOutlets()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One"))
+        Run(w, "MarketAnalisysToolStripMenuItem_Click")
+        Dim f = Opened(Of TreeViewCSTtactic)()
+        Dim root = f.TreeView1.Nodes(0)
+        Assert.Equal({"MARKET", "TACBR1", "TACBR2"}, root.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Assert.Equal({"7101/Tac Alpha", "7103/Tac Gamma"}, root.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
+        Run(f, "TreeView1_NodeMouseClick", New TreeNodeMouseClickEventArgs(root, MouseButtons.Left, 1, 0, 0))
+        Dim br1 = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Brand").Value = "TACBR1")
+        Assert.Equal(1400, CInt(br1.Cells("Tot Vol").Value))
+        f.Close()
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TradeAreaOfTheTopEightyPercentIsDrawnSavedAndCleared()
+        Dim w = Window()
+        Click(w, Node(w, "TacTest One"))
+        Utilities2.webBrowser.Document.Calls.Clear()
+        Run(w, "ViewAreaTop60ToolStripMenuItem_Click")
+        ' Diffs 500, 0 and -100: the loss is 100, and 500 alone passes 80 % of it, so one outlet.
+        Assert.Equal({"PriceZonesClear()", "clearOverlayperimeterCircle()", "PriceZonesChargePoints(10.0295,-84.0305,0)", "PriceZonesChargePoints(10.0305,-84.0295,1)",
+                      "PriceZonesChargePoints(10.0295,-84.0295,2)", "PriceZonesChargePoints(10.0305,-84.0305,3)", "TA_CR_Show(3,7101,TACTIC: TacTest One," & TorriVo.My.MySettings.Default.TA_Color & ",)",
+                      "zoomToPolyPtsHull()"}, MapCalls())
+        WhenOpen(Of frmSavePolygonos)(Sub() Run(w, "SaveToolStripMenuItem_Click"),
+                                      Sub(f)
+                                          f.txtName.Text = "TacArea"
+                                          f.Button1.PerformClick()
+                                      End Sub)
+        Assert.Equal("SavePoly(" & Value("SELECT AREA_ID FROM AREAS WHERE Area_Name='TacArea'").ToString & ",)", MapCalls.Last)
+        Run(w, "ClearToolStripMenuItem_Click")
+        Assert.Equal({"PriceZonesClear()", "clearOverlayperimeterCircle()"}, MapCalls.Skip(MapCalls.Count - 2))
+        w.Close()
+    End Sub
+
+    <Fact>
+    Public Sub EmailSaysItIsComing()
+        Dim w = Window()
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() Run(w, "EmailToolStripMenuItem_Click"))
+        Assert.Contains("coming soon", Dialogs.Shown.Single)
+        w.Close()
+    End Sub
 
     <Fact>
     Public Sub CompareTacticsShowsTheDifferenceAndExportsIt()
@@ -126,57 +446,5 @@ Public Class TacticTests
         Assert.False(MainModule.NB_Cancel_Early)
         Assert.Equal("TacSaved 7103", MainModule.Tactic_File_Name)
         Assert.Equal("TacFolder", Value("SELECT LEVEL1 FROM TACTIC WHERE TACTIC_DESC='TacSaved 7103' AND TACTIC_ID=" & MainModule.New_Tactic_id))
-    End Sub
-
-    <Fact>
-    Public Sub TacticSummarySumsNewBuildsAndTheOthersChange()
-        Dim f As New FRM_NB_SUMMARY
-        f.ini_(" ( TACTIC_ID = 7101 )")
-        f.Show()
-        Dim row = f.DataGridView1.Rows(0)
-        Assert.Equal(1, f.DataGridView1.RowCount)
-        Assert.Equal({1.0, 500, -100, 400}, {"N NB", "NB Vol", "Others Diff", "Net Vol"}.Select(Function(c) CDbl(row.Cells(c).Value)))
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub QuadPositionListPlacesEachOutletAgainstTheAverage()
-        Dim f As New frmQuadPPsositionList
-        f.ini(7101, "MyQuad")
-        f.Show()
-        ' Average actual volume of tactic 7101 is 800.
-        Assert.Equal({"7101", "7102", "7103"}, Column(f.DataGridView1, "OUTL_ID").OrderBy(Function(s) s))
-        Dim pos = f.DataGridView1.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CInt(r.Cells("OUTL_ID").Value), Function(r) r.Cells("Position").Value)
-        Assert.Equal("HP & HP", pos(7101))
-        Assert.Equal("HP & LP", pos(7102))
-        Assert.Equal("LP & LP", pos(7103))
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub TacticDistanceOverrideWritesOverrideBothWays()
-        Dim f As New tacticCROverride
-        f.Ini_(7101, "TacTest One")
-        f.Show()
-        f.DataGridView1.Rows(0).Cells("Override").Value = 0.8
-        Run(f, "DataGridView1_CellEndEdit", New DataGridViewCellEventArgs(3, 0))
-        f.SaveOverrideToolStripMenuItem.PerformClick()
-        Assert.Equal(2, CInt(Value("SELECT count(*) FROM CR WHERE TACTIC_ID=7101 AND OVR_CR=0.8 AND CONV_RATE=1.5")))
-        BD.QueryUpdate("UPDATE CR SET OVR_CR=NULL WHERE TACTIC_ID=7101")
-        f.Close()
-    End Sub
-
-    <Fact>
-    Public Sub TacticAnalysisTreeShowsBrandsAndOutlets()
-        Dim f As New TreeViewCSTtactic
-        f.Ini_(7101, "TacTest One")
-        f.Show()
-        Dim root = f.TreeView1.Nodes(0)
-        Assert.Equal({"MARKET", "TACBR1", "TACBR2"}, root.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-        Assert.Equal({"7101/Tac Alpha", "7103/Tac Gamma"}, root.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
-        Run(f, "TreeView1_NodeMouseClick", New TreeNodeMouseClickEventArgs(root, MouseButtons.Left, 1, 0, 0))
-        Dim br1 = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Brand").Value = "TACBR1")
-        Assert.Equal(1400, CInt(br1.Cells("Tot Vol").Value))
-        f.Close()
     End Sub
 End Class
