@@ -87,6 +87,25 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
+    Public Sub MarketReviewTreeListsTheBrandsAndOutletsOfTheMarketOrOfAnAreaAndSumsThemUp()
+        Dim f As New frmTreeView
+        f.Show()
+        Dim root = Ctl(Of TreeView)(f, "TreeView1").Nodes(0)
+        Dim market = {"MARKET", "ALFA", "BRAVO", "CIMA"} ' Then the brands of other tests' outlets, if any.
+        Assert.Equal(market, root.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).Where(Function(t) market.Contains(t)))
+        Assert.Subset(root.Nodes("ALFA").Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToHashSet(), New HashSet(Of String)({"101/ALFA Centro", "102/ALFA Norte", "103/ALFA Parque"}))
+
+        Dim area As New frmTreeView
+        area.ini_(1)
+        area.Show()
+        area.Market_Summary()
+        root = Ctl(Of TreeView)(area, "TreeView1").Nodes(0)
+        Assert.Equal("Centro", root.Text)
+        Assert.Equal("101/ALFA Centro 103/ALFA Parque", String.Join(" ", root.Nodes("ALFA").Nodes.Cast(Of TreeNode).Select(Function(n) n.Text)))
+        Assert.Equal("ALFA;2;33500 | BRAVO;1;38000 | MARKET;3;35750", Grid(area, "DataGridView1", "Brand", "G # EDS", "G Vol Avg"))
+    End Sub
+
+    <Fact>
     Public Sub QuadAnalysisByTMDrawsTheTMsDealerAndCompanyOutlets()
         Dim f As New frmQuadTM
         f.Show()
