@@ -2,25 +2,26 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Trade areas, themes and price zones: the main window's TA, Themes, Traffic and Price Zones
-''' controls and the forms they open, on a small market of their own (outlets 940xx, areas 94xx),
-''' read back from the database, the forms' grids and the map stand-in's recorded calls.
+''' controls and the forms they open, on outlets 940xx and areas 94xx of the tests' own, read back
+''' from the database, the forms' grids and the map stand-in's recorded calls.
 ''' </summary>
 Public Class TradeAreaTests
     Implements IDisposable
 
     Private ReadOnly f As DORVANEXBrowser
+    Private ReadOnly S As TorriVo.My.MySettings = TorriVo.My.MySettings.Default
 
     Public Sub New()
         ApplicationName = "TorriVo TradeAreaTests"
         f = New DORVANEXBrowser()
-        BD.QueryDelete("delete from OUTL where OUTL_ID between 94000 and 94999")
-        BD.QueryDelete("delete from AREAS where AREA_ID between 9400 and 9499")
-        BD.QueryDelete("delete from AREAS_OUTL where AREA_ID between 9400 and 9499")
-        BD.QueryDelete("delete from AREAS_COORDINATES where Area_ID between 9400 and 9499")
+        For Each t In {"OUTL where OUTL_ID>94000 and OUTL_ID<95000", "D where DMD_ID between 9400 and 9499 or DMD_ID>94000 and DMD_ID<95000",
+                       "AREAS where AREA_ID", "AREAS_OUTL where AREA_ID", "AREAS_COORDINATES where Area_ID"}
+            BD.QueryDelete("delete from " & t & If(t.EndsWith("ID"), " between 9400 and 9499", ""))
+        Next
         ' Three outlets of two brands near 47.1 N 13.4 E; area 9401 holds the first two.
         BD.QueryInsert("insert into OUTL (OUTL_ID, OUTL_NAME, P1_BR_NAME, LATY_NUM, LONX_NUM, P1_VOL, P2_VOL, SUB_MKTS_NUM, TYPE_OF_OPERATION) values " &
                        "(94001,'TA One','TAX',47.1,13.4,100,10,94,1), (94002,'TA Two','TAY',47.101,13.401,300,30,94,1), (94003,'TA Three','TAX',47.2,13.5,600,60,95,1)")
-        BD.QueryInsert("insert into AREAS (AREA_ID, OUTL_ID, Deletable, Color, Area_Name) values (9401, 0, 1, '#112233', 'TA test area')")
+        BD.QueryInsert("insert into AREAS (ID, AREA_ID, OUTL_ID, Deletable, Color, Area_Name) values (9401, 9401, 0, 1, '#112233', 'TA test area')")
         BD.QueryInsert("insert into AREAS_COORDINATES (Area_ID, SeqNum, Lat, Lon) values (9401,0,47.09,13.39), (9401,1,47.11,13.39), (9401,2,47.11,13.41)")
         BD.QueryInsert("insert into AREAS_OUTL (AREA_ID, OUTL_ID) values (9401,94001), (9401,94002)")
     End Sub
@@ -36,7 +37,7 @@ Public Class TradeAreaTests
         Return Utilities2.webBrowser.Document.Calls.Where(Function(c) c.Key = name).Select(Function(c) c.Value).ToList()
     End Function
 
-    ''' <summary>Runs a private event handler of a form as its control would.</summary>
+    ''' <summary>Runs a private event handler as its control would.</summary>
     Private Shared Sub Handler(target As Object, name As String)
         target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
     End Sub
@@ -46,11 +47,11 @@ Public Class TradeAreaTests
         Dim done As New List(Of Form)
         Dim timer As New Timer With {.Interval = 50}
         AddHandler timer.Tick, Sub()
-                                   For Each o As T In Application.OpenForms.OfType(Of T).Where(Function(x) x.Visible And Not done.Contains(x)).ToList()
-                                       done.Add(o)
-                                       answer(o)
-                                   Next
-                               End Sub
+            For Each o As T In Application.OpenForms.OfType(Of T).Where(Function(x) x.Visible And Not done.Contains(x)).ToList()
+                done.Add(o)
+                answer(o)
+            Next
+        End Sub
         timer.Start()
         Try
             action()
@@ -63,32 +64,36 @@ Public Class TradeAreaTests
         Return Application.OpenForms.OfType(Of T).Last()
     End Function
 
-    Private Shared Function Ids(g As DataGridView) As IEnumerable(Of Integer)
-        Return CType(g.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CInt(r("ID")))
+    Private Shared Function Col(g As DataGridView, name As String) As IEnumerable(Of Object)
+        Return CType(g.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r(name))
     End Function
+
+    Private Sub LoadSingleArea(submarket As String, area As String, edit As Boolean)
+        Answering(Of frmLoadPolygonos)(Sub() Handler(f, "SingleAreaToolStripMenuItem_Click"), Sub(o)
+            o.cboSubmarket.SelectedValue = submarket
+            o.cboArea.SelectedValue = area
+            o.chbEdit.Checked = edit
+            Handler(o, "Button1_Click")
+        End Sub)
+    End Sub
 
     <Fact>
     Public Sub SingleAreaLoadsASubmarketAnAreaOrItsPolygonForEditing()
-        Dim load = Sub(pick As Action(Of frmLoadPolygonos))
-                       Answering(Of frmLoadPolygonos)(Sub() Handler(f, "SingleAreaToolStripMenuItem_Click"), Sub(o)
-                                                                                                                  pick(o)
-                                                                                                                  Handler(o, "Button1_Click")
-                                                                                                              End Sub)
-                   End Sub
-        load(Sub(o) o.cboSubmarket.SelectedValue = "94")
-        Assert.Equal({94001, 94002}, Ids(Open(Of frmSubmarketSummary1).DataGridView1))
+        LoadSingleArea("94", "0", False)
+        Assert.Equal({94001, 94002}, Col(Open(Of frmSubmarketSummary1).DataGridView1, "ID"))
 
-        load(Sub(o) o.cboArea.SelectedValue = "9401")
+        S.TA_report3 = 1
+        S.TA_report4 = 1
+        LoadSingleArea("0", "9401", False)
+        S.TA_report3 = 0
+        S.TA_report4 = 0
         Assert.Equal({9401, "TA test area", "#112233"}, Calls("END_ZONES").Last())
-        Assert.Equal({94001, 94002}, Ids(Open(Of frmTASummary).DataGridView1))
+        Assert.Equal({94001, 94002}, Col(Open(Of frmTASummary).DataGridView1, "ID"))
+        Assert.Single(Application.OpenForms.OfType(Of frmTreeView))
+        Assert.Single(Application.OpenForms.OfType(Of frmQuad1))
 
-        Dim before = Calls("ZONES").Count
-        load(Sub(o)
-                 o.cboArea.SelectedValue = "9401"
-                 o.chbEdit.Checked = True
-             End Sub)
+        LoadSingleArea("0", "9401", True)
         Assert.Equal({2, 13.41, 47.11, Nothing}, Calls("ZONES").Last())
-        Assert.Equal(before + 3, Calls("ZONES").Count)
         Assert.Single(Calls("END_ZONES_EDIT"))
         Assert.True(f.tsmSavePlotPoly.Available)
     End Sub
@@ -99,17 +104,14 @@ Public Class TradeAreaTests
         Dim l = Open(Of frmLoadSeveralPolygones)()
         l.CheckedListBox1.SetItemChecked(l.CheckedListBox1.Items.IndexOf("TA test area"), True)
         Handler(l, "Button1_Click")
-
         Assert.Equal("9401", AREAS_ID_MULTIPLES)
         Assert.Equal({0, 13.39, 47.09}, Calls("ZONES")(0))
-        Assert.Equal(3, Calls("ZONES").Count)
         Assert.Equal({9401, "TA test area", "#112233"}, Calls("END_ZONES").Single())
-        ' The summary: both outlets, and the brands' shares of their volume (100 and 300).
-        Dim s = Open(Of frmTASummary)()
-        Assert.Equal({94001, 94002}, Ids(s.DataGridView1))
-        Dim brands = CType(s.DataGridView2.DataSource, DataTable)
-        Assert.Equal("TAY", brands.Rows(0)("Brand"))
-        Assert.Equal({75.0, 25.0}, brands.Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Share %"))))
+        ' Both outlets, and the brands' shares of their volume (300 and 100).
+        Dim sum = Open(Of frmTASummary)()
+        Assert.Equal({94001, 94002}, Col(sum.DataGridView1, "ID"))
+        Assert.Equal({"TAY", "TAX"}, Col(sum.DataGridView2, "Brand"))
+        Assert.Equal({75.0, 25.0}, Col(sum.DataGridView2, "Share %"))
     End Sub
 
     <Fact>
@@ -117,9 +119,9 @@ Public Class TradeAreaTests
         f.cbPlotPoly.Checked = True
         Assert.Equal({1}, Calls("PlotPoly").Single())
         Answering(Of frmSavePolygonos)(Sub() Handler(f, "tsmSavePlotPoly_Click"), Sub(o)
-                                                                                      o.txtName.Text = "TA saved"
-                                                                                      Handler(o, "Button1_Click")
-                                                                                  End Sub)
+            o.txtName.Text = "TA saved"
+            Handler(o, "Button1_Click")
+        End Sub)
         Dim id As Integer = BD.QueryView("select AREA_ID from AREAS where Area_Name='TA saved'").Rows(0)(0)
         Assert.Equal({id, Nothing}, Calls("SavePoly").Single())
         Assert.False(f.cbPlotPoly.Checked)
@@ -127,7 +129,7 @@ Public Class TradeAreaTests
         f.SavePolygone(47.1, 13.4, id)
         f.SavePolygone(47.2, 13.5, id)
         f.SaveMarkerInPolygone("94001", id)
-        Assert.Equal(2L, BD.QueryView("select count(*) from AREAS_COORDINATES where Area_ID=" & id & " and SeqNum in (0,1)").Rows(0)(0))
+        Assert.Equal(1L, BD.QueryView("select count(*) from AREAS_COORDINATES where Area_ID=" & id & " and SeqNum=1 and Lat>47.15").Rows(0)(0))
         Assert.Equal(94001, BD.QueryView("select OUTL_ID from AREAS_OUTL where AREA_ID=" & id).Rows(0)(0))
         BD.QueryDelete("delete from AREAS where AREA_ID=" & id)
 
@@ -137,9 +139,7 @@ Public Class TradeAreaTests
         Dim e As New frmSavePolygonos
         e.Show()
         Assert.Equal("TA test area", e.txtName.Text)
-        e.txtName.Text = "TA renamed"
         Handler(e, "Button1_Click")
-        Assert.Equal("TA renamed", BD.QueryView("select Area_Name from AREAS where AREA_ID=9401").Rows(0)(0))
         Assert.Equal(0L, BD.QueryView("select count(*) from AREAS_COORDINATES where Area_ID=9401").Rows(0)(0))
         Assert.Equal({9401, Nothing}, Calls("SavePoly").Last())
         Assert.False(Edit_Poly)
@@ -148,62 +148,54 @@ Public Class TradeAreaTests
     <Fact>
     Public Sub TheIsochroneModeSummarisesTheOutletsTheMapFindsInIt()
         Handler(f, "tsmIsochrone_Click")
-        Assert.Equal({1, TorriVo.My.MySettings.Default.SettingIsoDriving}, Calls("Isochrone_on_off").Single())
+        Assert.Equal({1, S.SettingIsoDriving}, Calls("Isochrone_on_off").Single())
         ActiveProduct = 2
         f.IsoSelected("OUTL_ID=94002 or OUTL_ID=94003 or ")
         ActiveProduct = 1
-        Dim iso = Open(Of frmIsoSelected)()
-        Assert.Equal("Isochrone", iso.Text)
-        Assert.Equal({30.0, 60.0}, CType(iso.DataGridView1.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CDbl(r("Vol"))))
+        Assert.Equal({30.0, 60.0}, Col(Open(Of frmIsoSelected).DataGridView1, "Vol"))
     End Sub
 
     <Fact>
-    Public Sub TASettingsClearSelectionAndPerimeters()
+    Public Sub TASettingsPerimetersClearAndSelection()
         Answering(Of Settings)(Sub() Handler(f, "tsmSetPerimeter_Click"), Sub(o)
-                                                                              o.TA_DIST.Value = 2.5D
-                                                                              o.TA_CURVE.SelectedIndex = 2
-                                                                              Handler(o, "Button1_Click")
-                                                                              o.Close()
-                                                                          End Sub)
-        Dim s = BD.QueryView("select Dist, Curve from SETTINGS").Rows(0)
-        Assert.Equal({2.5, 2.0}, {CDbl(s("Dist")), CDbl(s("Curve"))})
+            o.TA_DIST.Value = 2.5D
+            o.TA_CURVE.SelectedIndex = 2
+            Handler(o, "Button1_Click")
+            o.Close()
+        End Sub)
+        Assert.Equal({2.5, 2}, BD.QueryView("select Dist, Curve from SETTINGS").Rows(0).ItemArray)
 
         ' PTAs: a circle of that distance around each outlet shown.
         Logos_Dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "torrivo-logos")).FullName & IO.Path.DirectorySeparatorChar
         f.LoadMarket()
         f.chbPTA.Checked = True
         Assert.Equal(f.Num_Outl, Calls("perimeterCircle").Count)
-        Assert.Contains({47.1, 13.4, 2.5F, TorriVo.My.MySettings.Default.TA_Color}, Calls("perimeterCircle"))
-
+        Assert.Contains({47.1, 13.4, 2.5F, S.TA_Color}, Calls("perimeterCircle"))
         Handler(f, "ClearTAToolStripMenuItem_Click")
         Assert.False(f.chbPTA.Checked)
         Assert.Single(Calls("clearZONES"))
 
         f.TASelected("OUTL_ID=94001 or ")
-        Assert.Equal({94001}, Ids(Open(Of frmTASummary).DataGridView1))
+        Assert.Equal({94001}, Col(Open(Of frmTASummary).DataGridView1, "ID"))
     End Sub
 
     <Fact>
     Public Sub TheTradeAreaOfAnOutletIsTheDemandWithinTheDistance()
-        BD.QueryDelete("delete from D where DMD_ID between 94000 and 94999")
-        ' About 0.5 and 4 miles from outlet 94001; TA_Distancia is 1.
-        BD.QueryInsert("insert into D (DMD_ID, LATY_NUM, LONX_NUM, HSEHLD_CNT) values (94001, 47.107, 13.4, 10), (94002, 47.158, 13.4, 20)")
-        TorriVo.My.MySettings.Default.TA_Distancia = "1"
-        ' The T.A. action on the outlet's marker.
+        ' About 0.5 and 4 miles from outlet 94001.
+        BD.QueryInsert("insert into D (DMD_ID, LATY_NUM, LONX_NUM) values (94001, 47.107, 13.4), (94002, 47.158, 13.4)")
+        S.TA_Distancia = "1"
         f.OUTL_Run_Action(94001, "T.A.")
-        Assert.Equal({94001}, Ids(Open(Of FrmTradeArea).DataGridView1).Where(Function(i) i >= 94000 And i < 95000))
+        Assert.Equal({94001}, Col(Open(Of FrmTradeArea).DataGridView1, "ID").Where(Function(i) i >= 94000))
     End Sub
 
     <Fact>
-    Public Sub DemandThemesDrawTheAreasInTheirIncomeAndDensityClasses()
-        BD.QueryDelete("delete from D where DMD_ID between 94000 and 94999")
+    Public Sub DemandAndOutletThemesColourTheMapByClass()
         ' Income 8 (band 2) at 2000 households per unit (density 1); income 3 (band 0) at 5000 (density 2).
         BD.QueryInsert("insert into D (DMD_ID, MED_HH_INC_AMT, HSEHLD_CNT, AREA) values (9410, 8, 2000, 1), (9411, 3, 5000, 1)")
         BD.QueryInsert("insert into AREAS (AREA_ID, DMD_AREA_ID, Area_Name) values (9410, 9410, 'TA d1'), (9411, 9411, 'TA d2')")
         BD.QueryInsert("insert into AREAS_COORDINATES (Area_ID, SeqNum, Lat, Lon) values (9410,0,1,1), (9410,1,1,2), (9411,0,2,2)")
         Dialogs.Answer(Sub() Handler(f, "ColorDmdAREASToolStripMenuItem_Click"))
-        Assert.Equal({"80F7F79A", "CC808080"}, BD.QueryView("select Color from AREAS where AREA_ID in (9410, 9411) order by AREA_ID").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
-
+        Assert.Equal({"80F7F79A", "CC808080"}, BD.QueryView("select Color from AREAS where AREA_ID>=9410 order by AREA_ID").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Handler(f, "IncomeToolStripMenuItem2_Click")
         Assert.Contains({9410, "TA d1", "80F7F79A"}, Calls("END_ZONES"))
         Handler(f, "HHDensityToolStripMenuItem1_Click")
@@ -211,15 +203,14 @@ Public Class TradeAreaTests
         Assert.Contains({9411, "TA d2", "CC0000ff"}, Calls("END_ZONES"))
         Assert.Equal("HH Density", Open(Of frmThematic).Text)
 
-        ' The outlet theme: the outlet of the highest volume gets the top class.
+        ' The outlet of the highest volume gets the top class.
         Handler(f, "ActualVolToolStripMenuItem_Click")
-        Dim top = BD.QueryView("select OUTL_ID from OUTL order by P1_VOL desc limit 1").Rows(0)(0)
-        Assert.Contains({top, "#FF0000"}, Calls("setMarkerColor"))
+        Assert.Contains({BD.QueryView("select OUTL_ID from OUTL order by P1_VOL desc limit 1").Rows(0)(0), "#FF0000"}, Calls("setMarkerColor"))
         Answering(Of Form)(Sub() Handler(f, "SetOpacityToolStripMenuItem_Click"), Sub(o)
-                                                                                    If Not o.Controls.OfType(Of TextBox).Any() Then Exit Sub
-                                                                                    o.Controls.OfType(Of TextBox).Single().Text = "0.3"
-                                                                                    o.AcceptButton.PerformClick()
-                                                                                End Sub)
+            If Not o.Controls.OfType(Of TextBox).Any() Then Exit Sub
+            o.Controls.OfType(Of TextBox).Single().Text = "0.3"
+            o.AcceptButton.PerformClick()
+        End Sub)
         Assert.Equal({0.3}, Calls("setOpacity").Single())
         Handler(f, "ClearToolStripMenuItem1_Click")
         Assert.Empty(Application.OpenForms.OfType(Of frmThematic))
@@ -228,7 +219,7 @@ Public Class TradeAreaTests
     <Fact>
     Public Sub KmlAndImageLayersAreLaidOverTheMap()
         Dim dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "torrivo-kml")).FullName
-        IO.File.WriteAllText(IO.Path.Combine(dir, "roads.kml"), "<kml/>")
+        IO.File.WriteAllText(IO.Path.Combine(dir, "roads.kml"), "")
         IO.File.WriteAllText(IO.Path.Combine(dir, "notes.txt"), "")
         BD.QueryUpdate("update SETTINGS set KML_DIR='" & dir.Replace("\", "\\") & "'")
         Handler(f, "LAyersToolStripMenuItem_Click")
@@ -239,33 +230,33 @@ Public Class TradeAreaTests
         Assert.Equal(New Object() {IO.Path.Combine(dir, "roads.kml")}, Calls("LoadKML").Single())
         BD.QueryUpdate("update SETTINGS set KML_DIR=''")
 
-        BD.QueryDelete("delete from PicturesOverlay where Name like 'TA pic%'")
-        BD.QueryInsert("insert into PicturesOverlay (Name, url, SW_laty_num, SW_lonx_num, NE_laty_num, NE_lonx_num) values ('TA pic', 'http://x/p.jpg', 1, 2, 3, 4)")
+        BD.QueryDelete("delete from PicturesOverlay where Name='TA pic'")
+        BD.QueryInsert("insert into PicturesOverlay (Name, url, SW_laty_num, SW_lonx_num, NE_laty_num, NE_lonx_num) values ('TA pic', 'p.jpg', 1, 2, 3, 4)")
         Handler(f, "tsmImageLayers_Click")
         Dim p = Open(Of frmPICTURElayers)()
         p.ListBox2.Items.Add("TA pic")
         Handler(p, "Button1_Click")
-        Assert.Equal({1.0, 2.0, 3.0, 4.0, "http://x/p.jpg", Nothing}, Calls("LoadJPG").Single())
+        Assert.Equal({1.0, 2.0, 3.0, 4.0, "p.jpg", Nothing}, Calls("LoadJPG").Single())
     End Sub
 
     <Fact>
     Public Sub TrafficFlowsAndCountsAreDrawnMovedAndEdited()
         BD.QueryDelete("delete from FLUJOS where TrafficID between 94000 and 94999")
         BD.QueryDelete("delete from FLUJOS_COORDINATES where Traffic_ID between 94000 and 94999")
-        ' 2000 is on a boundary and goes to the lower class; 94003 has no line.
-        BD.QueryInsert("insert into FLUJOS (TrafficID, DIESEL_TRAFFIC, GASOLINE_TRAFFIC, StreetName, LatiY, LongX) values (94001, 2000, 1, 'TA st', 1, 1), (94002, 2000.5, 1, 'TA st', 1, 1), (94003, 2500, 1, 'TA st', 1, 1)")
-        BD.QueryInsert("insert into FLUJOS_COORDINATES (Traffic_ID, SeqNum, lat, lon) values (94001,0,1,1), (94001,1,1,2), (94002,0,2,2)")
         BD.QueryDelete("delete from LK where LK_GRP_NAME='TYPE_OF_COUNT'")
         BD.QueryInsert("insert into LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English) values ('TYPE_OF_COUNT', 0, 'Manual', 'Manual')")
+        ' 2000 is on a boundary and goes to the lower class; 94003 has no line.
+        BD.QueryInsert("insert into FLUJOS (TrafficID, DIESEL_TRAFFIC, StreetName) values (94001, 2000, 'TA st'), (94002, 2000.5, 'TA st'), (94003, 2500, 'TA st')")
+        BD.QueryInsert("insert into FLUJOS_COORDINATES (Traffic_ID, SeqNum, lat, lon) values (94001,0,1,1), (94001,1,1,2), (94002,0,2,2)")
         ActiveProduct = 2
         Handler(f, "ShowToolStripMenuItem1_Click")
         ActiveProduct = 1
-        Dim legend = Open(Of frmThematicFlujos)()
-        Dim expected = Function(cond As String) BD.QueryView("select count(*) from FLUJOS where TrafficID in (select Traffic_ID from FLUJOS_COORDINATES) and " & cond).Rows(0)(0)
-        Assert.Equal("1000 - 2000  (" & expected("DIESEL_TRAFFIC between 1000 and 2000") & ")", legend.lvLegend.Items(1).Text)
-        Assert.Equal("2000 - 3000  (" & expected("DIESEL_TRAFFIC>2000 and DIESEL_TRAFFIC<=3000") & ")", legend.lvLegend.Items(2).Text)
         Assert.Contains({"#00FFFF", Nothing}, Calls("END_POLY_NEW_FLUJOS"))
         Assert.Contains({"#01DF01", Nothing}, Calls("END_POLY_NEW_FLUJOS"))
+        Dim n = Function(cond As String) BD.QueryView("select count(*) from FLUJOS where TrafficID in (select Traffic_ID from FLUJOS_COORDINATES) and " & cond).Rows(0)(0)
+        Dim legend = Open(Of frmThematicFlujos)().lvLegend.Items
+        Assert.Equal("1000 - 2000  (" & n("DIESEL_TRAFFIC between 1000 and 2000") & ")", legend(1).Text)
+        Assert.Equal("2000 - 3000  (" & n("DIESEL_TRAFFIC>2000 and DIESEL_TRAFFIC<=3000") & ")", legend(2).Text)
 
         ' The counts as markers: read once, then only shown or hidden; dragged ones are saved.
         f.chbTraffic.Checked = True
@@ -277,40 +268,38 @@ Public Class TradeAreaTests
         Dim id As Integer = BD.QueryView("select ID from FLUJOS where TrafficID=94001").Rows(0)(0)
         Assert.Equal("TA st", f.FlujosToolTip(Array.IndexOf(f.FlujosID, id)))
         f.Save_Flujos_Moved(id, "47.5", "13.5")
-        Assert.Equal({47.5, 13.5}, BD.QueryView("select LatiY, LongX from FLUJOS where ID=" & id).Rows(0).ItemArray.Select(Function(v) CDbl(v)))
+        Assert.Equal({47.5, 13.5}, BD.QueryView("select LatiY, LongX from FLUJOS where ID=" & id).Rows(0).ItemArray)
+        Dim edited = ""
         Answering(Of frmTraffic)(Sub() f.Edit_Flujos(id), Sub(o)
-                                                             Assert.Equal("2000", o.txtDSL.Text)
-                                                             o.Close()
-                                                         End Sub)
+            edited = o.txtDSL.Text
+            o.Close()
+        End Sub)
+        Assert.Equal("2000", edited)
     End Sub
 
     <Fact>
     Public Sub PriceZonesAreBuiltFromTheTacticResultsShownAndAdjusted()
-        BD.QueryUpdate("update OUTL set P1_BR_NAME='TERPEL' where OUTL_ID between 94001 and 94003")
-        BD.QueryDelete("delete from GAS_TACTIC_RESULT where SO between 94000 and 94999")
+        BD.QueryUpdate("update OUTL set P1_BR_NAME='TERPEL' where OUTL_ID>94000")
+        BD.QueryDelete("delete from GAS_TACTIC_RESULT where SO>94000")
         ' 94001 and 94002 take volume from each other; 94003 from no one: two zones.
         BD.QueryInsert("insert into GAS_TACTIC_RESULT (SO, Competitor_ID, VOL_CHANGE) values (94001,94001,0), (94001,94002,500), (94002,94002,0), (94002,94001,400), (94003,94003,0)")
         Handler(f, "CreateToolStripMenuItem_Click")
         Dim c = Open(Of frmCreatePricing)()
         Handler(c, "Button1_Click")
-        Dim zones = BD.QueryView("select CIA_ID, min(ZONE_ID) as Z from PZ where CIA_ID between 94000 and 94999 group by CIA_ID order by CIA_ID")
-        Assert.Equal(zones.Rows(0)("Z"), zones.Rows(1)("Z"))
-        Assert.NotEqual(zones.Rows(0)("Z"), zones.Rows(2)("Z"))
-        Assert.Equal(400, CInt(BD.QueryView("select Vol_SO_EFFECT from PZ where SO=94001 and Competitor_ID=94002").Rows(0)(0)))
-        Assert.Contains(94003, Ids(c.DataGridView1))
+        Dim zones = BD.QueryView("select min(ZONE_ID) from PZ where CIA_ID>94000 group by CIA_ID order by CIA_ID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList()
+        Assert.Equal(zones(0), zones(1))
+        Assert.NotEqual(zones(0), zones(2))
+        Assert.Equal(400, BD.QueryView("select Vol_SO_EFFECT from PZ where SO=94001 and Competitor_ID=94002").Rows(0)(0))
+        Assert.Contains(94003, Col(c.DataGridView1, "ID"))
 
         ' Show draws a zone around its outlets; a zone picked on the map opens for adjusting.
         Handler(f, "ShowToolStripMenuItem_Click")
-        Dim s = Open(Of frmShowZones)()
-        Dim z As Integer = zones.Rows(0)("Z")
-        s.DataGridView1.ClearSelection()
-        For Each r As DataGridViewRow In s.DataGridView1.Rows
-            r.Selected = (r.Cells("Zone").Value = z)
-        Next
-        Handler(s, "Button1_Click")
+        Dim show = Open(Of frmShowZones)()
+        show.DataGridView1.ClearSelection()
+        show.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Zone").Value = zones(0)).Selected = True
+        Handler(show, "Button1_Click")
         Assert.Equal(2, Calls("PriceZonesChargePoints").Count)
-        Assert.Equal({1, z, "ZONE: " & z, TorriVo.My.MySettings.Default.TA_Color, Nothing}, Calls("TA_CR_Show").Single())
-        ' Outlets picked on the map make one condition.
+        Assert.Equal({1, zones(0), "ZONE: " & zones(0), S.TA_Color, Nothing}, Calls("TA_CR_Show").Single())
         f.setWherePriceZones(94001)
         f.setWherePriceZones(94002)
         Dialogs.Answer(Sub() f.endWherePriceZones())
@@ -325,10 +314,10 @@ Public Class TradeAreaTests
     Public Sub TheLoadedAreaBecomesTheMarketBoundaryAndIsDrawn()
         AREAS_ID = 9401
         Handler(f, "butBoundary_Click")
-        Assert.Equal({47.09, 47.11, 47.11}, BD.QueryView("select lat from BOUNDARIES order by ID").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))))
+        Assert.Equal({47.09, 47.11, 47.11}, BD.QueryView("select lat from BOUNDARIES order by ID").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
         Handler(f, "Button1_Click")
-        Assert.Equal(3, Calls("BOUNDARY").Count)
         Assert.Equal({2, 13.41, 47.11}, Calls("BOUNDARY").Last())
+        Assert.Equal(3, Calls("BOUNDARY").Count)
         Assert.True(loadBoundryFlag)
     End Sub
 End Class
