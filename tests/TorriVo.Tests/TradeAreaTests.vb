@@ -68,10 +68,16 @@ Public Class TradeAreaTests
         Return CType(g.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) r(name))
     End Function
 
+    ''' <summary>What the window's Load does past the licence check: the market and its outlets.</summary>
+    Private Sub Loaded()
+        Logos_Dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "torrivo-logos")).FullName & IO.Path.DirectorySeparatorChar
+        f.LoadMarket()
+    End Sub
+
     Private Sub LoadSingleArea(submarket As String, area As String, edit As Boolean)
         Answering(Of frmLoadPolygonos)(Sub() Handler(f, "SingleAreaToolStripMenuItem_Click"), Sub(o)
-            o.cboSubmarket.SelectedValue = submarket
-            o.cboArea.SelectedValue = area
+            If submarket <> "" Then o.cboSubmarket.SelectedValue = submarket
+            If area <> "" Then o.cboArea.SelectedValue = area
             o.chbEdit.Checked = edit
             Handler(o, "Button1_Click")
         End Sub)
@@ -79,12 +85,13 @@ Public Class TradeAreaTests
 
     <Fact>
     Public Sub SingleAreaLoadsASubmarketAnAreaOrItsPolygonForEditing()
-        LoadSingleArea("94", "0", False)
+        Loaded()
+        LoadSingleArea("94", "", False)
         Assert.Equal({94001, 94002}, Col(Open(Of frmSubmarketSummary1).DataGridView1, "ID"))
 
         S.TA_report3 = 1
         S.TA_report4 = 1
-        LoadSingleArea("0", "9401", False)
+        LoadSingleArea("", "9401", False)
         S.TA_report3 = 0
         S.TA_report4 = 0
         Assert.Equal({9401, "TA test area", "#112233"}, Calls("END_ZONES").Last())
@@ -92,7 +99,7 @@ Public Class TradeAreaTests
         Assert.Single(Application.OpenForms.OfType(Of frmTreeView))
         Assert.Single(Application.OpenForms.OfType(Of frmQuad1))
 
-        LoadSingleArea("0", "9401", True)
+        LoadSingleArea("", "9401", True)
         Assert.Equal({2, 13.41, 47.11, Nothing}, Calls("ZONES").Last())
         Assert.Single(Calls("END_ZONES_EDIT"))
         Assert.True(f.tsmSavePlotPoly.Available)
@@ -166,8 +173,7 @@ Public Class TradeAreaTests
         Assert.Equal({2.5, 2}, BD.QueryView("select Dist, Curve from SETTINGS").Rows(0).ItemArray)
 
         ' PTAs: a circle of that distance around each outlet shown.
-        Logos_Dir = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "torrivo-logos")).FullName & IO.Path.DirectorySeparatorChar
-        f.LoadMarket()
+        Loaded()
         f.chbPTA.Checked = True
         Assert.Equal(f.Num_Outl, Calls("perimeterCircle").Count)
         Assert.Contains({47.1, 13.4, 2.5F, S.TA_Color}, Calls("perimeterCircle"))
@@ -289,8 +295,8 @@ Public Class TradeAreaTests
         Dim zones = BD.QueryView("select min(ZONE_ID) from PZ where CIA_ID>94000 group by CIA_ID order by CIA_ID").Rows.Cast(Of DataRow).Select(Function(r) CInt(r(0))).ToList()
         Assert.Equal(zones(0), zones(1))
         Assert.NotEqual(zones(0), zones(2))
-        Assert.Equal(400, BD.QueryView("select Vol_SO_EFFECT from PZ where SO=94001 and Competitor_ID=94002").Rows(0)(0))
-        Assert.Contains(94003, Col(c.DataGridView1, "ID"))
+        Assert.Equal(400, CInt(BD.QueryView("select Vol_SO_EFFECT from PZ where SO=94001 and Competitor_ID=94002").Rows(0)(0)))
+        Assert.Contains(94003, Col(c.DataGridView1, "ID").Select(Function(v) CInt(v)))
 
         ' Show draws a zone around its outlets; a zone picked on the map opens for adjusting.
         Handler(f, "ShowToolStripMenuItem_Click")
