@@ -44,10 +44,11 @@ Public Class frmNewPotentialSites
 
 
         DataGridView1.DataSource = workTable
-        ' Grid column lookup by name ignores case, so "lat" finds "Lat". Later lookups such as
-        ' "GAS Pri." and "Access 2 PRI." rely on this too.
-        DataGridView1.Columns("lat").Visible = False
-        DataGridView1.Columns("lon").Visible = False
+        ' Cell lookup by column name ignores case, so later lookups such as "lat", "GAS Pri." and
+        ' "Access 2 PRI." find their columns. Column lookup does not under Mono, so these name the
+        ' columns as they were added.
+        DataGridView1.Columns("Lat").Visible = False
+        DataGridView1.Columns("Lon").Visible = False
         DataGridView1.Columns("NewOne").Visible = False
 
         ' The checkbox writes 1/0 when the user ticks it, but the code sets False after creating a

@@ -151,7 +151,6 @@ Partial Public Class frmViewTactic
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
             .RowHeadersVisible = False
             .AutoGenerateColumns = True
-            .VirtualMode = True
             .DataSource = dt
             .BorderStyle = BorderStyle.None 'Removes Border line @ upper left border
             .CellBorderStyle = DataGridViewCellBorderStyle.SingleVertical

@@ -11,8 +11,8 @@ Partial Public Class frmViewTactic
         Try
             If ShowLogo.Checked = True Then
                 If DataGridView1.Columns.Item("LOGOBRAND") Is Nothing Then Exit Sub
-                If DataGridView1.Columns.Item("BRAND") Is Nothing Then Exit Sub
-                If e.ColumnIndex = DataGridView1.Columns.Item("BRAND").Index Then
+                If DataGridView1.Columns.Item("Brand") Is Nothing Then Exit Sub
+                If e.ColumnIndex = DataGridView1.Columns.Item("Brand").Index Then
                     DataGridView1.Columns.Item("Brand").Visible = False
                     DataGridView1.Columns.Item("LOGOBRAND").Visible = True
                 End If

@@ -232,6 +232,86 @@ Public Class TacticTests
         w.Close()
     End Sub
 
+    ''' <summary>Tactic > View Results for tactic 7101, gasoline, in the view given.</summary>
+    Private Shared Function Results(view As Func(Of frmViewTactic, RadioButton)) As frmViewTactic
+        Dim f As New frmViewTactic
+        f.Show()
+        f.cboTactic.SelectedValue = "7101"
+        f.cboProduct.SelectedValue = "1"
+        view(f).Checked = True
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        Assert.Empty(Dialogs.Shown)
+        Return f
+    End Function
+
+    Private Shared Function Cells(grid As DataGridView, brand As String, ParamArray names() As String) As IEnumerable(Of Double)
+        Dim row = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Brand").Value = brand AndAlso (Not grid.Columns.Contains("T Oper") OrElse Convert.ToString(r.Cells("T Oper").Value) = "All"))
+        Return names.Select(Function(c) Math.Round(CDbl(row.Cells(c).Value), 2))
+    End Function
+
+    <Fact>
+    Public Sub ResultSharesAreBrandVolumeAndSitesOverTheTacticMarket()
+        Dim f = Results(Function(v) v.rbShares)
+        ' TACBR1 after tactic 7101: 2 of 3 outlets, 1400 of 2400; it is not in the base case.
+        Assert.Equal({2.0, 2, 58.33, 66.67, 0.88}, Cells(f.DataGridView1, "TACBR1", "N EDS", "EDS Diff", "MS", "OS", "ME"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ResultNetworkEffectsCompareTheBrandBeforeAndAfter()
+        Dim f = Results(Function(v) v.rbNEB)
+        Assert.Equal({2.0, 1400, 700, 58.33, 66.67, 0.87}, Cells(f.DataGridView1, "TACBR1", "EDS Aft", "Tot Vol Aft", "Avg Vol Aft", "MS Aft", "OS Aft", "ME Aft"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ResultOutletsAreDrawnAsAnAreaOnTheMapAndSaved()
+        Dim f = Results(Function(v) v.rbVols_Vars)
+        f.chbSelect.Checked = True
+        f.DataGridView1.Rows(0).Cells("Select").Value = 1
+        Utilities2.webBrowser.Document.Calls.Clear()
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() Run(f, "butDrawSelectedZone_Click"))
+        ' The first row is the new build 7103: four corners around it, the area and the zoom.
+        Assert.Equal(6, MapCalls().Where(Function(c) c.StartsWith("PriceZonesChargePoints(10.0") Or c.StartsWith("TA_CR_Show(3,7101") Or c = "zoomToPolyPtsHull()").Count)
+        Run(f, "butSave_Click")
+        Dim save = Opened(Of frmSavePolygonos)()
+        Assert.False(f.butSave.Visible)
+        save.Close()
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ResultGridIsCopiedAsAnImagePrintedAndExported()
+        Dim f = Results(Function(v) v.rbVols_Vars)
+        Run(f, "Button2_Click_1")
+        Assert.True(Clipboard.ContainsImage())
+        Dim file = "C:\DORVANEX\DORVANEX.xlsx"
+        IO.Directory.CreateDirectory("C:/DORVANEX")
+        IO.File.Delete(file)
+        ' No printer here, so the page the preview would show is drawn on a bitmap.
+        Dim title As String = Nothing, more As Boolean = True, ink As Integer
+        Dialogs.Answer(Sub() WhenOpen(Of PrintPreviewDialog)(Sub() f.Button3.PerformClick(),
+                                                            Sub(p)
+                                                                title = p.Document.DocumentName
+                                                                Using page As New Bitmap(1100, 850), g = Graphics.FromImage(page)
+                                                                    g.Clear(Color.White)
+                                                                    Dim e As New Drawing.Printing.PrintPageEventArgs(g, New Rectangle(50, 50, 1000, 750), New Rectangle(0, 0, 1100, 850), Nothing)
+                                                                    p.Document.GetType().GetMethod("OnPrintPage", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(p.Document, {e})
+                                                                    more = e.HasMorePages
+                                                                    ink = Enumerable.Range(0, 100).Count(Function(y) page.GetPixel(60 + y * 9, 95).ToArgb <> Color.White.ToArgb)
+                                                                End Using
+                                                                p.DialogResult = DialogResult.Cancel
+                                                            End Sub))
+        Assert.Equal(f.Text, title)
+        Assert.False(more)
+        Assert.True(ink > 0)
+        ' Every row but the last (the export leaves it out), logo column first.
+        Assert.StartsWith(vbTab & "7103" & vbTab & "TACBR1" & vbTab & "Tac Gamma", IO.File.ReadAllText(file))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub GraphResultsChartsTheVolumeStepsOfAnOutlet()
         Dim w = Window()
@@ -432,6 +512,34 @@ Public Class TacticTests
         Assert.Equal(2, CInt(Value("SELECT count(*) FROM CR WHERE TACTIC_ID=7101 AND CONV_RATE=2.5 AND OVR_Description='bridge'")))
         BD.QueryUpdate("UPDATE CR SET CONV_RATE=1.5, OVR_Description=NULL WHERE TACTIC_ID=7101")
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub NewPotentialSiteBecomesANewBuildOfANewTactic()
+        BD.QueryInsert("INSERT IGNORE INTO OUTL_TEMPLATE (Plantilla_NAME, GAS_SELF_PUMPS) VALUES ('TacTemplate',6)")
+        Dim f As New frmNewPotentialSites
+        Dialogs.Answer(Sub() f.Show())
+        ' What the map's call-back setNewNBsites does for a point clicked: longitude, latitude.
+        f.insertLocation(-84.05F, 10.05F)
+        Dim row = f.DataGridView1.Rows(0)
+        row.Cells("Name").Value = "Tac Site"
+        row.Cells("FUEL Brand").Value = "TACBR1"
+        row.Cells("Template").Value = "TacTemplate"
+        row.Cells("Select").Value = 1
+        f.txtName.Text = "TacTest Site"
+        f.cboFolder.Text = "TacFolder"
+        Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        Dim site = row.Cells("OUTL_ID").Value
+        Assert.Equal("Tac Site", Value("SELECT name FROM NEW_SITES WHERE outl_id=" & site))
+        Assert.Equal("2 Tac Site TACBR1 6", Value("SELECT CONCAT(o.Tac_Type,' ',o.OUTL_NAME,' ',o.P1_BR_NAME,' ',o.GAS_SELF_PUMPS) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='TacTest Site' AND o.OUTL_ID=" & site))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub AccessFilesOfTheImportsCannotBeOpenedHere()
+        ' Importing 2.0 Tactics and Populate Fit read the file the user picks through BD_ACCESS (OleDb, Jet).
+        Dim ex = Assert.Throws(Of NotImplementedException)(Sub() BD_ACCESS.QueryView("select * from EDS", "tactic.dorvanex"))
+        Assert.Equal("OleDb is not implemented.", ex.Message)
     End Sub
 
     <Fact>
