@@ -482,6 +482,14 @@ Partial Public Class DORVANEXBrowser
         Last_Lon = lon
     End Sub
 
+    ''' <summary>
+    ''' The position the page found for an outlet's address (Find Address) or to which the outlet
+    ''' was moved (Relocate); Id 0 is a typed address, with no outlet to store.
+    ''' </summary>
+    Public Sub SaveLatLongFromAddress(ByVal Id As Integer, ByVal lat As String, ByVal lon As String) Implements IMapControlInteractable.SaveLatLongFromAddress
+        If Id <> 0 Then ExecuteParams("update OUTL set LATY_NUM=@p0, LONX_NUM=@p1 where OUTL_ID=@p2", Val(lat), Val(lon), Id)
+    End Sub
+
     ''' <summary>An outlet's marker was picked: it becomes the outlet of the combo.</summary>
     Public Sub selectCombo(ByVal outlet As String) Implements IMapControlInteractable.selectCombo
         selectOutlet(Val(outlet))

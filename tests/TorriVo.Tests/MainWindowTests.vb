@@ -197,6 +197,7 @@ Public Class MainWindowTests
             WithForms(Sub() f.Show(), Sub(o)
                                           If o.Text = "Inactivity Period" Then
                                               asked = True
+                                              Monitor().Interval = 900000
                                               o.Controls.OfType(Of TextBox).First().Text = "secret"
                                               o.AcceptButton.PerformClick()
                                           ElseIf asked AndAlso TypeOf o Is frmLicense Then
@@ -208,8 +209,11 @@ Public Class MainWindowTests
         End Try
         Assert.True(asked)
         ' The right password turned the monitor on again.
-        Dim monitor As UserInactivityMonitoring.IInactivityMonitor = GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-        Assert.True(monitor.Enabled)
-        monitor.Enabled = False
+        Assert.True(Monitor().Enabled)
+        Monitor().Enabled = False
     End Sub
+
+    Private Function Monitor() As UserInactivityMonitoring.IInactivityMonitor
+        Return GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+    End Function
 End Class
