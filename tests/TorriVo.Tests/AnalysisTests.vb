@@ -158,7 +158,7 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub BubbleChartGivesTheChartTheBrandsCompanyAndDealerBubblesAndAClickShowsThePointsTip()
+    Public Sub BubbleChartGivesTheChartTheBrandsCompanyAndDealerBubblesAndAClickOpensThePointsPhotos()
         Dim f As New FormSyncfusion
         f.Show()
         Assert.Equal("ALFA", Ctl(Of ComboBox)(f, "cboBrand").Text)
@@ -170,10 +170,11 @@ Public Class AnalysisTests
         Assert.Equal("29317,0 29317,29317 29317,43700", pts("LOC_VOL_AVG"))
         Assert.Equal("101", chart.Series("Company").Styles(0).Text)
 
-        Ctl(Of ComboBox)(f, "cboAction").SelectedIndex = 0 ' None: the tip
+        Ctl(Of ComboBox)(f, "cboAction").SelectedIndex = 2 ' Picture
         Dim region As New ChartRegion With {.SeriesIndex = 1, .PointIndex = 0}
         Handler(f, "ChartControl1_ChartRegionClick", New ChartRegionMouseEventArgs(region, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
-        Assert.True(chart.Series("Dealer").FancyToolTip.Visible)
+        Assert.Single(Application.OpenForms.OfType(Of frmPhotos))
+        Assert.Equal(103, nSubjectNum)
     End Sub
 
     <Fact>
