@@ -40,7 +40,8 @@ Partial Public Class frmViewTactic
             FillComboBox(cboProduct, queryDataTable("Select Ref_Prod, Abreviacion From PRODS Where modeled=1 "), False, "")
         End If
 
-        cboProduct.SelectedValue = 1
+        ' FillComboBox keeps the values as text, and Mono matches a value only of the same type.
+        cboProduct.SelectedValue = "1"
 
         Dim dt As DataTable
         ' Tactics that have a Level1 show as Level1/Level2/description, and the ORDER BY keeps
@@ -51,7 +52,7 @@ Partial Public Class frmViewTactic
         ' preselected.
         If Called_From_ProcessTactic = True Then
             Me.Text = "Tactic Results: " & Archivo_Source
-            cboTactic.SelectedValue = 1
+            cboTactic.SelectedValue = "1"
         End If
 
         ToolTip1.ShowAlways = True

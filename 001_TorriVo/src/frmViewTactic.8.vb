@@ -121,7 +121,7 @@ Partial Public Class frmViewTactic
         If Me.loadTacticID > 0 Then
             Populate_Simulacion(Me.loadTacticID, 1)
             ' Keeps the combo in step with the tactic just loaded.
-            cboTactic.SelectedValue = Me.loadTacticID
+            cboTactic.SelectedValue = CStr(Me.loadTacticID)
             ' Fits the form to the rows, capped at 35. With a 40 px header and 22 px rows, 10 rows
             ' give 220 + 40 + 98 = 358, and 50 rows give 85 + 40 + 770 = 895.
             Me.Height = Honduras_Var.IIf(DataGridView1.RowCount > 35, 85 + DataGridView1.ColumnHeadersHeight + (35 * (DataGridView1.RowTemplate.Height)), (DataGridView1.RowCount * DataGridView1.RowTemplate.Height + DataGridView1.ColumnHeadersHeight + 98))

@@ -237,6 +237,7 @@ Public Class TacticTests
         Dim f = Opened(Of frmViewTactic)()
         Run(f, "Timer1_Tick")
         Assert.Equal("Tactic Results: TacTest One", f.Text)
+        Assert.Equal("7101", f.cboTactic.SelectedValue)
         ' The new build first, then the altered outlet; the unchanged 7102 is left out.
         Assert.Equal({"7103", "7101"}, Column(f.DataGridView1, "STORE"))
         Assert.Equal({"500", "-100"}, Column(f.DataGridView1, "Diff"))
