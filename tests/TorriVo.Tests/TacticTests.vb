@@ -34,6 +34,9 @@ Public Class TacticTests
                        "(7101,7103,1,2,'Tac Gamma','TACBR1',10.03,-84.03,0,700,500,500,500),(7101,7103,2,2,'Tac Gamma','TACBR1',10.03,-84.03,0,300,200,200,200)," &
                        "(7102,7101,1,1,'Tac Alpha','TACBR1',10.01,-84.01,1000,1200,1100,1100,100),(7102,7102,1,3,'Tac Beta','TACBR2',10.02,-84.02,1000,800,0,0,-1000)")
         BD.QueryInsert("INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) VALUES (7101,7101,7103,1.5),(7101,7103,7101,1.5)")
+        ' The base case (tactic 0) that the result views compare against: the sample market's, as loaded.
+        BD.QueryDelete("DELETE FROM VVSR_TAC WHERE TACTIC_ID=0")
+        BD.QueryInsert("INSERT INTO VVSR_TAC SELECT * FROM VVSR")
     End Sub
 
     Private Shared Sub Run(target As Object, handler As String, Optional e As EventArgs = Nothing)
