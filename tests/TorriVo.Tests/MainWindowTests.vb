@@ -190,8 +190,10 @@ Public Class MainWindowTests
     Public Sub InactivityAsksForThePassword()
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree(ApplicationName.Replace(" ", "_"), False)
         ApplicationUserPassword = "secret"
+        ApplicationEmpresaUser = "None" ' The monitor is off for DORVANEX users.
         timebomb = 300
         Dim asked As Boolean = False
+        Dim waited = Stopwatch.StartNew()
         Try
             ' The monitor starts before the licence check; while its dialog waits, the inactivity prompt comes.
             WithForms(Sub() f.Show(), Sub(o)
@@ -200,7 +202,7 @@ Public Class MainWindowTests
                                               Monitor().Interval = 900000
                                               o.Controls.OfType(Of TextBox).First().Text = "secret"
                                               o.AcceptButton.PerformClick()
-                                          ElseIf asked AndAlso TypeOf o Is frmLicense Then
+                                          ElseIf (asked Or waited.ElapsedMilliseconds > 10000) AndAlso TypeOf o Is frmLicense Then
                                               CType(o, frmLicense).butCancel.PerformClick()
                                           End If
                                       End Sub)
