@@ -23,6 +23,8 @@ Public Class AnalysisTests
         End Using
         Utilities2.webBrowser = New MapBrowser
         Utilities2.AREAS_ID = 0
+        ' The tree takes each brand as a node key, so an outlet without a brand (left by other tests) stops it.
+        BD.QueryDelete("DELETE FROM OUTL WHERE P1_BR_NAME IS NULL")
         BD.QueryDelete("DELETE FROM VVSR")
         BD.QueryDelete("DELETE FROM Brand")
         Dim sql = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../SmallMarket.sql"))
@@ -63,6 +65,38 @@ Public Class AnalysisTests
         Dim cols = If(columns.Length > 0, columns, g.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name).ToArray())
         Return String.Join(" | ", g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Join(";", cols.Select(Function(c) r.Cells(c).FormattedValue))))
     End Function
+
+    <Fact>
+    Public Sub EachAnalyzeMenuItemOpensItsScreen()
+        Using w As New DORVANEXBrowser()
+            w.LoadMarket()
+            w.ComboIconOUTL.SelectedIndex = Array.IndexOf(w.OUTL_ID, "101")
+            Dialogs.Answer(Sub()
+                               For Each item In {"MarketReview", "OutletReview", "MarketSummary", "QuadAnalysis", "QuadAnalysisByTM", "QuadByBrand", "VariableDetailByBrand", "BubbleChart", "Trend"}
+                                   Handler(w, item & "ToolStripMenuItem_Click")
+                               Next
+                           End Sub)
+            Dim opened = Application.OpenForms.Cast(Of Form).Select(Function(o) o.GetType().Name).ToList()
+            For Each screen In {"frmTreeView", "Entor_Gen", "frmQuad1", "frmQuadTM", "frmQuadAllBrands", "Frm_FAC_MERCH", "FormSyncfusion", "frmTrend"}
+                Assert.Contains(screen, opened)
+            Next
+            Assert.Contains("EDS: 101", Application.OpenForms.OfType(Of Entor_Gen).Single().Text)
+            Assert.Equal("MARKET", Application.OpenForms.OfType(Of frmTreeView).Last().DataGridView1.Rows.Cast(Of DataGridViewRow).Last().Cells(0).Value)
+
+            Dim dataVisualization As Boolean ' Shown modal: closed once it is seen.
+            Using t As New Timer With {.Interval = 100}
+                AddHandler t.Tick, Sub()
+                                       For Each o In Application.OpenForms.OfType(Of Form1DataVisualization).ToList()
+                                           dataVisualization = True
+                                           o.Close()
+                                       Next
+                                   End Sub
+                t.Start()
+                Handler(w, "DataVisualizationToolStripMenuItem_Click")
+            End Using
+            Assert.True(dataVisualization)
+        End Using
+    End Sub
 
     <Fact>
     Public Sub QuadAnalysisPlotsEachBrandAgainstTheAverageLinesAndAClickCentresTheMap()
