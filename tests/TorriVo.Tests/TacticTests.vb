@@ -51,6 +51,13 @@ Public Class TacticTests
         Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(name).Value)).ToList
     End Function
 
+    Private Shared ReadOnly browser As New Lazy(Of DORVANEXBrowser)(Function() New DORVANEXBrowser())
+
+    ''' <summary>Chooses an item of the main window's menus (runs its handler), as the user does.</summary>
+    Private Shared Sub Menu(handler As String)
+        Run(browser.Value, handler)
+    End Sub
+
     Private Shared Function Window() As Ejecutar_Estrategia
         Dim w As New Ejecutar_Estrategia
         w.Show()
@@ -215,7 +222,12 @@ Public Class TacticTests
         Run(w, "Visualizar_Tactica_Click")
         Click(w, Node(w, "TacTest One").Nodes(1))
         Run(w, "MapaToolStripMenuItem_Click")
-        Assert.Equal({"ShowMarkersTactic(7101,)", "CenterMap(10.03,-84.03)"}, MapCalls())
+        ' Display selection in map: the new builds of the checked tactics.
+        Run(w, "OnToolStripMenuItem_Click")
+        Node(w, "TacTest One").Checked = True
+        Run(w, "PlotarEnMapaToolStripMenuItem_Click")
+        Assert.Equal({"ShowMarkersTactic(7101,)", "CenterMap(10.03,-84.03)", "ShowMarkersTactic(-2,)"}, MapCalls())
+        Assert.Equal(" ( TACTIC_ID = 7101 ) and Tac_type=2 ", MainModule.gTacticCheckNodeWhere)
         Assert.Equal(7101, Util_Functions.SelectecTacticID)
         w.Close()
     End Sub
@@ -238,8 +250,8 @@ Public Class TacticTests
 
     ''' <summary>Tactic > View Results for tactic 7101, gasoline, in the view given.</summary>
     Private Shared Function Results(view As Func(Of frmViewTactic, RadioButton)) As frmViewTactic
-        Dim f As New frmViewTactic
-        f.Show()
+        Menu("ViewResultsToolStripMenuItem_Click")
+        Dim f = Opened(Of frmViewTactic)()
         f.cboTactic.SelectedValue = "7101"
         f.cboProduct.SelectedValue = "1"
         view(f).Checked = True
@@ -454,8 +466,8 @@ Public Class TacticTests
 
     <Fact>
     Public Sub CompareTacticsShowsTheDifferenceAndExportsIt()
-        Dim f As New frmTacCompare
-        f.Show()
+        Menu("CompareTacticRptToolStripMenuItem_Click")
+        Dim f = Opened(Of frmTacCompare)()
         f.cboTactic1.SelectedValue = "7101"
         f.cboTactic2.SelectedValue = "7102"
         f.cboProduct.SelectedValue = "1"
@@ -474,8 +486,8 @@ Public Class TacticTests
 
     <Fact>
     Public Sub ComparedSharesAreBrandVolumeOverMarketVolume()
-        Dim f As New frmTacCompare
-        f.Show()
+        Menu("CompareTacticRptToolStripMenuItem_Click")
+        Dim f = Opened(Of frmTacCompare)()
         f.cboTactic1.SelectedValue = "7101"
         f.cboTactic2.SelectedValue = "7102"
         f.cboProduct.SelectedValue = "1"
@@ -492,12 +504,10 @@ Public Class TacticTests
 
     <Fact>
     Public Sub AutomaticTacticsCloseEachCheckedStore()
-        Dim f As New frmAutoTactics2
-        f.Ini_(" ( OUTL_ID = 7102 )")
-        f.Show()
-        Assert.Equal({"7102"}, Column(f.DataGridView1, "OUTL_ID"))
+        Menu("AutomaticTactics2ToolStripMenuItem_Click")
+        Dim f = Opened(Of frmAutoTactics2)()
         f.cboFolder.Text = "TacAuto"
-        f.DataGridView1.Rows(0).Cells("Select").Value = 1
+        f.DataGridView1.Rows(Column(f.DataGridView1, "OUTL_ID").IndexOf("7102")).Cells("Select").Value = 1
         Dialogs.Answer(Sub() Run(f, "Button1_Click"))
         Dim id = Value("SELECT TACTIC_ID FROM TACTIC WHERE TACTIC_DESC='Close 7102 Tac Beta' AND LEVEL1='TacAuto'")
         Assert.Equal(3, CInt(Value("SELECT Tac_Type FROM OUTL_TAC WHERE OUTL_ID=7102 AND TACTIC_ID=" & id)))
@@ -521,10 +531,9 @@ Public Class TacticTests
     <Fact>
     Public Sub NewPotentialSiteBecomesANewBuildOfANewTactic()
         BD.QueryInsert("INSERT IGNORE INTO OUTL_TEMPLATE (Plantilla_NAME, GAS_SELF_PUMPS) VALUES ('TacTemplate',6)")
-        Dim f As New frmNewPotentialSites
-        Dialogs.Answer(Sub() f.Show())
-        ' What the map's call-back setNewNBsites does for a point clicked: longitude, latitude.
-        f.insertLocation(-84.05F, 10.05F)
+        ' The map calls setNewNBsites(latitude, longitude) for a point clicked with the new sites on.
+        Dialogs.Answer(Sub() browser.Value.setNewNBsites("10.05", "-84.05"))
+        Dim f = Opened(Of frmNewPotentialSites)()
         Dim row = f.DataGridView1.Rows(0)
         row.Cells("Name").Value = "Tac Site"
         row.Cells("FUEL Brand").Value = "TACBR1"
