@@ -190,16 +190,19 @@ Public Class MainWindowTests
     Public Sub InactivityAsksForThePassword()
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree(ApplicationName.Replace(" ", "_"), False)
         ApplicationUserPassword = "secret"
+        ApplicationEmpresaUser = "None" ' The monitor is off for DORVANEX users.
         timebomb = 300
         Dim asked As Boolean = False
+        Dim waited = Stopwatch.StartNew()
         Try
             ' The monitor starts before the licence check; while its dialog waits, the inactivity prompt comes.
             WithForms(Sub() f.Show(), Sub(o)
                                           If o.Text = "Inactivity Period" Then
                                               asked = True
+                                              Monitor().Interval = 900000
                                               o.Controls.OfType(Of TextBox).First().Text = "secret"
                                               o.AcceptButton.PerformClick()
-                                          ElseIf asked AndAlso TypeOf o Is frmLicense Then
+                                          ElseIf (asked Or waited.ElapsedMilliseconds > 10000) AndAlso TypeOf o Is frmLicense Then
                                               CType(o, frmLicense).butCancel.PerformClick()
                                           End If
                                       End Sub)
@@ -208,8 +211,11 @@ Public Class MainWindowTests
         End Try
         Assert.True(asked)
         ' The right password turned the monitor on again.
-        Dim monitor As UserInactivityMonitoring.IInactivityMonitor = GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
-        Assert.True(monitor.Enabled)
-        monitor.Enabled = False
+        Assert.True(Monitor().Enabled)
+        Monitor().Enabled = False
     End Sub
+
+    Private Function Monitor() As UserInactivityMonitoring.IInactivityMonitor
+        Return GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
+    End Function
 End Class
