@@ -7,19 +7,21 @@ Public Class ComboIcon
         DrawMode = DrawMode.OwnerDrawFixed
     End Sub
 
-    Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+    ''' <summary>Draws an item of an icon list: its image from imageList (if any), then its text.</summary>
+    Friend Shared Sub DrawIconItem(e As DrawItemEventArgs, item As Object, imageList As ImageList)
         e.DrawBackground()
-        If e.Index >= 0 Then
-            Dim item = Items(e.Index)
-            Dim left = e.Bounds.Left
-            Dim icon = TryCast(item, ComboBoxIconItem)
-            If icon IsNot Nothing AndAlso ImageList IsNot Nothing AndAlso icon.ImageIndex >= 0 AndAlso icon.ImageIndex < ImageList.Images.Count Then
-                e.Graphics.DrawImage(ImageList.Images(icon.ImageIndex), left, e.Bounds.Top, e.Bounds.Height, e.Bounds.Height)
-                left += e.Bounds.Height + 2
-            End If
-            TextRenderer.DrawText(e.Graphics, item.ToString(), e.Font, New Point(left, e.Bounds.Top), e.ForeColor)
+        Dim left = e.Bounds.Left
+        Dim icon = TryCast(item, ComboBoxIconItem)
+        If icon IsNot Nothing AndAlso imageList IsNot Nothing AndAlso icon.ImageIndex >= 0 AndAlso icon.ImageIndex < imageList.Images.Count Then
+            e.Graphics.DrawImage(imageList.Images(icon.ImageIndex), left, e.Bounds.Top, e.Bounds.Height, e.Bounds.Height)
+            left += e.Bounds.Height + 2
         End If
+        TextRenderer.DrawText(e.Graphics, item.ToString(), e.Font, New Point(left, e.Bounds.Top), e.ForeColor)
         e.DrawFocusRectangle()
+    End Sub
+
+    Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
+        If e.Index >= 0 Then ComboIcon.DrawIconItem(e, Items(e.Index), ImageList) Else e.DrawBackground() : e.DrawFocusRectangle()
         MyBase.OnDrawItem(e)
     End Sub
 End Class

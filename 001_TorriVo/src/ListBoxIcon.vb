@@ -13,33 +13,16 @@ Public Class ListBoxIcon
     End Sub
 
     Protected Overrides Sub OnDrawItem(e As DrawItemEventArgs)
-        e.DrawBackground()
-        If e.Index >= 0 Then
-            Dim item = Items(e.Index)
-            Dim left = e.Bounds.Left
-            Dim icon = TryCast(item, ListBoxIconItem)
-            If icon IsNot Nothing AndAlso ImageList IsNot Nothing AndAlso icon.ImageIndex >= 0 AndAlso icon.ImageIndex < ImageList.Images.Count Then
-                e.Graphics.DrawImage(ImageList.Images(icon.ImageIndex), left, e.Bounds.Top, e.Bounds.Height, e.Bounds.Height)
-                left += e.Bounds.Height + 2
-            End If
-            TextRenderer.DrawText(e.Graphics, item.ToString(), e.Font, New Point(left, e.Bounds.Top), e.ForeColor)
-        End If
-        e.DrawFocusRectangle()
+        If e.Index >= 0 Then ComboIcon.DrawIconItem(e, Items(e.Index), ImageList) Else e.DrawBackground() : e.DrawFocusRectangle()
         MyBase.OnDrawItem(e)
     End Sub
 End Class
 
 ''' <summary>An item of a ListBoxIcon: its text and the index of its image.</summary>
 Public Class ListBoxIconItem
-    Public Property Text As String
-    Public Property ImageIndex As Integer
+    Inherits ComboBoxIconItem
 
     Public Sub New(text As String, imageIndex As Integer)
-        Me.Text = text
-        Me.ImageIndex = imageIndex
+        MyBase.New(text, imageIndex)
     End Sub
-
-    Public Overrides Function ToString() As String
-        Return Text
-    End Function
 End Class
