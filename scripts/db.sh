@@ -19,7 +19,7 @@ CNF
 fi
 if ! mysqladmin ping >/dev/null 2>&1; then
   mkdir -p /run/mysqld && chown mysql:mysql /run/mysqld
-  (mysqld_safe >/dev/null 2>&1 &)
+  (mysqld_safe >/dev/null 2>&1 9>&- &)
   for _ in $(seq 60); do mysqladmin ping >/dev/null 2>&1 && break; sleep 1; done
 fi
 mysql -uroot <<SQL
