@@ -155,7 +155,7 @@ Partial Public Class frmGasLat
                 DV.RowFilter = "[LK_GRP_NAME] = '" & combo.LookUp & "'"
                 If DV.Count > 0 Then
                     FillComboBox(combo, DV.ToTable, False, "")
-                    If combo.Tag <> "" Then combo.SelectedValue = IIf(IsDBNull(row(combo.Tag)), 0, row(combo.Tag))
+                    If combo.Tag <> "" Then combo.SelectedValue = CStr(IIf(IsDBNull(row(combo.Tag)), 0, row(combo.Tag)))
                 End If
             ElseIf TypeOf cntl Is ComboBox Then
                 comboBox_ = cntl

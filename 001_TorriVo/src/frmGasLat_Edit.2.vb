@@ -166,7 +166,7 @@ Partial Public Class frmGasLat_Edit
 
                     If combo.Tag <> "" Then
                         ' A null column selects value 0.
-                        combo.SelectedValue = IIf(IsDBNull(dr(combo.Tag)), 0, dr(combo.Tag))
+                        combo.SelectedValue = CStr(IIf(IsDBNull(dr(combo.Tag)), 0, dr(combo.Tag)))
                     Else
                     End If
                 Else

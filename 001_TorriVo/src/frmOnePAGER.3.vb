@@ -43,7 +43,7 @@ Partial Public Class frmOnePAGER
                     If DtV.Count > 0 Then
                         FillComboBox(comboBCGa, DtV.ToTable, False)
                         If comboBCGa.Tag <> "" Then
-                            comboBCGa.SelectedValue = Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
+                            comboBCGa.SelectedValue = CStr(Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag)))
 
                         End If
 
@@ -54,11 +54,11 @@ Partial Public Class frmOnePAGER
                         Else
                             ' dr2's value is selected only to read its display text for the
                             ' tooltip. dr's value is put back just below.
-                            comboBCGa.SelectedValue = dr2.Item(comboBCGa.Tag)
+                            comboBCGa.SelectedValue = CStr(dr2.Item(comboBCGa.Tag))
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
                         ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
-                        comboBCGa.SelectedValue = Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
+                        comboBCGa.SelectedValue = CStr(Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag)))
                         comboBCGa.ForeColor = Drawing.Color.Chocolate
                     End If
 

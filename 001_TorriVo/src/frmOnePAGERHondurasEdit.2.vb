@@ -58,7 +58,7 @@ Partial Public Class frmOnePAGERHondurasEdit
 
                     ' The Tag names the column in dr that holds the stored value. A null value
                     ' selects 0, and an empty Tag leaves the selection alone.
-                    If combo.Tag <> "" Then combo.SelectedValue = IIf(IsDBNull(dr(combo.Tag)), 0, dr(combo.Tag))
+                    If combo.Tag <> "" Then combo.SelectedValue = CStr(IIf(IsDBNull(dr(combo.Tag)), 0, dr(combo.Tag)))
 
                     'LOAD DATA COMBO BOXES
                 End If

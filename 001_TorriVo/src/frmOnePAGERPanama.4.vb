@@ -38,7 +38,7 @@ Partial Public Class frmOnePAGERPanama
                             FillComboBox(comboBCGa, .ToTable, False, "")
 
                             If comboBCGa.Tag <> "" Then
-                                comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
+                                comboBCGa.SelectedValue = CStr(IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag)))
                             End If
                         End If
                     End With
@@ -47,11 +47,11 @@ Partial Public Class frmOnePAGERPanama
                         If IsDBNull(dr2.Item(comboBCGa.Tag)) Then
                             ToolTip1.SetToolTip(comboBCGa, "NULL")
                         Else
-                            comboBCGa.SelectedValue = dr2.Item(comboBCGa.Tag)
+                            comboBCGa.SelectedValue = CStr(dr2.Item(comboBCGa.Tag))
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
                         ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
-                        comboBCGa.SelectedValue = IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
+                        comboBCGa.SelectedValue = CStr(IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag)))
                         comboBCGa.ForeColor = Color.Chocolate
                     End If
 

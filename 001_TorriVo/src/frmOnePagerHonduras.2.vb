@@ -123,7 +123,7 @@ Partial Public Class frmOnePagerHonduras
                     If combo.Tag <> "" Then
                         ' A null field becomes 0, so the combo tries to select the item whose ID
                         ' is 0.
-                        combo.SelectedValue = QuabeRo.Honduras_Var.IIf(IsDBNull(dr.Item(combo.Tag)), 0, dr.Item(combo.Tag))
+                        combo.SelectedValue = CStr(QuabeRo.Honduras_Var.IIf(IsDBNull(dr.Item(combo.Tag)), 0, dr.Item(combo.Tag)))
 
                     End If
                 End If

@@ -349,7 +349,7 @@ Partial Public Class frmRO_JP
 
           ' A null field selects value 0. With FirstEmpty False, that only matches a lookup
           ' whose BASE_CODE is 0.
-          If combo.Tag <> "" Then combo.SelectedValue = QuabeRo.Honduras_Var.IIf(IsDBNull(dr_ROData.Item(combo.Tag)), 0, dr_ROData.Item(combo.Tag))
+          If combo.Tag <> "" Then combo.SelectedValue = CStr(QuabeRo.Honduras_Var.IIf(IsDBNull(dr_ROData.Item(combo.Tag)), 0, dr_ROData.Item(combo.Tag)))
         End If
 
       ElseIf TypeOf cntl Is ComboBox Then

@@ -17,7 +17,7 @@ Partial Public Class frmRO_JP
             ' that branch.
             If TypeOf (cntl) Is ComboDORVANEX Then
                 combo = CType(cntl, ComboDORVANEX)
-                combo.SelectedValue = IIf(IsDBNull(Dr_template(combo.Tag)), 0, Dr_template(combo.Tag))
+                combo.SelectedValue = CStr(IIf(IsDBNull(Dr_template(combo.Tag)), 0, Dr_template(combo.Tag)))
             ElseIf TypeOf (cntl) Is System.Windows.Forms.ComboBox Then
                 comboBox_ = CType(cntl, System.Windows.Forms.ComboBox)
                 comboBox_.Text = NZ(Dr_template(comboBox_.Tag), 0)

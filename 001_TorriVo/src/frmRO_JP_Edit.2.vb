@@ -163,7 +163,7 @@ Partial Public Class frmRO_JP_Edit
                 If Vtab.Count > 0 Then
                     FillComboBox(combo, Vtab.ToTable, False, "")
                     ' A null column selects the value 0.
-                    If combo.Tag <> "" Then combo.SelectedValue = QuabeRo.Honduras_Var.IIf(IsDBNull(dr.Item(combo.Tag)), 0, dr.Item(combo.Tag))
+                    If combo.Tag <> "" Then combo.SelectedValue = CStr(QuabeRo.Honduras_Var.IIf(IsDBNull(dr.Item(combo.Tag)), 0, dr.Item(combo.Tag)))
                 End If
             ElseIf TypeOf cntl Is ComboBox Then
                 ' The list holds the distinct non-null values already stored in that OUTL column,

@@ -243,7 +243,7 @@ Partial Public Class frmRO_Super_CL
                     FillComboBox(combo, dv_1.ToTable, False)
                     ' Seleccionar Item in Combo (Valor y Texto)
 
-                    If combo.Tag <> "" Then combo.SelectedValue = IIf((IsDBNull(dr.Item(combo.Tag))), 0, dr.Item(combo.Tag))
+                    If combo.Tag <> "" Then combo.SelectedValue = CStr(IIf((IsDBNull(dr.Item(combo.Tag))), 0, dr.Item(combo.Tag)))
                 End If
 
 

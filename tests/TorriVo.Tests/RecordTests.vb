@@ -17,8 +17,10 @@ Public Class RecordTests
         BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 8800 AND 8899")
         BD.QueryDelete("DELETE FROM OUTL_TAC WHERE OUTL_ID BETWEEN 8800 AND 8899 OR OUTL_ID > 10000")
         BD.QueryDelete("DELETE FROM OUTL_TEMPLATE WHERE Plantilla_NAME LIKE 'REC %' OR Plantilla_NAME='NEW SUPER'")
-        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID,OUTL_NAME,ADDRESS_PRIMARY,ADDRESS,ADDRESS1,SUBURB,COMMENTS,TYPE_LOCATION,ADDRESS1_THRU_LANES,TYPE_OF_OPERATION,P1_VOL,LATY_NUM,LONX_NUM,P1_BR_NAME) VALUES " &
-                       "(8801,'Rec Uno','Calle 1','Calle 1','Calle 1','Centro','',1,2,5,0,4.65,-74.06,'ALFA'),(8802,'Rec Dos','Calle 2','Calle 2','Calle 2','Norte','',1,2,5,900,4.65,-74.06,'ALFA'),(8803,'Rec Tres','Calle 3','Calle 3','Calle 3','Sur','',1,2,5,0,4.65,-74.06,'ALFA')")
+        ' The name of operation type 5 in each model's lookup group.
+        BD.QueryInsert("INSERT IGNORE INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish) VALUES ('TYPE_OF_OPERATION1',5,'Rec Closed','Rec Closed','Rec Closed'),('TYPE_OF_OPERATION',5,'Rec Closed','Rec Closed','Rec Closed'),('OPTYP',5,'Rec Closed','Rec Closed','Rec Closed')")
+        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID,OUTL_NAME,ADDRESS_PRIMARY,ADDRESS,ADDRESS1,SUBURB,COMMENTS,TYPE_LOCATION,ADDRESS1_THRU_LANES,TYPE_OF_OPERATION,P1_VOL,LATY_NUM,LONX_NUM,P1_BR_NAME,JEFE_ZONA_ID) VALUES " &
+                       "(8801,'Rec Uno','Calle 1','Calle 1','Calle 1','Centro','',1,2,5,0,4.65,-74.06,'ALFA',1),(8802,'Rec Dos','Calle 2','Calle 2','Calle 2','Norte','',1,2,5,900,4.65,-74.06,'ALFA',1),(8803,'Rec Tres','Calle 3','Calle 3','Calle 3','Sur','',1,2,5,0,4.65,-74.06,'ALFA',1)")
     End Sub
 
     Private Shared Sub Market(model As String)
@@ -87,6 +89,7 @@ Public Class RecordTests
             ByTag(e.Value, "OUTL_NAME").Text = "Rec " & e.Key
             Dialogs.Answer(Sub() Click(e.Value, "Save_Click"))
             Assert.Equal("Rec " & e.Key, Field("SELECT OUTL_NAME FROM OUTL WHERE OUTL_ID=8801").ToString, True)
+            Assert.Equal("5 1", Field("SELECT CONCAT(TYPE_OF_OPERATION, ' ', JEFE_ZONA_ID) FROM OUTL WHERE OUTL_ID=8801"))
             e.Value.Close()
         Next
     End Sub
@@ -139,9 +142,10 @@ Public Class RecordTests
         Open(f)
         Dim pumps = ByTag(f, "#GAS_SELF_PUMPS")
         Assert.Equal(Field("SELECT GAS_SELF_PUMPS FROM OUTL_TAC WHERE OUTL_ID=103 AND TACTIC_ID=1").ToString, pumps.Text)
+        Assert.Equal("DODO", ByTag(f, "TYPE_OF_OPERATION").Text)
         pumps.Text = "9"
         Dialogs.Answer(Sub() Click(f, "Save_Click"))
-        Assert.Equal(9, CInt(Field("SELECT GAS_SELF_PUMPS FROM OUTL_TAC WHERE OUTL_ID=103 AND TACTIC_ID=1")))
+        Assert.Equal("9 3 1", Field("SELECT CONCAT(GAS_SELF_PUMPS, ' ', TYPE_OF_OPERATION, ' ', JEFE_ZONA_ID) FROM OUTL_TAC WHERE OUTL_ID=103 AND TACTIC_ID=1"))
         Assert.Equal(3, CInt(Field("SELECT GAS_SELF_PUMPS FROM OUTL WHERE OUTL_ID=103")))
         f.Close()
     End Sub
