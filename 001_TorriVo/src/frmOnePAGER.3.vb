@@ -12,8 +12,6 @@ Imports System.Drawing.Printing
 Partial Public Class frmOnePAGER
     Inherits System.Windows.Forms.Form
 
-    Private tabComboBCG As DataTable
-
 
     ''' <summary>
     ''' Fills each panel control from dr, using the control's Tag as the column name. Where dr and
@@ -29,16 +27,16 @@ Partial Public Class frmOnePAGER
             For Each ctl As Object In Panel1.Controls
 
 
-                If TypeOf ctl Is ComboBCG Then
+                If TypeOf ctl Is ComboDORVANEX Then
                     comboBCGa = ctl
                     If comboBCGa.DataSource Is Nothing Then
 
                     Else
                         comboBCGa.DataSource.Clear()
                     End If
-                    ' The filter is set on the shared default view of tabComboBCG, so it is still
+                    ' The filter is set on the shared default view of tabComboDORVANEX, so it is still
                     ' applied after this loop ends.
-                    DtV = tabComboBCG.DefaultView.Table.DefaultView
+                    DtV = tabComboDORVANEX.DefaultView.Table.DefaultView
                     DtV.RowFilter = "[LK_GRP_NAME] = '" & comboBCGa.LookUp & "'"
                     If DtV.Count > 0 Then
                         FillComboBox(comboBCGa, DtV.ToTable, False)

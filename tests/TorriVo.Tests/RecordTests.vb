@@ -73,6 +73,7 @@ Public Class RecordTests
             CallByName(f, "iniID", CallType.Method, 8801)
             Open(f)
             Assert.Equal("Rec Uno", ByTag(f, "OUTL_NAME").Text)
+            Assert.Equal("Rec Closed", ByTag(f, "TYPE_OF_OPERATION").Text)
             If m <> "JPCST" Then Assert.False(PrintPage(f))
             f.Close()
         Next
