@@ -46,7 +46,7 @@ Partial Public Class frmOnePagerHonduras
     ''' Adds one control's column (its Tag) and value to the insert, as getData reads them back.
     ''' </summary>
     Private Sub Alter_EDS_Field(ByVal cntl As Control, ByRef sInsert As String, ByRef sInsert2 As String)
-        If cntl.Tag Is Nothing OrElse cntl.Tag.ToString = "" Or cntl.Tag.ToString = "#" Then Exit Sub
+        If cntl.Tag Is Nothing OrElse cntl.Tag.ToString = "" OrElse cntl.Tag.ToString = "#" Then Exit Sub
         If TypeOf cntl Is ComboDORVANEX Then
             combo = CType(cntl, ComboDORVANEX)
             sInsert = sInsert & combo.Tag & ","

@@ -17,6 +17,7 @@ Public Class RecordTests
         BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 8800 AND 8899")
         BD.QueryDelete("DELETE FROM OUTL_TAC WHERE OUTL_ID BETWEEN 8800 AND 8899 OR OUTL_ID > 10000")
         BD.QueryDelete("DELETE FROM OUTL_TEMPLATE WHERE Plantilla_NAME LIKE 'REC %' OR Plantilla_NAME='NEW SUPER'")
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_DESC LIKE 'Rec %'")
         ' The name of operation type 5 in each model's lookup group.
         BD.QueryInsert("INSERT IGNORE INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish) VALUES ('TYPE_OF_OPERATION1',5,'Rec Closed','Rec Closed','Rec Closed'),('TYPE_OF_OPERATION',5,'Rec Closed','Rec Closed','Rec Closed'),('OPTYP',5,'Rec Closed','Rec Closed','Rec Closed')")
         BD.QueryInsert("INSERT INTO OUTL (OUTL_ID,OUTL_NAME,ADDRESS_PRIMARY,ADDRESS,ADDRESS1,SUBURB,COMMENTS,TYPE_LOCATION,ADDRESS1_THRU_LANES,TYPE_OF_OPERATION,P1_VOL,LATY_NUM,LONX_NUM,P1_BR_NAME,JEFE_ZONA_ID) VALUES " &
@@ -180,6 +181,30 @@ Public Class RecordTests
         Assert.Equal("Nuevo Super", ByTag(f, "OUTL_NAME").Text)
         Assert.Equal(2, CInt(Field("SELECT TAC_TYPE FROM OUTL_TAC WHERE OUTL_ID=" & id)))
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub HondurasAlterTacticWritesTheOutletIntoTheNewTactic()
+        Market("HOCST")
+        Dim f As New frmOnePagerHonduras
+        f.iniID(8801)
+        Open(f)
+        ByTag(f, "OUTL_NAME").Text = "Rec Alterada"
+        ByTag(f, "#ADDRESS1_TRAFFIC").Text = "1234"
+        f.Tipo_Tactica.SelectedIndex = 1
+        ' Save_Tac_Frm asks the new tactic's name.
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim s = Application.OpenForms.OfType(Of Save_Tac_Frm).FirstOrDefault()
+                                   If s Is Nothing OrElse Not s.Visible Then Exit Sub
+                                   s.Save_Name_Box.Text = "Rec Honduras"
+                                   s.Save.PerformClick()
+                               End Sub
+        timer.Start()
+        Dialogs.Answer(Sub() Click(f, "Create_Alter_Tac_Click"))
+        timer.Dispose()
+        Assert.Equal("Rec Alterada 1234 1", Field("SELECT CONCAT_WS(' ', o.OUTL_NAME, o.ADDRESS1_TRAFFIC, o.TAC_TYPE) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='Rec Honduras' AND o.OUTL_ID=8801"))
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_DESC LIKE 'Rec %'")
     End Sub
 
     <Fact>
