@@ -148,6 +148,9 @@ Partial Public Class frmGasLat
     ''' </summary>
     Public Sub getData(ByVal cntl As Control, ByVal row As DataRow)
         Try
+            ' Only a column the row holds (an OUTL row has no TACTIC_DESC, for one).
+            Dim column As String = If(cntl.Tag Is Nothing, "", cntl.Tag.ToString.TrimStart("#"c, "%"c))
+            If column <> "" AndAlso Not row.Table.Columns.Contains(column) Then Exit Sub
             If TypeOf cntl Is ComboDORVANEX Then
                 combo = cntl
                 If combo.DataSource IsNot Nothing Then combo.DataSource.Clear()

@@ -208,6 +208,20 @@ Public Class RecordTests
     End Sub
 
     <Fact>
+    Public Sub MarketReviewDatosShowsTheGasRecordOfAPlainOutlet()
+        Dim tree = Open(New frmTreeView)
+        Dim node = tree.TreeView1.Nodes(0).Nodes("ALFA").Nodes.Cast(Of TreeNode).First(Function(n) n.Text.StartsWith("101/"))
+        tree.GetType().GetMethod("TreeView1_NodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {tree, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() Click(tree, "DatosToolStripMenuItem_Click"))
+        Assert.Empty(Dialogs.Shown)
+        Dim f = Application.OpenForms.OfType(Of frmGasLat).Last()
+        Assert.Equal("ALFA Centro", ByTag(f, "OUTL_NAME").Text)
+        f.Close()
+        tree.Close()
+    End Sub
+
+    <Fact>
     Public Sub PhotoViewerShowsTheOutletsPhotos()
         Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), "rec-photos") & "/"
         IO.Directory.CreateDirectory(folder)
