@@ -354,6 +354,12 @@ Partial Public Class DORVANEXBrowser
 
     End Sub
 
+    ''' <summary>New outlet mode: the page calls back setNewNB with the point clicked on the map.</summary>
+    Private Sub chbRunNB_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles chbRunNB.CheckedChanged
+        If Me.chbRunNB.Checked Then Me.chbNewsites.Checked = False
+        Utilities2.webBrowser.Document.InvokeScript("Run_NB", New Object() {IIf(Me.chbRunNB.Checked, 1, 0)})
+    End Sub
+
     Private Sub ClearToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripMenuItem2.Click
         Utilities2.webBrowser.Document.InvokeScript("clear_POLY_NEW_FLUJOS")
 

@@ -84,6 +84,20 @@ Partial Public Class frmGasLat
         ToolTip1.RemoveAll()
         ToolTip1.Active = True
 
+        ' A new outlet at the map point (setNewNB, New_EDS): a new build in the tactic under the
+        ' next free OUTL_ID from 10001, as the other models' forms make it.
+        If New_EDS Then
+            myOutlID = Math.Max(CInt(NZ(BD.QueryView("select max(OUTL_ID) from (select OUTL_ID from OUTL union select OUTL_ID from OUTL_TAC) as t;").Rows(0)(0), 0)), 10000) + 1
+            Using cn As New MySql.Data.MySqlClient.MySqlConnection(BD.getConnecionString()), cmd As New MySql.Data.MySqlClient.MySqlCommand("insert into OUTL_TAC (OUTL_ID, TACTIC_ID, TAC_TYPE, LATY_NUM, LONX_NUM) values (@id, @tactic, 2, @lat, @lon)", cn)
+                cmd.Parameters.AddWithValue("@id", myOutlID)
+                cmd.Parameters.AddWithValue("@tactic", myTacticID)
+                cmd.Parameters.AddWithValue("@lat", fY_coord)
+                cmd.Parameters.AddWithValue("@lon", fX_coord)
+                cn.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+            New_EDS = False
+        End If
         If IS_THIS_A_TACTIC Then
             ' The tactic's row of the outlet; an outlet the tactic leaves as it is shows its OUTL
             ' row, to be altered from here.

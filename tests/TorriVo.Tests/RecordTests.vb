@@ -171,16 +171,27 @@ Public Class RecordTests
     End Sub
 
     <Fact>
-    Public Sub NewOutletIsCreatedFromTheModelsTemplate()
-        Market("CLSUPER")
+    Public Sub NewOutletModeMakesANewBuildInTheTacticAtTheClickedPoint()
+        Dim main As New DORVANEXBrowser
+        main.chbNewsites.Checked = True
+        main.chbRunNB.Checked = True
+        Assert.False(main.chbNewsites.Checked)
+        Assert.Equal(1, Utilities2.webBrowser.Document.Calls.Last(Function(c) c.Key = "Run_NB").Value(0))
         BD.QueryInsert("INSERT INTO OUTL_TEMPLATE (Plantilla_NAME, OUTL_NAME, COMMENTS) VALUES ('NEW SUPER', 'Nuevo Super', 'plantilla')")
-        MainModule.New_EDS = True
-        Dim f = Open(New frmRO_Super_CL)
-        Dim id = CInt(Field("SELECT max(OUTL_ID) FROM OUTL_TAC WHERE TACTIC_ID=0"))
-        Assert.True(id > 10000)
-        Assert.Equal("Nuevo Super", ByTag(f, "OUTL_NAME").Text)
-        Assert.Equal(2, CInt(Field("SELECT TAC_TYPE FROM OUTL_TAC WHERE OUTL_ID=" & id)))
-        f.Close()
+        SelectecTacticID = 8801
+        For Each m In {"LAGAS", "CLSUPER"}
+            Market(m)
+            ' The page's call-back for a click on the map: the model's form creates the outlet there.
+            Dialogs.Answer(Sub() main.setNewNB("4.6601", "-74.0502"))
+            Dim f = Application.OpenForms.Cast(Of Form).Last()
+            Assert.Equal(If(m = "LAGAS", "", "Nuevo Super"), ByTag(f, "OUTL_NAME").Text)
+            ByTag(f, "OUTL_NAME").Text = "Rec " & m
+            Dialogs.Answer(Sub() Click(f, "Save_Click"))
+            f.Close()
+        Next
+        Assert.Equal("2 4.6601 -74.0502 Rec LAGAS|2 4.6601 -74.0502 Rec CLSUPER", Field("SELECT GROUP_CONCAT(CONCAT_WS(' ', TAC_TYPE, LATY_NUM, LONX_NUM, OUTL_NAME) ORDER BY OUTL_ID SEPARATOR '|') FROM OUTL_TAC WHERE TACTIC_ID=8801"))
+        BD.QueryDelete("DELETE FROM OUTL_TAC WHERE TACTIC_ID=8801")
+        main.Dispose()
     End Sub
 
     <Fact>
