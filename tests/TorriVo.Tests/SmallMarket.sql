@@ -70,3 +70,15 @@ INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English) VALUES
 ('TYPE_OF_OPERATION1', 3, 'DODO', 'DODO'), ('TYPE_OF_OPERATION1', 4, 'OTHER', 'Other'),
 ('Yes_NO', 0, 'No', 'No'), ('Yes_NO', 1, 'Yes', 'Yes'),
 ('JEFE_ZONA', 1, 'Zona Centro', 'Zona Centro');
+-- The coded fields of the gas record forms by their names: the ratings (Evaluacion, 0-5 as the
+-- forms' rating lists), the selling area classes and the capture curve; in Spanish too, as RO Edit
+-- switches the language.
+INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish) VALUES
+('Evaluacion', 0, '<N/A>', 'None', 'N/A'), ('Evaluacion', 1, 'Inferior', 'Inferior', 'Inferior'),
+('Evaluacion', 2, '< Avg', '< Avg', 'Debajo Prom'), ('Evaluacion', 3, 'Avg', 'Avg', 'Promedio'),
+('Evaluacion', 4, '> Avg', '> Avg', 'Mejor Prom'), ('Evaluacion', 5, 'Superior', 'Superior', 'Superior'),
+('SELLING_AREA', 0, '<N/A>', 'None', 'N/A'), ('SELLING_AREA', 1, '< 40', 'Less than 40', '< 40'),
+('SELLING_AREA', 2, '41-80', '40-80', '41-80'), ('SELLING_AREA', 3, '81-120', '81-120', '81-120'),
+('SELLING_AREA', 4, '121-160', '121-160', '121-160'), ('SELLING_AREA', 5, '> 160', 'More than 160', '> 160'),
+('CI_CURVE', 1, 'Curve 1', 'Curve 1', 'Curva 1');
+UPDATE LK SET Spanish=English WHERE LK_GRP_NAME IN ('TYPE_OF_OPERATION1', 'JEFE_ZONA');
