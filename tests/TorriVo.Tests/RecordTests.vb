@@ -221,7 +221,7 @@ Public Class RecordTests
     <Fact>
     Public Sub MarketReviewDatosShowsTheGasRecordOfAPlainOutlet()
         Dim tree = Open(New frmTreeView)
-        Dim node = tree.TreeView1.Nodes(0).Nodes("ALFA").Nodes.Cast(Of TreeNode).First(Function(n) n.Text.StartsWith("101/"))
+        Dim node = tree.TreeView1.Nodes(0).Nodes("MARKET").Nodes("101")
         tree.GetType().GetMethod("TreeView1_NodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {tree, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
         Dialogs.Shown.Clear()
         Dialogs.Answer(Sub() Click(tree, "DatosToolStripMenuItem_Click"))
