@@ -12,8 +12,6 @@ Imports System.Drawing.Printing
 Partial Public Class frmOnePAGER
     Inherits System.Windows.Forms.Form
 
-    Private tabComboBCG As DataTable
-
 
     ''' <summary>
     ''' Fills each panel control from dr, using the control's Tag as the column name. Where dr and
@@ -29,21 +27,21 @@ Partial Public Class frmOnePAGER
             For Each ctl As Object In Panel1.Controls
 
 
-                If TypeOf ctl Is ComboBCG Then
+                If TypeOf ctl Is ComboDORVANEX Then
                     comboBCGa = ctl
                     If comboBCGa.DataSource Is Nothing Then
 
                     Else
                         comboBCGa.DataSource.Clear()
                     End If
-                    ' The filter is set on the shared default view of tabComboBCG, so it is still
+                    ' The filter is set on the shared default view of tabComboDORVANEX, so it is still
                     ' applied after this loop ends.
-                    DtV = tabComboBCG.DefaultView.Table.DefaultView
+                    DtV = tabComboDORVANEX.DefaultView.Table.DefaultView
                     DtV.RowFilter = "[LK_GRP_NAME] = '" & comboBCGa.LookUp & "'"
                     If DtV.Count > 0 Then
                         FillComboBox(comboBCGa, DtV.ToTable, False)
                         If comboBCGa.Tag <> "" Then
-                            comboBCGa.SelectedValue = Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
+                            comboBCGa.SelectedValue = CStr(Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag)))
 
                         End If
 
@@ -54,11 +52,11 @@ Partial Public Class frmOnePAGER
                         Else
                             ' dr2's value is selected only to read its display text for the
                             ' tooltip. dr's value is put back just below.
-                            comboBCGa.SelectedValue = dr2.Item(comboBCGa.Tag)
+                            comboBCGa.SelectedValue = CStr(dr2.Item(comboBCGa.Tag))
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
                         ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
-                        comboBCGa.SelectedValue = Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag))
+                        comboBCGa.SelectedValue = CStr(Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag)))
                         comboBCGa.ForeColor = Drawing.Color.Chocolate
                     End If
 

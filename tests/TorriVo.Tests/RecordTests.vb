@@ -17,8 +17,11 @@ Public Class RecordTests
         BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 8800 AND 8899")
         BD.QueryDelete("DELETE FROM OUTL_TAC WHERE OUTL_ID BETWEEN 8800 AND 8899 OR OUTL_ID > 10000")
         BD.QueryDelete("DELETE FROM OUTL_TEMPLATE WHERE Plantilla_NAME LIKE 'REC %' OR Plantilla_NAME='NEW SUPER'")
-        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID,OUTL_NAME,ADDRESS_PRIMARY,ADDRESS,ADDRESS1,SUBURB,COMMENTS,TYPE_LOCATION,ADDRESS1_THRU_LANES,TYPE_OF_OPERATION,P1_VOL,LATY_NUM,LONX_NUM,P1_BR_NAME) VALUES " &
-                       "(8801,'Rec Uno','Calle 1','Calle 1','Calle 1','Centro','',1,2,5,0,4.65,-74.06,'ALFA'),(8802,'Rec Dos','Calle 2','Calle 2','Calle 2','Norte','',1,2,5,900,4.65,-74.06,'ALFA'),(8803,'Rec Tres','Calle 3','Calle 3','Calle 3','Sur','',1,2,5,0,4.65,-74.06,'ALFA')")
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_DESC LIKE 'Rec %'")
+        ' The name of operation type 5 in each model's lookup group.
+        BD.QueryInsert("INSERT IGNORE INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English, Spanish) VALUES ('TYPE_OF_OPERATION1',5,'Rec Closed','Rec Closed','Rec Closed'),('TYPE_OF_OPERATION',5,'Rec Closed','Rec Closed','Rec Closed'),('OPTYP',5,'Rec Closed','Rec Closed','Rec Closed')")
+        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID,OUTL_NAME,ADDRESS_PRIMARY,ADDRESS,ADDRESS1,SUBURB,COMMENTS,TYPE_LOCATION,ADDRESS1_THRU_LANES,TYPE_OF_OPERATION,P1_VOL,LATY_NUM,LONX_NUM,P1_BR_NAME,JEFE_ZONA_ID) VALUES " &
+                       "(8801,'Rec Uno','Calle 1','Calle 1','Calle 1','Centro','',1,2,5,0,4.65,-74.06,'ALFA',1),(8802,'Rec Dos','Calle 2','Calle 2','Calle 2','Norte','',1,2,5,900,4.65,-74.06,'ALFA',1),(8803,'Rec Tres','Calle 3','Calle 3','Calle 3','Sur','',1,2,5,0,4.65,-74.06,'ALFA',1)")
     End Sub
 
     Private Shared Sub Market(model As String)
@@ -71,6 +74,7 @@ Public Class RecordTests
             CallByName(f, "iniID", CallType.Method, 8801)
             Open(f)
             Assert.Equal("Rec Uno", ByTag(f, "OUTL_NAME").Text)
+            Assert.Equal("Rec Closed", ByTag(f, "TYPE_OF_OPERATION").Text)
             If m <> "JPCST" Then Assert.False(PrintPage(f))
             f.Close()
         Next
@@ -87,6 +91,7 @@ Public Class RecordTests
             ByTag(e.Value, "OUTL_NAME").Text = "Rec " & e.Key
             Dialogs.Answer(Sub() Click(e.Value, "Save_Click"))
             Assert.Equal("Rec " & e.Key, Field("SELECT OUTL_NAME FROM OUTL WHERE OUTL_ID=8801").ToString, True)
+            Assert.Equal("5 1", Field("SELECT CONCAT(TYPE_OF_OPERATION, ' ', JEFE_ZONA_ID) FROM OUTL WHERE OUTL_ID=8801"))
             e.Value.Close()
         Next
     End Sub
@@ -139,9 +144,10 @@ Public Class RecordTests
         Open(f)
         Dim pumps = ByTag(f, "#GAS_SELF_PUMPS")
         Assert.Equal(Field("SELECT GAS_SELF_PUMPS FROM OUTL_TAC WHERE OUTL_ID=103 AND TACTIC_ID=1").ToString, pumps.Text)
+        Assert.Equal("DODO", ByTag(f, "TYPE_OF_OPERATION").Text)
         pumps.Text = "9"
         Dialogs.Answer(Sub() Click(f, "Save_Click"))
-        Assert.Equal(9, CInt(Field("SELECT GAS_SELF_PUMPS FROM OUTL_TAC WHERE OUTL_ID=103 AND TACTIC_ID=1")))
+        Assert.Equal("9 3 1", Field("SELECT CONCAT(GAS_SELF_PUMPS, ' ', TYPE_OF_OPERATION, ' ', JEFE_ZONA_ID) FROM OUTL_TAC WHERE OUTL_ID=103 AND TACTIC_ID=1"))
         Assert.Equal(3, CInt(Field("SELECT GAS_SELF_PUMPS FROM OUTL WHERE OUTL_ID=103")))
         f.Close()
     End Sub
@@ -165,16 +171,65 @@ Public Class RecordTests
     End Sub
 
     <Fact>
-    Public Sub NewOutletIsCreatedFromTheModelsTemplate()
-        Market("CLSUPER")
+    Public Sub NewOutletModeMakesANewBuildInTheTacticAtTheClickedPoint()
+        Dim main As New DORVANEXBrowser
+        main.chbNewsites.Checked = True
+        main.chbRunNB.Checked = True
+        Assert.False(main.chbNewsites.Checked)
+        Assert.Equal(1, Utilities2.webBrowser.Document.Calls.Last(Function(c) c.Key = "Run_NB").Value(0))
         BD.QueryInsert("INSERT INTO OUTL_TEMPLATE (Plantilla_NAME, OUTL_NAME, COMMENTS) VALUES ('NEW SUPER', 'Nuevo Super', 'plantilla')")
-        MainModule.New_EDS = True
-        Dim f = Open(New frmRO_Super_CL)
-        Dim id = CInt(Field("SELECT max(OUTL_ID) FROM OUTL_TAC WHERE TACTIC_ID=0"))
-        Assert.True(id > 10000)
-        Assert.Equal("Nuevo Super", ByTag(f, "OUTL_NAME").Text)
-        Assert.Equal(2, CInt(Field("SELECT TAC_TYPE FROM OUTL_TAC WHERE OUTL_ID=" & id)))
+        SelectecTacticID = 8801
+        For Each m In {"LAGAS", "CLSUPER"}
+            Market(m)
+            ' The page's call-back for a click on the map: the model's form creates the outlet there.
+            Dialogs.Answer(Sub() main.setNewNB("4.6601", "-74.0502"))
+            Dim f = Application.OpenForms.Cast(Of Form).Last()
+            Assert.Equal(If(m = "LAGAS", "", "Nuevo Super"), ByTag(f, "OUTL_NAME").Text)
+            ByTag(f, "OUTL_NAME").Text = "Rec " & m
+            Dialogs.Answer(Sub() Click(f, "Save_Click"))
+            f.Close()
+        Next
+        Assert.Equal("2 4.6601 -74.0502 Rec LAGAS|2 4.6601 -74.0502 Rec CLSUPER", Field("SELECT GROUP_CONCAT(CONCAT_WS(' ', TAC_TYPE, LATY_NUM, LONX_NUM, OUTL_NAME) ORDER BY OUTL_ID SEPARATOR '|') FROM OUTL_TAC WHERE TACTIC_ID=8801"))
+        BD.QueryDelete("DELETE FROM OUTL_TAC WHERE TACTIC_ID=8801")
+        main.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub HondurasAlterTacticWritesTheOutletIntoTheNewTactic()
+        Market("HOCST")
+        Dim f As New frmOnePagerHonduras
+        f.iniID(8801)
+        Open(f)
+        ByTag(f, "OUTL_NAME").Text = "Rec Alterada"
+        ByTag(f, "#ADDRESS1_TRAFFIC").Text = "1234"
+        f.Tipo_Tactica.SelectedIndex = 1
+        ' Save_Tac_Frm asks the new tactic's name.
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim s = Application.OpenForms.OfType(Of Save_Tac_Frm).FirstOrDefault()
+                                   If s Is Nothing OrElse Not s.Visible Then Exit Sub
+                                   s.Save_Name_Box.Text = "Rec Honduras"
+                                   s.Save.PerformClick()
+                               End Sub
+        timer.Start()
+        Dialogs.Answer(Sub() Click(f, "Create_Alter_Tac_Click"))
+        timer.Dispose()
+        Assert.Equal("Rec Alterada 1234 1", Field("SELECT CONCAT_WS(' ', o.OUTL_NAME, o.ADDRESS1_TRAFFIC, o.TAC_TYPE) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='Rec Honduras' AND o.OUTL_ID=8801"))
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_DESC LIKE 'Rec %'")
+    End Sub
+
+    <Fact>
+    Public Sub MarketReviewDatosShowsTheGasRecordOfAPlainOutlet()
+        Dim tree = Open(New frmTreeView)
+        Dim node = tree.TreeView1.Nodes(0).Nodes("MARKET").Nodes("101")
+        tree.GetType().GetMethod("TreeView1_NodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {tree, New TreeNodeMouseClickEventArgs(node, MouseButtons.Left, 1, 0, 0)})
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() Click(tree, "DatosToolStripMenuItem_Click"))
+        Assert.Empty(Dialogs.Shown)
+        Dim f = Application.OpenForms.OfType(Of frmGasLat).Last()
+        Assert.Equal("ALFA Centro", ByTag(f, "OUTL_NAME").Text)
         f.Close()
+        tree.Close()
     End Sub
 
     <Fact>
