@@ -63,6 +63,11 @@ Partial Public Class DORVANEXBrowser
         frm.Show()
     End Sub
 
+    ''' <summary>Window > Help: what each menu of this window does, from Help.txt beside the program.</summary>
+    Private Sub HelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpToolStripMenuItem.Click
+        MsgBox(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Help.txt")), MsgBoxStyle.Information, HelpToolStripMenuItem.Text)
+    End Sub
+
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
         Dim frm As New DORVANEXAboutBox
         frm.Show()

@@ -160,4 +160,16 @@ Public Class MenuTests
         Dim share = BD.QueryView("SELECT CODO FROM TYPE_OP_DATA WHERE BRAND='MNU_TYPOP' AND DATA='Outlet Share'").Rows(0)
         Assert.Equal(2 / total, CDbl(share(0)), 6)
     End Sub
+
+    <Fact>
+    Public Sub HelpShowsWhatEachMenuOfTheWindowDoes()
+        Dim w As New DORVANEXBrowser
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() w.HelpToolStripMenuItem.PerformClick())
+        w.Dispose()
+        Dim shown = Dialogs.Shown.Single()
+        For Each menu In {"Market:", "TA:", "Themes:", "Query:", "Tactic:", "Analyze:", "Support:", "Window:", "Price Zones:", "DORVANEX:"}
+            Assert.Contains(vbLf & menu & " ", shown)
+        Next
+    End Sub
 End Class
