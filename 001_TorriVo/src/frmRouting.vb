@@ -45,6 +45,9 @@ Public Class frmRouting
         End If
         Funciones_Distancia.tbCalcRouteCR = QueryTactic("select TACTIC_ID,FR_OUTL_ID,TO_OUTL_ID,CONV_RATE,GM, ORIG_CR from CR where TACTIC_ID=@tac")
 
+        ' SaveCalRout reports on the tactic window's status bar, as a run started there does.
+        MyProgessBarTactic = Ejecutar_Estrategia.ToolStripProgressBar1
+        mystatusStripTactic = Ejecutar_Estrategia.ToolStripStatusLabel1
         DORVANEXBrowser.StartRouting(tacticID)
     End Sub
 

@@ -136,18 +136,29 @@ Public Class MenuWindowTests
     End Sub
 
     <Fact>
-    Public Sub RoutingAsksTheMapForTheFirstRouteOfTheTactic()
+    Public Sub RoutingWritesTheRoadDistancesAndRunsTheTactic()
         Outlet(95701) : Outlet(95702)
-        BD.QueryDelete("DELETE FROM CR WHERE TACTIC_ID=9571")
-        BD.QueryInsert("INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE) VALUES (9571, 95701, 95702, 1), (9571, 95701, 95701, 0)")
-        Dim f As Form = Activator.CreateInstance(GetType(frmQueryBuilder).Assembly.GetType("TorriVo.frmRouting"))
-        CObj(f).ini_(9571)
-        f.Show()
-        CType(f.Controls.Find("Button1", True)(0), Button).PerformClick()
+        For Each t In {"CR", "VVSR_TAC"}
+            BD.QueryDelete("DELETE FROM " & t & " WHERE TACTIC_ID=9571")
+        Next
+        BD.QueryInsert("INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ORIG_CR) VALUES (9571, 95701, 95702, 1, 0.5), (9571, 95702, 95701, 1, 0.5), (9571, 95701, 95701, 0, 0)")
+        ' Support > Routing in the program's main window, for the tactic last shown on the map.
+        Dim w = TorriVo.My.MyProject.Forms.DORVANEXBrowser
+        Util_Functions.SelectecTacticID = 9571
+        Click(w, "RoutingToolStripMenuItem_Click_1")
+        Dim f = Application.OpenForms.OfType(Of frmRouting).Single()
+        f.Button1.PerformClick()
         f.Close()
         Dim c = Utilities2.webBrowser.Document.Calls.Last
         Assert.Equal("obtenerRutaDistance", c.Key)
         Assert.Equal({10.5, -66.9, 10.5, -66.9, 95701, 95702, 9571, 0}, c.Value.Select(Function(v) CDbl(v)).ToArray)
+        ' The page answers each route in metres (two miles; -1 when it finds none), then the tactic runs.
+        Dialogs.Answer(Sub()
+                           w.SaveCalRout(95701, 95702, 3218.688, 9571, False)
+                           w.SaveCalRout(95702, 95701, -1, 9571, False)
+                       End Sub)
+        Assert.Equal({2.0, 0.5}, BD.QueryView("SELECT CONV_RATE FROM CR WHERE TACTIC_ID=9571 AND FR_OUTL_ID<>TO_OUTL_ID ORDER BY FR_OUTL_ID").Rows.Cast(Of DataRow).Select(Function(r) Math.Round(CDbl(r(0)), 6)))
+        Assert.Equal(BD.QueryView("SELECT COUNT(*) FROM VVSR").Rows(0)(0), BD.QueryView("SELECT COUNT(*) FROM VVSR_TAC WHERE TACTIC_ID=9571").Rows(0)(0))
     End Sub
 
     <Fact>
