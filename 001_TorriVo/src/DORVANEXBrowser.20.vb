@@ -402,6 +402,8 @@ Partial Public Class DORVANEXBrowser
         If dlg.ShowDialog(Me) <> DialogResult.OK Then Exit Sub
         pathSavePic = dlg.FileName
         Me.Activate()
+        ' The window repaints where the dialog was before the capture, as Copy to Clipboard waits.
+        Delay(0.2)
         Dim format As Imaging.ImageFormat = Imaging.ImageFormat.Jpeg
         If pathSavePic.ToLower.EndsWith(".png") Then format = Imaging.ImageFormat.Png
         If pathSavePic.ToLower.EndsWith(".bmp") Then format = Imaging.ImageFormat.Bmp

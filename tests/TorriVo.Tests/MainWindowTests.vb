@@ -215,6 +215,35 @@ Public Class MainWindowTests
         Monitor().Enabled = False
     End Sub
 
+    <Fact>
+    Public Sub SaveAsImageSavesTheMapWithoutTheDialogOverIt()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "mw-map.png")
+        IO.File.Delete(file)
+        ' The window on screen with its map where Load puts it, past the licence check.
+        RemoveHandler f.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), f, "DORVANEXBrowser_Load"), EventHandler)
+        f.Controls.Add(Utilities2.webBrowser)
+        Utilities2.webBrowser.SetBounds(24, 56, f.Width - 40, f.Height - 116)
+        f.Show()
+        ' A timer's ticks count the messages that the window runs after the dialog has closed.
+        Dim ticks = 0, closed = -1
+        Dim pump As New Timer With {.Interval = 20}
+        AddHandler pump.Tick, Sub() ticks += 1
+        pump.Start()
+        WithForms(Sub() f.SaveAsImageToolStripMenuItem.PerformClick(), Sub(o)
+                                                                          If o.Text <> "Save As" OrElse Not o.Visible Then Exit Sub
+                                                                          o.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                                                          o.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                                                          closed = ticks
+                                                                      End Sub)
+        pump.Dispose()
+        ' The capture copies the screen, where the dialog was over the middle of the map until the
+        ' window had run its messages (its repaint).
+        Assert.True(ticks > closed)
+        Using saved As New Bitmap(file)
+            Assert.Equal(Utilities2.webBrowser.BackColor.ToArgb, saved.GetPixel(saved.Width \ 2, saved.Height \ 2).ToArgb)
+        End Using
+    End Sub
+
     Private Function Monitor() As UserInactivityMonitoring.IInactivityMonitor
         Return GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function
