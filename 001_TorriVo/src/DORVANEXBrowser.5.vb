@@ -364,7 +364,7 @@ Partial Public Class DORVANEXBrowser
         Utilities2.webBrowser.Document.InvokeScript("clear_POLY_NEW_FLUJOS")
         Dim productCol As String = ""
 
-        If ActiveProduct = 1 Or ActiveProduct = 1 Then
+        If ActiveProduct = 1 Or ActiveProduct = 3 Then
             productCol = "GASOLINE_TRAFFIC"
         ElseIf ActiveProduct = 2 Then
             productCol = "DIESEL_TRAFFIC"

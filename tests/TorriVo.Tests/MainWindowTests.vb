@@ -244,6 +244,19 @@ Public Class MainWindowTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub TrafficOfTheConvenienceStoreProductIsTheGasolineTraffic()
+        BD.QueryInsert("insert into FLUJOS (ID, TrafficID, GASOLINE_TRAFFIC) values (9302, 9302, 2500)")
+        BD.QueryInsert("insert into FLUJOS_COORDINATES (Traffic_ID, SeqNum, lat, lon) values (9302, 0, 4.1, -74.1)")
+        ActiveProduct = 3
+        Dialogs.Answer(Sub() f.ShowToolStripMenuItem1.PerformClick())
+        ActiveProduct = 1
+        BD.QueryDelete("delete from FLUJOS where ID=9302")
+        BD.QueryDelete("delete from FLUJOS_COORDINATES where Traffic_ID=9302")
+        Application.OpenForms.OfType(Of frmThematicFlujos).Single().Close()
+        Assert.Equal("#01DF01", Calls("END_POLY_NEW_FLUJOS").Last()(0))
+    End Sub
+
     Private Function Monitor() As UserInactivityMonitoring.IInactivityMonitor
         Return GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function
