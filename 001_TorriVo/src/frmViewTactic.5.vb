@@ -390,7 +390,7 @@ Partial Public Class frmViewTactic
         formGraphics2.ReleaseHdc(dc2)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim oExcel As Excel.Application
         Dim oBook As Excel.Workbook

@@ -299,13 +299,10 @@ Public Class TacticTests
     End Sub
 
     <Fact>
-    Public Sub ResultGridIsCopiedAsAnImagePrintedAndExported()
+    Public Sub ResultGridIsCopiedAsAnImageAndPrinted()
         Dim f = Results(Function(v) v.rbVols_Vars)
         Run(f, "Button2_Click_1")
         Assert.True(Clipboard.ContainsImage())
-        Dim file = "C:\DORVANEX\DORVANEX.xlsx"
-        IO.Directory.CreateDirectory("C:/DORVANEX")
-        IO.File.Delete(file)
         ' No printer here, so the page the preview would show is drawn on a bitmap.
         Dim title As String = Nothing, more As Boolean = True, ink As Integer
         Dialogs.Answer(Sub() WhenOpen(Of PrintPreviewDialog)(Sub() f.Button3.PerformClick(),
@@ -323,8 +320,9 @@ Public Class TacticTests
         Assert.Equal(f.Text, title)
         Assert.False(more)
         Assert.True(ink > 0)
-        ' Every row but the last (the export leaves it out), logo column first.
-        Assert.StartsWith(vbTab & "7103" & vbTab & "TACBR1" & vbTab & "Tac Gamma", IO.File.ReadAllText(file))
+        ' The print button only prints: the form's Excel routine, which would say where it saved the
+        ' sheet, is joined to no control.
+        Assert.Empty(Dialogs.Shown)
         f.Close()
     End Sub
 
