@@ -822,8 +822,8 @@ Module Utilitarios
         End If
         ObjDialog = Nothing
 
-        If Len(MyDir) >= 4 AndAlso Not (UCase(Left(MyDir, Len(MyDir) - 4)) = UCase(MainModule.Market_Name)) And UCase(Right(MyDir, 3)) = "DORVANEX" Then
-            MyStr = Left(MyDir, Len(MyDir) - 4)
+        If Len(MyDir) >= 9 AndAlso Not (UCase(Left(MyDir, Len(MyDir) - 9)) = UCase(MainModule.Market_Name)) And UCase(Right(MyDir, 8)) = "DORVANEX" Then
+            MyStr = Left(MyDir, Len(MyDir) - 9)
             i = NZ(BD.QueryView("select max(tactic_ID) FROM TACTIC WHERE TACTIC_ID>0").Rows(0).Item(0), 0) + 1
             BD.QueryInsert("Delete From TACTIC where TACTIC_ID=" & i)
             BD.QueryInsert("insert into TACTIC(tactic_ID,TACTIC_DESC) values (" & i & ",'" & SqlText(MyStr) & "')")

@@ -547,10 +547,25 @@ Public Class TacticTests
     End Sub
 
     <Fact>
-    Public Sub AccessFilesOfTheImportsCannotBeOpenedHere()
-        ' Importing 2.0 Tactics and Populate Fit read the file the user picks through BD_ACCESS (OleDb, Jet).
-        Dim ex = Assert.Throws(Of NotImplementedException)(Sub() BD_ACCESS.QueryView("select * from EDS", "tactic.dorvanex"))
-        Assert.Equal("OleDb is not implemented.", ex.Message)
+    Public Sub Importing20TacticsTakesADorvanexFileAndStopsAtItsAccessRead()
+        ' The tactic is named after the file picked, which is read through BD_ACCESS (OleDb, Jet).
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "TacImport")
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_DESC='" & file & "'")
+        Dim pick As New Timer With {.Interval = 50}
+        AddHandler pick.Tick, Sub()
+                                  Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Visible AndAlso o.Text = "Save Windows")
+                                  If f Is Nothing Then Exit Sub
+                                  f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file & ".dorvanex"
+                                  f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                              End Sub
+        pick.Start()
+        Dim ex As Exception = Nothing
+        Dialogs.Answer(Sub() ex = Record.Exception(Sub() Menu("Importing20TacticsToolStripMenuItem_Click")))
+        pick.Dispose()
+        Assert.Equal("OleDb is not implemented.", ex.InnerException.Message)
+        Dim id = Value("SELECT TACTIC_ID FROM TACTIC WHERE TACTIC_DESC='" & file & "'")
+        Assert.Equal(0, CInt(Value("SELECT COUNT(*) FROM OUTL_TAC WHERE TACTIC_ID=" & id)))
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_ID=" & id)
     End Sub
 
     <Fact>
