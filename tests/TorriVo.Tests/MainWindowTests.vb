@@ -215,6 +215,48 @@ Public Class MainWindowTests
         Monitor().Enabled = False
     End Sub
 
+    <Fact>
+    Public Sub SaveAsImageSavesTheMapWithoutTheDialogOverIt()
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "mw-map.png")
+        IO.File.Delete(file)
+        ' The window on screen with its map where Load puts it, past the licence check.
+        RemoveHandler f.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), f, "DORVANEXBrowser_Load"), EventHandler)
+        f.Controls.Add(Utilities2.webBrowser)
+        Utilities2.webBrowser.SetBounds(24, 56, f.Width - 40, f.Height - 116)
+        f.Show()
+        ' A timer's ticks count the messages that the window runs after the dialog has closed.
+        Dim ticks = 0, closed = -1
+        Dim pump As New Timer With {.Interval = 20}
+        AddHandler pump.Tick, Sub() ticks += 1
+        pump.Start()
+        WithForms(Sub() f.SaveAsImageToolStripMenuItem.PerformClick(), Sub(o)
+                                                                          If o.Text <> "Save As" OrElse Not o.Visible Then Exit Sub
+                                                                          o.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                                                          o.Controls.OfType(Of Button).First(Function(b) b.Text = "Save").PerformClick()
+                                                                          closed = ticks
+                                                                      End Sub)
+        pump.Dispose()
+        ' The capture copies the screen, where the dialog was over the middle of the map until the
+        ' window had run its messages (its repaint).
+        Assert.True(ticks > closed)
+        Using saved As New Bitmap(file)
+            Assert.Equal(Utilities2.webBrowser.BackColor.ToArgb, saved.GetPixel(saved.Width \ 2, saved.Height \ 2).ToArgb)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TrafficOfTheConvenienceStoreProductIsTheGasolineTraffic()
+        BD.QueryInsert("insert into FLUJOS (ID, TrafficID, GASOLINE_TRAFFIC) values (9302, 9302, 2500)")
+        BD.QueryInsert("insert into FLUJOS_COORDINATES (Traffic_ID, SeqNum, lat, lon) values (9302, 0, 4.1, -74.1)")
+        ActiveProduct = 3
+        Dialogs.Answer(Sub() f.ShowToolStripMenuItem1.PerformClick())
+        ActiveProduct = 1
+        BD.QueryDelete("delete from FLUJOS where ID=9302")
+        BD.QueryDelete("delete from FLUJOS_COORDINATES where Traffic_ID=9302")
+        Application.OpenForms.OfType(Of frmThematicFlujos).Single().Close()
+        Assert.Equal("#01DF01", Calls("END_POLY_NEW_FLUJOS").Last()(0))
+    End Sub
+
     Private Function Monitor() As UserInactivityMonitoring.IInactivityMonitor
         Return GetType(DORVANEXBrowser).GetField("inactivityMonitor", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)
     End Function

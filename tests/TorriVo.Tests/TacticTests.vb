@@ -299,13 +299,10 @@ Public Class TacticTests
     End Sub
 
     <Fact>
-    Public Sub ResultGridIsCopiedAsAnImagePrintedAndExported()
+    Public Sub ResultGridIsCopiedAsAnImageAndPrinted()
         Dim f = Results(Function(v) v.rbVols_Vars)
         Run(f, "Button2_Click_1")
         Assert.True(Clipboard.ContainsImage())
-        Dim file = "C:\DORVANEX\DORVANEX.xlsx"
-        IO.Directory.CreateDirectory("C:/DORVANEX")
-        IO.File.Delete(file)
         ' No printer here, so the page the preview would show is drawn on a bitmap.
         Dim title As String = Nothing, more As Boolean = True, ink As Integer
         Dialogs.Answer(Sub() WhenOpen(Of PrintPreviewDialog)(Sub() f.Button3.PerformClick(),
@@ -323,8 +320,9 @@ Public Class TacticTests
         Assert.Equal(f.Text, title)
         Assert.False(more)
         Assert.True(ink > 0)
-        ' Every row but the last (the export leaves it out), logo column first.
-        Assert.StartsWith(vbTab & "7103" & vbTab & "TACBR1" & vbTab & "Tac Gamma", IO.File.ReadAllText(file))
+        ' The print button only prints: the form's Excel routine, which would say where it saved the
+        ' sheet, is joined to no control.
+        Assert.Empty(Dialogs.Shown)
         f.Close()
     End Sub
 
@@ -549,10 +547,25 @@ Public Class TacticTests
     End Sub
 
     <Fact>
-    Public Sub AccessFilesOfTheImportsCannotBeOpenedHere()
-        ' Importing 2.0 Tactics and Populate Fit read the file the user picks through BD_ACCESS (OleDb, Jet).
-        Dim ex = Assert.Throws(Of NotImplementedException)(Sub() BD_ACCESS.QueryView("select * from EDS", "tactic.dorvanex"))
-        Assert.Equal("OleDb is not implemented.", ex.Message)
+    Public Sub Importing20TacticsTakesADorvanexFileAndStopsAtItsAccessRead()
+        ' The tactic is named after the file picked, which is read through BD_ACCESS (OleDb, Jet).
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "TacImport")
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_DESC='" & file & "'")
+        Dim pick As New Timer With {.Interval = 50}
+        AddHandler pick.Tick, Sub()
+                                  Dim f = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(o) o.Visible AndAlso o.Text = "Save Windows")
+                                  If f Is Nothing Then Exit Sub
+                                  f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file & ".dorvanex"
+                                  f.Controls.OfType(Of Button).First(Function(b) b.Text = "Open").PerformClick()
+                              End Sub
+        pick.Start()
+        Dim ex As Exception = Nothing
+        Dialogs.Answer(Sub() ex = Record.Exception(Sub() Menu("Importing20TacticsToolStripMenuItem_Click")))
+        pick.Dispose()
+        Assert.Equal("OleDb is not implemented.", ex.InnerException.Message)
+        Dim id = Value("SELECT TACTIC_ID FROM TACTIC WHERE TACTIC_DESC='" & file & "'")
+        Assert.Equal(0, CInt(Value("SELECT COUNT(*) FROM OUTL_TAC WHERE TACTIC_ID=" & id)))
+        BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_ID=" & id)
     End Sub
 
     <Fact>
