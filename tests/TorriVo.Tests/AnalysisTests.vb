@@ -16,11 +16,7 @@ Public Class AnalysisTests
         Model = "LAGAS"
         Language = "English"
         Market_Name = "Small Market"
-        Logos_Dir = IO.Path.GetTempPath() & "analysis_logos/"
-        IO.Directory.CreateDirectory(Logos_Dir)
-        Using b As New Bitmap(16, 16)
-            b.Save(Logos_Dir & "Pumpicon.bmp")
-        End Using
+        Logos_Dir = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../001_TorriVo/src/Logos/")
         Utilities2.webBrowser = New MapBrowser
         Utilities2.AREAS_ID = 0
         ' The tree takes each brand as a node key, so an outlet without a brand (left by other tests) stops it.

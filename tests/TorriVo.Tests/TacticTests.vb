@@ -11,12 +11,7 @@ Public Class TacticTests
         MainModule.Model = "LAGAS"
         MainModule.Language = "English"
         MainModule.Market_Name = "TacMarket"
-        MainModule.Logos_Dir = IO.Path.GetTempPath()
-        For Each logo In {"INDEPENDIENTE.BMP", "PUMPICON.BMP", "Pumpicon.bmp"}
-            Using b As New Bitmap(16, 16)
-                b.Save(IO.Path.Combine(MainModule.Logos_Dir, logo))
-            End Using
-        Next
+        MainModule.Logos_Dir = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../001_TorriVo/src/Logos/")
         Utilities2.webBrowser = New MapBrowser
         Utilities2.photoList = New ImageList
         For Each t In {"OUTL", "NEW_SITES"}
