@@ -187,16 +187,29 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
-    Public Sub InactivityAsksForThePassword()
+    Public Sub InactivityAsksForThePasswordChangedBeforeTheRestart()
+        Dim app = TorriVo.My.MyProject.Application
+        Dim start = Sub() app.GetType().GetMethod("MyApplication_Startup", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(app, {app, Nothing})
+        start() ' The settings hold no password yet.
+        ' Support > Change Password, then a new start: the settings read again from their files.
+        Dim p As New frmChangePassword
+        p.Show()
+        p.txtNewPassword.Text = "secret"
+        p.txtConfirmPassword.Text = "secret"
+        Dialogs.Answer(Sub() p.Button1.PerformClick())
+        TorriVo.My.MySettings.Default.Reload()
+        ApplicationUserPassword = Nothing
+        start()
+        ApplicationName = "TorriVo MainWindowTests"
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree(ApplicationName.Replace(" ", "_"), False)
-        ApplicationUserPassword = "secret"
         ApplicationEmpresaUser = "None" ' The monitor is off for DORVANEX users.
         timebomb = 300
         Dim asked As Boolean = False
         Dim waited = Stopwatch.StartNew()
         Try
             ' The monitor starts before the licence check; while its dialog waits, the inactivity prompt comes.
-            WithForms(Sub() f.Show(), Sub(o)
+            ' A wrong password's message is answered, so that the window closes.
+            Dialogs.Answer(Sub() WithForms(Sub() f.Show(), Sub(o)
                                           If o.Text = "Inactivity Period" Then
                                               asked = True
                                               Monitor().Interval = 900000
@@ -205,7 +218,7 @@ Public Class MainWindowTests
                                           ElseIf (asked Or waited.ElapsedMilliseconds > 10000) AndAlso TypeOf o Is frmLicense Then
                                               CType(o, frmLicense).butCancel.PerformClick()
                                           End If
-                                      End Sub)
+                                      End Sub))
         Finally
             timebomb = 900000
         End Try
@@ -213,6 +226,7 @@ Public Class MainWindowTests
         ' The right password turned the monitor on again.
         Assert.True(Monitor().Enabled)
         Monitor().Enabled = False
+        TorriVo.My.MySettings.Default.Reset()
     End Sub
 
     Private Function Monitor() As UserInactivityMonitoring.IInactivityMonitor

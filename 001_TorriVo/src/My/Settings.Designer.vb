@@ -178,7 +178,7 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("C:\")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("/tmp/")>  _
         Public Property SettingPermissFolder() As String
             Get
                 Return CType(Me("SettingPermissFolder"),String)
