@@ -6,6 +6,8 @@ cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
 if ! mysql -uroot -e "use torrivo" >/dev/null 2>&1; then bash scripts/db.sh torrivo; fi
 dotnet build 001_TorriVo/src/TorriVo.vbproj -nologo -v:q
-exe=001_TorriVo/src/bin/Debug/net48/TorriVo.exe
-if [ -n "${DISPLAY:-}" ]; then exec mono "$exe" "$@"; fi
-exec xvfb-run -a -s "-screen 0 1280x1024x24" mono "$exe" "$@"
+# The program runs in its own folder, where its C:\DORVANEX (the folder C:/DORVANEX here) exists.
+cd 001_TorriVo/src/bin/Debug/net48
+mkdir -p C:/DORVANEX
+if [ -n "${DISPLAY:-}" ]; then exec mono TorriVo.exe "$@"; fi
+exec xvfb-run -a -s "-screen 0 1280x1024x24" mono TorriVo.exe "$@"

@@ -11,6 +11,8 @@ flock 9
 bash scripts/db.sh torrivo_test
 mysql -uroot torrivo_test < tests/TorriVo.Tests/SmallMarket.sql
 dotnet build TorriVo.slnx -nologo -v:q
+# The tests run in their output folder; the program's C:\DORVANEX is the folder C:/DORVANEX there.
+mkdir -p tests/TorriVo.Tests/bin/Debug/net48/C:/DORVANEX
 run() {
   xvfb-run -a dotnet test tests/TorriVo.Tests/TorriVo.Tests.vbproj --no-build -nologo --blame-hang-timeout 3min --blame-hang-dump-type none "$@"
 }

@@ -299,7 +299,6 @@ Public Class TacticTests
         Run(f, "Button2_Click_1")
         Assert.True(Clipboard.ContainsImage())
         Dim file = "C:\DORVANEX\DORVANEX.xlsx"
-        IO.Directory.CreateDirectory("C:/DORVANEX")
         IO.File.Delete(file)
         ' No printer here, so the page the preview would show is drawn on a bitmap.
         Dim title As String = Nothing, more As Boolean = True, ink As Integer
@@ -472,7 +471,6 @@ Public Class TacticTests
         Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("EDS").Value = 7101)
         Assert.Equal(200, CInt(row.Cells("Tactic Volume").Value))
         Dim file = "C:\DORVANEX\DORVANEX.xlsx"
-        IO.Directory.CreateDirectory("C:/DORVANEX")
         IO.File.Delete(file)
         Dialogs.Answer(Sub() f.Button3.PerformClick())
         Assert.Contains("7101" & vbTab & "TACBR1" & vbTab & "Tac Alpha", IO.File.ReadAllText(file))
