@@ -11,12 +11,7 @@ Public Class TacticTests
         MainModule.Model = "LAGAS"
         MainModule.Language = "English"
         MainModule.Market_Name = "TacMarket"
-        MainModule.Logos_Dir = IO.Path.GetTempPath()
-        For Each logo In {"INDEPENDIENTE.BMP", "PUMPICON.BMP", "Pumpicon.bmp"}
-            Using b As New Bitmap(16, 16)
-                b.Save(IO.Path.Combine(MainModule.Logos_Dir, logo))
-            End Using
-        Next
+        MainModule.Logos_Dir = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../001_TorriVo/src/Logos/")
         Utilities2.webBrowser = New MapBrowser
         Utilities2.photoList = New ImageList
         For Each t In {"OUTL", "NEW_SITES"}
@@ -475,7 +470,6 @@ Public Class TacticTests
         Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("EDS").Value = 7101)
         Assert.Equal(200, CInt(row.Cells("Tactic Volume").Value))
         Dim file = "C:\DORVANEX\DORVANEX.xlsx"
-        IO.Directory.CreateDirectory("C:/DORVANEX")
         IO.File.Delete(file)
         Dialogs.Answer(Sub() f.Button3.PerformClick())
         Assert.Contains("7101" & vbTab & "TACBR1" & vbTab & "Tac Alpha", IO.File.ReadAllText(file))
