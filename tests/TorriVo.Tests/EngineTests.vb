@@ -75,11 +75,13 @@ Public Class EngineTests
 
     ''' <summary>
     ''' Opens the tactic window, right-clicks tactic 9601 in its tree and answers Yes to Run (or,
-    ''' with the tactic checked, to Run Selected); tells whether the tactic ran.
+    ''' with the tactic checked, to Run Selected); tells whether the tactic ran. A run that shows a
+    ''' message besides its question and "Finished" (an error it went on past) fails the test.
     ''' </summary>
     Private Shared Function Run(Optional selected As Boolean = False) As Boolean
         MainModule.Language = "English"
         Dim f As New Ejecutar_Estrategia
+        Dialogs.Shown.Clear()
         Dialogs.Answer(Sub()
                            f.Show()
                            Dim n = Tactic(f.TreeView1.Nodes)
@@ -88,7 +90,9 @@ Public Class EngineTests
                            f.GetType().GetMethod(If(selected, "RunSelectedToolStripMenuItem1_Click", "EjecutarToolStripMenuItem_Click"), BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {f, EventArgs.Empty})
                            f.Close()
                        End Sub, DialogResult.Yes)
-        Return CInt(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9601").Rows(0)(0)) = 1
+        Dim ran = CInt(BD.QueryView("SELECT RAN FROM TACTIC WHERE TACTIC_ID=9601").Rows(0)(0)) = 1
+        If ran Then Assert.All(Dialogs.Shown, Sub(m) Assert.Matches("^Running\.\.\.: |: Finished\s*$", m))
+        Return ran
     End Function
 
     <Fact>
@@ -145,7 +149,6 @@ Public Class EngineTests
     Public Sub ASecondStartFindsTheMarketLocked()
         Market("LAGAS")
         Exec("UPDATE SETTINGS SET RUNNNG_TACTIC=1")
-        Dialogs.Shown.Clear()
         Assert.False(Run())
         Assert.Contains(Dialogs.Shown, Function(m) m.Contains("Another user is running a tactic"))
     End Sub

@@ -1,7 +1,8 @@
 -- A small LAGAS sample market for trying the program and for the tests: six outlets of three
--- brands a few blocks apart, their base-case VVSR rows (copied to VVSR_TAC as tactic 0) and brand
--- shares, one area polygon, one tactic with an altered and a new-build outlet, and the lookups
--- these use. Loaded after 001_TorriVo/db/torrivo.sql (scripts/test.sh does).
+-- brands a few blocks apart, demand points around them, their base-case VVSR rows (copied to
+-- VVSR_TAC as tactic 0) and brand shares, one area polygon, one tactic with an altered and a
+-- new-build outlet, and the lookups these use. Loaded after 001_TorriVo/db/torrivo.sql
+-- (scripts/test.sh does).
 SET sql_mode='';
 UPDATE SETTINGS SET Market_Name='Small Market', MIN_LAT=4.63, MAX_LAT=4.67, MIN_LON=-74.08, MAX_LON=-74.04;
 UPDATE MKT SET SRVY_DATE='2024-03-01';
@@ -14,6 +15,19 @@ INSERT INTO OUTL (OUTL_ID,OUTL_NAME,P1_BR_NAME,P2_BR_NAME,P3_BR_NAME,LATY_NUM,LO
 (104,'BRAVO Avenida','BRAVO','BRAVO','BRAVO',4.6530,-74.0640,3,1,1,1,38000,12000,25000,'Avenida 68','Calle 75',41000,9000,4,8,9.10,2,8.65,80,3,3,4,NULL,1,'Bogota','2024-03-01',1,1,1),
 (105,'BRAVO Sur','BRAVO',NULL,NULL,4.6420,-74.0570,3,1,0,0,18000,0,0,'Calle 57','Carrera 7',15000,4000,3,6,9.15,0,0.00,0,4,4,5,NULL,1,'Bogota','2024-03-01',1,1,1),
 (106,'CIMA Esquina','CIMA','CIMA',NULL,4.6560,-74.0660,3,1,1,0,22000,6000,0,'Carrera 30','Calle 77',26000,7000,3,6,9.20,2,8.65,0,5,3,3,NULL,1,'Bogota','2024-03-01',1,1,1);
+
+-- Demand points (census blocks) around the outlets: the tactic run's demand step computes each
+-- product's demand from their cars, incomes and households (LA_DEMAND) and scores the outlets
+-- by it.
+INSERT INTO D (DMD_ID, LATY_NUM, LONX_NUM, AREA, POPULATION_CNT, EMP_CNT, HSEHLD_CNT, AUTO_CNT, GNV_CNT, MED_HH_INC_AMT) VALUES
+(1, 4.6430, -74.0600, 1, 7200, 2100, 2300, 900, 20, 6),
+(2, 4.6470, -74.0560, 1, 8100, 3400, 2600, 1100, 25, 8),
+(3, 4.6500, -74.0620, 1, 6500, 2800, 2000, 1000, 15, 9),
+(4, 4.6520, -74.0550, 1, 9000, 4100, 3000, 1400, 30, 10),
+(5, 4.6550, -74.0600, 1, 7600, 3000, 2400, 1200, 25, 8),
+(6, 4.6570, -74.0650, 1, 5800, 1900, 1800, 800, 10, 7),
+(7, 4.6600, -74.0580, 1, 6900, 2500, 2200, 1000, 20, 9),
+(8, 4.6440, -74.0650, 1, 6200, 1500, 2100, 700, 15, 5);
 
 -- Base case per outlet and product: the volume steps LOC -> FL -> BRD -> PRICE -> OPER (= CALC)
 -- and the scores behind them.
