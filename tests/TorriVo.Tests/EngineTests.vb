@@ -123,6 +123,62 @@ Public Class EngineTests
         Assert.Equal(0, CInt(BD.QueryView("SELECT RUNNNG_TACTIC FROM SETTINGS").Rows(0)(0)))
     End Sub
 
+    ''' <summary>
+    ''' Runs tactic 9601 holding one outlet of the sample market as it stands, with the given
+    ''' Tac_Type and change.
+    ''' </summary>
+    Private Shared Sub SampleTactic(outl As Integer, tacType As Integer, Optional change As String = "TAC_TYPE=TAC_TYPE")
+        Dim cols = String.Join(",", BD.QueryView("SELECT * FROM OUTL LIMIT 0").Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName).Where(Function(c) c <> "ID" And c <> "TAC_TYPE"))
+        Exec("DELETE FROM OUTL_TAC WHERE TACTIC_ID=9601", "UPDATE TACTIC SET RAN=0 WHERE TACTIC_ID=9601",
+             "INSERT INTO OUTL_TAC (TACTIC_ID, TAC_TYPE, " & cols & ") SELECT 9601, " & tacType & ", " & cols & " FROM OUTL WHERE OUTL_ID=" & outl,
+             "UPDATE OUTL_TAC SET " & change & " WHERE TACTIC_ID=9601")
+        Assert.True(Run())
+    End Sub
+
+    ''' <summary>
+    ''' The gasoline volumes of the sample's outlets 101-106 after the closed system, in the base
+    ''' case or in tactic 9601.
+    ''' </summary>
+    Private Shared Function Gas(Optional tactic As Boolean = True) As Double()
+        Return BD.QueryView("SELECT CALC_AFT_CIERRE FROM " & If(tactic, "VVSR_TAC WHERE TACTIC_ID=9601 AND", "VVSR WHERE") & " Ref_Prod=1 AND OUTL_ID BETWEEN 101 AND 106 ORDER BY OUTL_ID").Rows.Cast(Of DataRow).Select(Function(r) CDbl(r(0))).ToArray()
+    End Function
+
+    ''' <summary>
+    ''' The changed outlet lost volume and the others gained all of it, each staying within ten
+    ''' times its base volume.
+    ''' </summary>
+    Private Shared Sub Moved(base As Double(), changed As Integer)
+        Dim after = Gas(), i = changed - 101, gained = 0.0
+        Assert.True(after(i) < base(i))
+        For k = 0 To 5
+            If k <> i Then Assert.InRange(after(k), base(k), 10 * base(k)) : gained += after(k) - base(k)
+        Next
+        Assert.Equal(base(i) - after(i), gained, 3.0)
+    End Sub
+
+    <Fact>
+    Public Sub SampleMarketTacticsCompareWithItsBaseCase()
+        QuabeRo.Utilitarios.Model = "LAGAS"
+        Exec("DELETE FROM VVSR WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM OUTL WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM D WHERE DMD_ID BETWEEN 96001 AND 96009",
+             "DELETE FROM TACTIC WHERE TACTIC_ID=9601", "INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, RAN) VALUES (9601,'engine test','Engine','Tests',0)")
+        Dim base = Gas(False)
+        ' 103's gasoline price from its value to the same value: the engine scores 103 as the base
+        ' case does, its demand from the market's demand points, and no volume moves.
+        SampleTactic(103, 1, "GAS_SELF_GRD1_PRICE=GAS_SELF_GRD1_PRICE")
+        Dim scores = "SELECT DMD_SCR>0, Traffic_SCR, Fac_SCR, Price_SCR, Merch_SCR FROM {0} Ref_Prod=1 AND OUTL_ID=103"
+        Assert.Equal(BD.QueryView(String.Format(scores, "VVSR WHERE")).Rows(0).ItemArray, BD.QueryView(String.Format(scores, "VVSR_TAC WHERE TACTIC_ID=9601 AND")).Rows(0).ItemArray)
+        Assert.Equal(base, Gas())
+        ' A dearer gasoline at 103 (9.40 against the market's 9.15) sells less there, though more
+        ' than a tenth of its base, and more at its neighbours.
+        SampleTactic(103, 1, "GAS_SELF_GRD1_PRICE=9.40")
+        Moved(base, 103)
+        Assert.True(Gas()(2) > base(2) / 10)
+        ' Closing 104 moves its volume to the others.
+        SampleTactic(104, 3)
+        Moved(base, 104)
+        Assert.Equal(0, Gas()(3))
+    End Sub
+
     <Fact>
     Public Sub EachOtherModelScoresItsOutlets()
         ' NAGAS scores the base case (from OUTL); the other models score the tactic's new outlet.
