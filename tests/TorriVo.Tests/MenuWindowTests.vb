@@ -144,6 +144,7 @@ Public Class MenuWindowTests
         BD.QueryInsert("INSERT INTO CR (TACTIC_ID, FR_OUTL_ID, TO_OUTL_ID, CONV_RATE, ORIG_CR) VALUES (9571, 95701, 95702, 1, 0.5), (9571, 95702, 95701, 1, 0.5), (9571, 95701, 95701, 0, 0)")
         ' Support > Routing in the program's main window, for the tactic last shown on the map.
         Dim w = TorriVo.My.MyProject.Forms.DORVANEXBrowser
+        MainModule.Model = "LAGAS" ' the sample market's model, which the window's Load reads from SETTINGS
         Util_Functions.SelectecTacticID = 9571
         Click(w, "RoutingToolStripMenuItem_Click_1")
         Dim f = Application.OpenForms.OfType(Of frmRouting).Single()
