@@ -171,7 +171,7 @@ Public Class AnalysisTests
         Assert.Equal("ALFA;3;33,267;57;4;4;3.7 | BRAVO;2;27,950;56;4.5;3.5;3.5 | CIMA;1;20,200;55;3;5;3 | MARKET;6;29,317;56.3;4;4;3.5",
                      Grid(f, "DataGridView1", "Brand", "# EDS", "Vol Actual", "Var Fac", "Acc", "Apa", "Vis"))
         Ctl(Of ComboBox)(f, "Variables").SelectedIndex = 1
-        Assert.Equal("BRAVO;10", Grid(f, "DataGridView1", "Brand", "Var P Comer").Split("|"c)(0).Trim())
+        Assert.Equal("10 | 10 | 10 | 10", Grid(f, "DataGridView1", "Var P Comer"))
     End Sub
 
     <Fact>
