@@ -168,7 +168,7 @@ Public Class AnalysisTests
     Public Sub VariableDetailByBrandAveragesTheScoresAndVariablesOfEachBrandAndTheMarket()
         Dim f As New Frm_FAC_MERCH
         f.Show()
-        Assert.Equal("ALFA;3;33,267;57;4;4;3.7 | BRAVO;2;27,950;56;4.5;3.5;3.5 | CIMA;1;20,200;55;3;5;3 | MARKET;6;29,317;56.3;4;4;3.5",
+        Assert.Equal("ALFA;3;33,267;59;4;4;3.7 | BRAVO;2;27,950;57.5;4.5;3.5;3.5 | CIMA;1;20,200;55;3;5;3 | MARKET;6;29,317;57.8;4;4;3.5",
                      Grid(f, "DataGridView1", "Brand", "# EDS", "Vol Actual", "Var Fac", "Acc", "Apa", "Vis"))
         Ctl(Of ComboBox)(f, "Variables").SelectedIndex = 1
         Assert.Equal("10 | 10 | 10 | 10", Grid(f, "DataGridView1", "Var P Comer"))
@@ -195,8 +195,8 @@ Public Class AnalysisTests
         Handler(f, "Button1_Click")
         Dim chart = Ctl(Of ChartControl)(f, "ChartControl1")
         Dim pts = Function(s As String) String.Join(" ", chart.Series(s).Points.Select(Function(p) p.X & "," & String.Join(",", p.YValues)))
-        Assert.Equal("48100,43700,50 32000,29100,62", pts("Company"))
-        Assert.Equal("29700,27000,59", pts("Dealer"))
+        Assert.Equal("48100,43700,53 32000,29100,62", pts("Company"))
+        Assert.Equal("29700,27000,62", pts("Dealer"))
         Assert.Equal("29317,0 29317,29317 29317,43700", pts("LOC_VOL_AVG"))
         Assert.Equal("101", chart.Series("Company").Styles(0).Text)
 

@@ -168,9 +168,9 @@ Public Class EngineTests
         Dim scores = "SELECT DMD_SCR>0, Traffic_SCR, Fac_SCR, Price_SCR, Merch_SCR FROM {0} Ref_Prod=1 AND OUTL_ID=103"
         Assert.Equal(BD.QueryView(String.Format(scores, "VVSR WHERE")).Rows(0).ItemArray, BD.QueryView(String.Format(scores, "VVSR_TAC WHERE TACTIC_ID=9601 AND")).Rows(0).ItemArray)
         Assert.Equal(base, Gas())
-        ' A dearer gasoline at 103 (9.40 against the market's 9.15) sells less there, though more
+        ' A dearer gasoline at 103 (9400 against the market's 9150) sells less there, though more
         ' than a tenth of its base, and more at its neighbours.
-        SampleTactic(103, 1, "GAS_SELF_GRD1_PRICE=9.40")
+        SampleTactic(103, 1, "GAS_SELF_GRD1_PRICE=9400")
         Moved(base, 103)
         Assert.True(Gas()(2) > base(2) / 10)
         ' Closing 104 moves its volume to the others.
