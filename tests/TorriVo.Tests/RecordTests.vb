@@ -82,6 +82,17 @@ Public Class RecordTests
 
     <Fact>
     Public Sub RecordEditorsSaveTheirEdit()
+        ' RO Edit of the sample's outlet 101 from the main window, saved unchanged: its row stays as it was.
+        Dim main As New DORVANEXBrowser
+        main.LoadOUTL(0)
+        main.ComboIconOUTL.SelectedIndex = Array.IndexOf(main.OUTL_ID, "101")
+        Dim before = BD.QueryView("SELECT * FROM OUTL WHERE OUTL_ID=101").Rows(0).ItemArray
+        Dialogs.Answer(Sub() Click(main, "ROToolStripMenuItem_Click"))
+        Dim ro = Application.OpenForms.OfType(Of frmGasLat_Edit).Last()
+        Dialogs.Answer(Sub() Click(ro, "Save_Click"))
+        Assert.Equal(before, BD.QueryView("SELECT * FROM OUTL WHERE OUTL_ID=101").Rows(0).ItemArray)
+        ro.Close()
+        main.Dispose()
         Dim editors As New Dictionary(Of String, Form) From {{"LAGAS", New frmGasLat_Edit}, {"JPCST", New frmRO_JP_Edit}, {"HOCST", New frmOnePAGERHondurasEdit}, {"CLSUPER", New frmRO_Super_CL}}
         For Each e In editors
             Market(e.Key)
