@@ -109,10 +109,17 @@ Partial Public Module Modelo
         Execute_Tactic("Update VVSR_PROCESSING set LOC_VOL=DMD_SCR*Traffic_SCR/100*Area_SCR/100, FL_VOL=LOC_VOL*Fac_SCR/100, " &
                        "BRD_VOL=FL_VOL*BA_SCR/100*BC_SCR, PRICE_VOL=BRD_VOL*Price_SCR/100, OPER_VOL=PRICE_VOL*Merch_SCR/100, CALC_VOL=OPER_VOL " &
                        "where Tac_Type in (1,2) and TACTIC_ID=@TACTIC_ID;", MY_TACTIC_ID)
-        ' A changed outlet keeps its location; its volume moves from its surveyed volume by the
-        ' change of its scores against the base case, so an unchanged outlet keeps its volume.
+        ' A changed outlet keeps its location and the base case's scale: its volume moves from its
+        ' surveyed volume, and each step from the base case's same step, by the change of the step
+        ' against the one the base case's scores give, so a step whose scores (and those before it)
+        ' are unchanged keeps the base case's value. Each column reads only its own step as just
+        ' worked out (CALC_VOL, set first, reads OPER_VOL), whichever order the join assigns in.
         Execute_Tactic("Update VVSR_PROCESSING v inner join VVSR b on (b.OUTL_ID=v.OUTL_ID and b.Ref_Prod=v.Ref_Prod) " &
-                       "set v.CALC_VOL=v.Survey_Vol*v.OPER_VOL/(b.DMD_SCR*b.Traffic_SCR/100*b.Area_SCR/100*b.Fac_SCR/100*b.BA_SCR/100*b.BC_SCR*b.Price_SCR/100*b.Merch_SCR/100) " &
+                       "set v.CALC_VOL=v.Survey_Vol*v.OPER_VOL/(b.DMD_SCR*b.Traffic_SCR/100*b.Area_SCR/100*b.Fac_SCR/100*b.BA_SCR/100*b.BC_SCR*b.Price_SCR/100*b.Merch_SCR/100), " &
+                       "v.LOC_VOL=b.LOC_VOL*v.LOC_VOL/(b.DMD_SCR*b.Traffic_SCR/100*b.Area_SCR/100), v.FL_VOL=b.FL_VOL*v.FL_VOL/(b.DMD_SCR*b.Traffic_SCR/100*b.Area_SCR/100*b.Fac_SCR/100), " &
+                       "v.BRD_VOL=b.BRD_VOL*v.BRD_VOL/(b.DMD_SCR*b.Traffic_SCR/100*b.Area_SCR/100*b.Fac_SCR/100*b.BA_SCR/100*b.BC_SCR), " &
+                       "v.PRICE_VOL=b.PRICE_VOL*v.PRICE_VOL/(b.DMD_SCR*b.Traffic_SCR/100*b.Area_SCR/100*b.Fac_SCR/100*b.BA_SCR/100*b.BC_SCR*b.Price_SCR/100), " &
+                       "v.OPER_VOL=b.OPER_VOL*v.OPER_VOL/(b.DMD_SCR*b.Traffic_SCR/100*b.Area_SCR/100*b.Fac_SCR/100*b.BA_SCR/100*b.BC_SCR*b.Price_SCR/100*b.Merch_SCR/100) " &
                        "where v.Tac_Type=1 and v.TACTIC_ID=@TACTIC_ID and b.DMD_SCR*b.Traffic_SCR*b.Area_SCR*b.Fac_SCR*b.BA_SCR*b.BC_SCR*b.Price_SCR*b.Merch_SCR>0;", MY_TACTIC_ID)
         Execute_Tactic("Update VVSR_PROCESSING set yhat_a=if(BC_SCR>0,CALC_VOL/BC_SCR,CALC_VOL) where Tac_Type in (1,2) and TACTIC_ID=@TACTIC_ID;", MY_TACTIC_ID)
         ' A closed outlet sells nothing.

@@ -162,17 +162,27 @@ Public Class EngineTests
         Exec("DELETE FROM VVSR WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM OUTL WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM D WHERE DMD_ID BETWEEN 96001 AND 96009",
              "DELETE FROM TACTIC WHERE TACTIC_ID=9601", "INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, RAN) VALUES (9601,'engine test','Engine','Tests',0)")
         Dim base = Gas(False)
+        ' 103's volume steps (Loc, Fac, Brand, Price, Oper Vol, rounded) and price score, per product.
+        Dim steps = Function(from As String) BD.QueryView("SELECT Round(LOC_VOL), Round(FL_VOL), Round(BRD_VOL), Round(PRICE_VOL), Round(OPER_VOL), Price_SCR FROM " & from & " OUTL_ID=103 ORDER BY Ref_Prod").Rows.Cast(Of DataRow).Select(Function(r) r.ItemArray.Select(Function(v) CDbl(v)).ToArray()).ToArray()
         ' 103's gasoline price from its value to the same value: the engine scores 103 as the base
-        ' case does, its demand from the market's demand points, and no volume moves.
+        ' case does, its demand from the market's demand points, no volume moves and each of its
+        ' products keeps the base case's steps.
         SampleTactic(103, 1, "GAS_SELF_GRD1_PRICE=GAS_SELF_GRD1_PRICE")
         Dim scores = "SELECT DMD_SCR>0, Traffic_SCR, Fac_SCR, Price_SCR, Merch_SCR FROM {0} Ref_Prod=1 AND OUTL_ID=103"
         Assert.Equal(BD.QueryView(String.Format(scores, "VVSR WHERE")).Rows(0).ItemArray, BD.QueryView(String.Format(scores, "VVSR_TAC WHERE TACTIC_ID=9601 AND")).Rows(0).ItemArray)
         Assert.Equal(base, Gas())
+        Assert.Equal(steps("VVSR WHERE"), steps("VVSR_TAC WHERE TACTIC_ID=9601 AND"))
         ' A dearer gasoline at 103 (9400 against the market's 9150) sells less there, though more
-        ' than a tenth of its base, and more at its neighbours.
+        ' than a tenth of its base, and more at its neighbours; its Loc, Fac and Brand Vol stay the
+        ' base case's, its Price and Oper Vol fall with its price score.
         SampleTactic(103, 1, "GAS_SELF_GRD1_PRICE=9400")
         Moved(base, 103)
         Assert.True(Gas()(2) > base(2) / 10)
+        Dim b = steps("VVSR WHERE")(0), t = steps("VVSR_TAC WHERE TACTIC_ID=9601 AND")(0)
+        Assert.Equal(b.Take(3), t.Take(3))
+        Assert.True(t(5) < b(5))
+        Assert.Equal(b(3) * t(5) / b(5), t(3), 1.0)
+        Assert.Equal(b(4) * t(5) / b(5), t(4), 1.0)
         ' Closing 104 moves its volume to the others.
         SampleTactic(104, 3)
         Moved(base, 104)
