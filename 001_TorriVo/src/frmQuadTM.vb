@@ -241,6 +241,7 @@ Public Class frmQuadTM
 
                 Dim dt1 As DataTable = BCGbd.BD.queryDataTable(SqlString)
 
+                For i = 0 To dt1.Rows.Count - 1
                 SqlString = "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & Vol_field & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, ((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, VVSR.OUTL_NAME, VVSR.FL_VOL, " _
                 & " VVSR.PRICE_VOL, VVSR.OPER_VOL " _
                 & " From " _
@@ -254,11 +255,13 @@ Public Class frmQuadTM
                 & If(Tipo_Operacion.Text = "ALL", " And VVSR.Type_of_Operation<3", " And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) _
                 & ";"
                 createCurve(dt1.Rows(i)(0), SqlString, Color.Blue)
+                Next
 
                 SqlString = "Select Distinct `p1_BR_NAME` From OUTL Where  type_of_operation=3 and JEFE_ZONA_ID= " & cboTM.SelectedValue & " and p" & cboProducto.SelectedValue & "_offr_ans=1"
 
                 dt1 = BCGbd.BD.queryDataTable(SqlString)
 
+                For i = 0 To dt1.Rows.Count - 1
                 SqlString = "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & Vol_field & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, ((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, VVSR.OUTL_NAME, VVSR.FL_VOL, " _
                 & " VVSR.PRICE_VOL, VVSR.OPER_VOL " _
                 & " From " _
@@ -272,6 +275,7 @@ Public Class frmQuadTM
                 & If(Tipo_Operacion.Text = "ALL", " And VVSR.Type_of_Operation=3", " And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) _
                 & ";"
                 createCurve(dt1.Rows(i)(0), SqlString, Color.Black)
+                Next
 
             End If
 

@@ -35,6 +35,7 @@ Public Class AnalysisTests
         Next
         BD.QueryDelete("DELETE FROM VVSR WHERE OUTL_ID BETWEEN 9001 AND 9009")
         BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID BETWEEN 9001 AND 9009")
+        BD.QueryDelete("DELETE FROM LK WHERE LK_GRP_NAME='JEFE_ZONA' AND BASE_CODE=2")
         Utilities2.AREAS_ID = 0
     End Sub
 
@@ -136,13 +137,25 @@ Public Class AnalysisTests
     End Sub
 
     <Fact>
-    Public Sub QuadAnalysisByTMDrawsTheTMsDealerAndCompanyOutlets()
+    Public Sub QuadAnalysisByTMDrawsEachBrandOfTheTMsDealerAndCompanyOutlets()
+        BD.QueryInsert("INSERT INTO LK (LK_GRP_NAME, BASE_CODE, CODE_NAME, English) VALUES ('JEFE_ZONA', 2, 'Zona Norte', 'Zona Norte')")
+        BD.QueryInsert("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, P1_BR_NAME, TYPE_OF_OPERATION, P1_OFFR_ANS, JEFE_ZONA_ID) VALUES (9007,'Site 9007','DELTA',1,1,2),(9008,'Site 9008','ECO',2,1,2)")
+        AddVVSR(9007, "DELTA", 40000, 34100, 5)
+        AddVVSR(9008, "ECO", 20000, 18000, 5)
         Dim f As New frmQuadTM
         f.Show()
-        Handler(f, "Button1_Click")
         Dim pane = Ctl(Of ZedGraphControl)(f, "zg1").GraphPane
-        Assert.Equal("48100,43700 32000,29100", Points(pane.CurveList(" Dealer Blue")))
-        Assert.Equal("29700,27000", Points(pane.CurveList("Company - Black")))
+        Dim curves = Function(label As String) pane.CurveList.Where(Function(c) c.Label.Text = label).Select(Function(c) Points(c)).OrderBy(Function(p) p)
+        Dialogs.Shown.Clear()
+        Dialogs.Answer(Sub() Handler(f, "Button1_Click")) ' Zona Centro
+        Assert.Equal({"48100,43700 32000,29100"}, curves(" Dealer Blue"))
+        Assert.Equal({"22200,20200", "29700,27000", "39700,36100 21800,19800"}, curves("Company - Black")) ' CIMA, ALFA, BRAVO
+        Ctl(Of ComboBox)(f, "cboTM").SelectedIndex = 1 ' Zona Norte: two dealer brands, no company outlet.
+        Dialogs.Answer(Sub() Handler(f, "Button1_Click"))
+        Assert.Equal({"20000,18000", "40000,34100"}, curves(" Dealer Blue"))
+        Assert.Empty(curves("Company - Black"))
+        Assert.Contains("45" & Chr(176), pane.CurveList.Select(Function(c) c.Label.Text))
+        Assert.Empty(Dialogs.Shown)
     End Sub
 
     <Fact>
