@@ -744,12 +744,11 @@ Public Class frmTacCompare
         'Uso del objeto para crear la Aplicacion And el Libro De trabajo
         ApExcel = New Microsoft.Office.Interop.Excel.ApplicationClass()
         ObjLibro = ApExcel.Workbooks.Add(missing)
-        ' Excel cells are 1-based, hence i + 1 and j + 1 below. No header row is written, and the
-        ' outer loop stops one short of RowCount, so the grid's last row is not exported.
+        ' Excel cells are 1-based, hence i + 1 and j + 1 below. No header row is written.
         SheetLibro = DirectCast(ObjLibro.Sheets("sheet1"), Microsoft.Office.Interop.Excel.Worksheet)
 
         'Carga los datos fila por fila del Grid del excel.
-        For i = 0 To DataGridView1.RowCount - 2
+        For i = 0 To DataGridView1.RowCount - 1
 
             For j = 0 To DataGridView1.ColumnCount - 1
                 SheetLibro.Cells(i + 1, j + 1) = DataGridView1.Item(j, i).Value.ToString()

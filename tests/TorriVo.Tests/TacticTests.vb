@@ -473,6 +473,10 @@ Public Class TacticTests
         IO.File.Delete(file)
         Dialogs.Answer(Sub() f.Button3.PerformClick())
         Assert.Contains("7101" & vbTab & "TACBR1" & vbTab & "Tac Alpha", IO.File.ReadAllText(file))
+        ' One line per grid row, the last (an outlet) among them.
+        Dim lines = IO.File.ReadAllLines(file)
+        Assert.Equal(f.DataGridView1.RowCount, lines.Length)
+        Assert.Equal(String.Join(vbTab, f.DataGridView1.Rows(f.DataGridView1.RowCount - 1).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.Value.ToString())), lines.Last)
         f.Close()
     End Sub
 
