@@ -25,4 +25,21 @@ Public Class Dialogs
             timer.Dispose()
         End Try
     End Sub
+
+    ''' <summary>Runs action while each form of type T that it opens (a dialog) is handed to answer, once.</summary>
+    Public Shared Sub WhenOpen(Of T As Form)(action As Action, answer As Action(Of T))
+        Dim seen As New HashSet(Of Form)
+        Dim timer As New Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.OfType(Of T).Where(Function(x) x.GetType() Is GetType(T) AndAlso x.Visible).ToList()
+                                       If seen.Add(f) Then answer(f)
+                                   Next
+                               End Sub
+        timer.Start()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
+    End Sub
 End Class

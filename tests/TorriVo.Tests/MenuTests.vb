@@ -1,22 +1,6 @@
 Imports TorriVo
 ''' <summary>The Market, Query and Support menus of the main window (issue 5).</summary>
 Public Class MenuTests
-    ''' <summary>Runs body while a timer does act once on the first open form of type T (a dialog the body waits on).</summary>
-    Private Shared Sub WhenOpen(Of T As Form)(act As Action(Of T), body As Action)
-        Dim done As Boolean = False
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim f = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                   If Not done AndAlso f IsNot Nothing AndAlso f.Visible Then done = True : act(f)
-                               End Sub
-        timer.Start()
-        Try
-            body()
-        Finally
-            timer.Dispose()
-        End Try
-    End Sub
-
     Private Shared Sub Outlet(id As Integer, Optional lat As Double = 10.5, Optional lon As Double = -66.9, Optional type As Integer = 1)
         BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID=" & id)
         BD.QueryInsert("INSERT INTO OUTL (OUTL_ID, OUTL_NAME, ADDRESS, CITY, LATY_NUM, LONX_NUM, TYPE_OF_OPERATION) VALUES (" & id & ", 'Mnu " & id & "', 'Calle " & id & "', 'Caracas', " & lat & ", " & lon & ", " & type & ")")
@@ -72,10 +56,10 @@ Public Class MenuTests
 
         BD.QueryDelete("DELETE FROM QUERIES WHERE Name='mnu-q'")
         BD.QueryInsert("INSERT INTO QUERIES (Name, QUERY_TEXT) VALUES ('mnu-q', 'select OUTL_ID from OUTL where OUTL_ID=95201')")
-        WhenOpen(Of frmQueryLoad)(Sub(q)
-                                      q.ListBox1.SelectedItem = "mnu-q"
-                                      q.Button1.PerformClick()
-                                  End Sub, Sub() f.butLoad.PerformClick())
+        Dialogs.WhenOpen(Of frmQueryLoad)(Sub() f.butLoad.PerformClick(), Sub(q)
+                                                                               q.ListBox1.SelectedItem = "mnu-q"
+                                                                               q.Button1.PerformClick()
+                                                                           End Sub)
         Assert.Equal("select OUTL_ID from OUTL where OUTL_ID=95201", f.txtSQL.Text)
         Assert.Equal(1, CType(f.DataGridView1.DataSource, DataTable).Rows.Count)
         f.Close()

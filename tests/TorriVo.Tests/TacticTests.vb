@@ -77,26 +77,9 @@ Public Class TacticTests
         Run(w, "TreeView1_NodeMouseClick", New TreeNodeMouseClickEventArgs(n, button, 1, 0, 0))
     End Sub
 
-    ''' <summary>Runs action while each form of type T that it opens (a dialog) is handed to answer.</summary>
-    Private Shared Sub WhenOpen(Of T As Form)(action As Action, answer As Action(Of T))
-        Dim seen As New HashSet(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-                                   For Each f In Application.OpenForms.OfType(Of T).Where(Function(x) x.GetType() Is GetType(T) AndAlso x.Visible).ToList()
-                                       If seen.Add(f) Then answer(f)
-                                   Next
-                               End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
-    End Sub
-
     ''' <summary>Types text into the InputBox that action opens and presses OK.</summary>
     Private Shared Sub Input(action As Action, text As String)
-        WhenOpen(Of Form)(action, Sub(f)
+        Dialogs.WhenOpen(Of Form)(action, Sub(f)
                                       f.Controls.OfType(Of TextBox).First().Text = text
                                       f.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                                   End Sub)
@@ -183,7 +166,7 @@ Public Class TacticTests
     Public Sub ChangeFolderMovesTheTactic()
         Dim w = Window()
         Click(w, Node(w, "TacTest Another"))
-        WhenOpen(Of frmTacticChangeFolder)(Sub() Run(w, "ChangeFolderToolStripMenuItem_Click"),
+        Dialogs.WhenOpen(Of frmTacticChangeFolder)(Sub() Run(w, "ChangeFolderToolStripMenuItem_Click"),
                                            Sub(f)
                                                f.cboFolder.Text = "TacMoved"
                                                f.cboSubfolder.Text = "Sub2"
@@ -300,7 +283,7 @@ Public Class TacticTests
         Assert.True(Clipboard.ContainsImage())
         ' No printer here, so the page the preview would show is drawn on a bitmap.
         Dim title As String = Nothing, more As Boolean = True, ink As Integer
-        Dialogs.Answer(Sub() WhenOpen(Of PrintPreviewDialog)(Sub() f.Button3.PerformClick(),
+        Dialogs.Answer(Sub() Dialogs.WhenOpen(Of PrintPreviewDialog)(Sub() f.Button3.PerformClick(),
                                                             Sub(p)
                                                                 title = p.Document.DocumentName
                                                                 Using page As New Bitmap(1100, 850), g = Graphics.FromImage(page)
@@ -397,7 +380,7 @@ Public Class TacticTests
     Public Sub DistanceOverrideWritesTheOverrideBothWaysAndFlushDeletesTheDistances()
         Dim w = Window()
         Click(w, Node(w, "TacTest One"))
-        WhenOpen(Of tacticCROverride)(Sub() Run(w, "DistanceOverrideToolStripMenuItem_Click"),
+        Dialogs.WhenOpen(Of tacticCROverride)(Sub() Run(w, "DistanceOverrideToolStripMenuItem_Click"),
                                       Sub(f)
                                           f.DataGridView1.Rows(0).Cells("Override").Value = 0.8
                                           Run(f, "DataGridView1_CellEndEdit", New DataGridViewCellEventArgs(3, 0))
@@ -437,7 +420,7 @@ Public Class TacticTests
         Assert.Equal({"PriceZonesClear()", "clearOverlayperimeterCircle()", "PriceZonesChargePoints(10.0295,-84.0305,0)", "PriceZonesChargePoints(10.0305,-84.0295,1)",
                       "PriceZonesChargePoints(10.0295,-84.0295,2)", "PriceZonesChargePoints(10.0305,-84.0305,3)", "TA_CR_Show(3,7101,TACTIC: TacTest One," & TorriVo.My.MySettings.Default.TA_Color & ",)",
                       "zoomToPolyPtsHull()"}, MapCalls())
-        WhenOpen(Of frmSavePolygonos)(Sub() Run(w, "SaveToolStripMenuItem_Click"),
+        Dialogs.WhenOpen(Of frmSavePolygonos)(Sub() Run(w, "SaveToolStripMenuItem_Click"),
                                       Sub(f)
                                           f.txtName.Text = "TacArea"
                                           f.Button1.PerformClick()

@@ -42,24 +42,6 @@ Public Class TradeAreaTests
         target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {target, EventArgs.Empty})
     End Sub
 
-    ''' <summary>Runs action while a timer hands each form of type T that it shows to answer, once.</summary>
-    Private Shared Sub Answering(Of T As Form)(action As Action, answer As Action(Of T))
-        Dim done As New List(Of Form)
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick, Sub()
-            For Each o As T In Application.OpenForms.OfType(Of T).Where(Function(x) x.Visible And Not done.Contains(x)).ToList()
-                done.Add(o)
-                answer(o)
-            Next
-        End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Dispose()
-        End Try
-    End Sub
-
     Private Shared Function Open(Of T As Form)() As T
         Return Application.OpenForms.OfType(Of T).Last()
     End Function
@@ -75,7 +57,7 @@ Public Class TradeAreaTests
     End Sub
 
     Private Sub LoadSingleArea(submarket As String, area As String, edit As Boolean)
-        Answering(Of frmLoadPolygonos)(Sub() Handler(f, "SingleAreaToolStripMenuItem_Click"), Sub(o)
+        Dialogs.WhenOpen(Of frmLoadPolygonos)(Sub() Handler(f, "SingleAreaToolStripMenuItem_Click"), Sub(o)
             If submarket <> "" Then o.cboSubmarket.SelectedValue = submarket
             If area <> "" Then o.cboArea.SelectedValue = area
             o.chbEdit.Checked = edit
@@ -125,7 +107,7 @@ Public Class TradeAreaTests
     Public Sub ADrawnAreaIsSavedWithTheVerticesAndOutletsTheMapSendsBack()
         f.cbPlotPoly.Checked = True
         Assert.Equal({1}, Calls("PlotPoly").Single())
-        Answering(Of frmSavePolygonos)(Sub() Handler(f, "tsmSavePlotPoly_Click"), Sub(o)
+        Dialogs.WhenOpen(Of frmSavePolygonos)(Sub() Handler(f, "tsmSavePlotPoly_Click"), Sub(o)
             o.txtName.Text = "TA saved"
             Handler(o, "Button1_Click")
         End Sub)
@@ -164,7 +146,7 @@ Public Class TradeAreaTests
 
     <Fact>
     Public Sub TASettingsPerimetersClearAndSelection()
-        Answering(Of Settings)(Sub() Handler(f, "tsmSetPerimeter_Click"), Sub(o)
+        Dialogs.WhenOpen(Of Settings)(Sub() Handler(f, "tsmSetPerimeter_Click"), Sub(o)
             o.TA_DIST.Value = 2.5D
             o.TA_CURVE.SelectedIndex = 2
             Handler(o, "Button1_Click")
@@ -212,7 +194,7 @@ Public Class TradeAreaTests
         ' The outlet of the highest volume gets the top class.
         Handler(f, "ActualVolToolStripMenuItem_Click")
         Assert.Contains({BD.QueryView("select OUTL_ID from OUTL order by P1_VOL desc limit 1").Rows(0)(0), "#FF0000"}, Calls("setMarkerColor"))
-        Answering(Of Form)(Sub() Handler(f, "SetOpacityToolStripMenuItem_Click"), Sub(o)
+        Dialogs.WhenOpen(Of Form)(Sub() Handler(f, "SetOpacityToolStripMenuItem_Click"), Sub(o)
             If Not o.Controls.OfType(Of TextBox).Any() Then Exit Sub
             o.Controls.OfType(Of TextBox).Single().Text = "0.3"
             o.AcceptButton.PerformClick()
@@ -276,7 +258,7 @@ Public Class TradeAreaTests
         f.Save_Flujos_Moved(id, "47.5", "13.5")
         Assert.Equal({47.5, 13.5}, BD.QueryView("select LatiY, LongX from FLUJOS where ID=" & id).Rows(0).ItemArray)
         Dim edited = ""
-        Answering(Of frmTraffic)(Sub() f.Edit_Flujos(id), Sub(o)
+        Dialogs.WhenOpen(Of frmTraffic)(Sub() f.Edit_Flujos(id), Sub(o)
             edited = o.txtDSL.Text
             o.Close()
         End Sub)
