@@ -79,8 +79,11 @@ Class BD_ACCESS
         Else
             Connect(db)
         End If
-        dataSet = ExecuteQueryDataSet(Cadena)
-        Close()
+        Try
+            dataSet = ExecuteQueryDataSet(Cadena)
+        Finally
+            Close()
+        End Try
         Return dataSet
     End Function
     '''<summary>
@@ -164,8 +167,12 @@ Class BD_ACCESS
         dataAdapter = New OleDbDataAdapter(Comando)
         ' This fills the DataSet the caller passes in. The caller's existing tables stay, and new
         ' result tables are added next to them.
-        dataAdapter.Fill(dts)
-        Comando.Dispose()
+        Try
+            dataAdapter.Fill(dts)
+        Finally
+            Comando.Dispose()
+            Close()
+        End Try
     End Sub
     '''<summary>
     '''Ejecuta un query insert, delete, update a la DB indicada. Retorna 1 OK 0 Error
@@ -328,12 +335,15 @@ Class BD_ACCESS
             Rename(Path & DatabaseName, Path & FileTemp)
             DBEngine = New dao.DBEngine()
             DBEngine.CompactDatabase(Path & FileTemp, Path & OriginalName & System.IO.Path.GetExtension(DatabaseName))
-            ' The renamed file is deleted only after compaction succeeds. On failure it stays on
-            ' disk under the timestamped name.
+            ' The renamed file is deleted only after compaction succeeds. On failure it is renamed
+            ' back when the original name is still free.
             oFile = New FileInfo(Path & FileTemp)
             oFile.Delete()
             MsgBox("Database has been sucessfuly compacted...")
         Catch ex As Exception
+            If FileTemp <> "" AndAlso File.Exists(Path & FileTemp) AndAlso Not File.Exists(Path & DatabaseName) Then
+                Rename(Path & FileTemp, Path & DatabaseName)
+            End If
             MsgBox(ex.Message)
         End Try
     End Sub
