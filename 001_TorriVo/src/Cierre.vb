@@ -243,8 +243,9 @@ Module Cierre
             Imp_sum = NZ(BD.QueryView("SELECT Sum(COM_IMP.CI_X) AS SUM_CI_X FROM COM_IMP").Rows(0).Item(0), 0)
 
             ' With no neighbours or zero weight, nothing is distributed. The closed outlet keeps
-            ' the full Diff minus Not_Realized.
+            ' the full Diff.
             If Imp_sum = 0 Then
+                Not_Realized = 0
 
             Else
                 'Calculates the absolute value of the Diff (calc_Vol-Survey_Vol) prorated by the Outlet impact 
@@ -252,8 +253,8 @@ Module Cierre
 
                 ' Max_Contrib in this SQL is the COM_IMP column, not the VB variable. For example,
                 ' with Diff=1000, Imp_sum=50, CI_X=10 and MAX_Contrib=150: the share is 200, so
-                ' CI_ is set to -150 and Not_Realized to 50.
-                Sql_Cierre = "UPDATE COM_IMP INNER JOIN VVSR_PROCESSING ON (COM_IMP.OUTL_ID = VVSR_PROCESSING.OUTL_ID) AND (COM_IMP.Ref_Prod = VVSR_PROCESSING.Ref_Prod)  SET VVSR_PROCESSING.CI_" & TAC_dr.Item("OUTL_ID") & " =" _
+                ' -150 is added to CI_ and Not_Realized is set to 50.
+                Sql_Cierre = "UPDATE COM_IMP INNER JOIN VVSR_PROCESSING ON (COM_IMP.OUTL_ID = VVSR_PROCESSING.OUTL_ID) AND (COM_IMP.Ref_Prod = VVSR_PROCESSING.Ref_Prod)  SET VVSR_PROCESSING.CI_" & TAC_dr.Item("OUTL_ID") & " =VVSR_PROCESSING.CI_" & TAC_dr.Item("OUTL_ID") & "+" _
                     & "If((COM_IMP.CI_X*" & Str(Diff) & "/" & Str(Imp_sum) & ")<Max_Contrib,Round(-COM_IMP.CI_X*" & Str(Diff) & "/" & Str(Imp_sum) & ",4),-Max_Contrib)" _
                     & " , Not_Realized = If((COM_IMP.CI_X*" & Str(Diff) & "/" & Str(Imp_sum) & ")<Max_Contrib,0,round((COM_IMP.CI_X*" & Str(Diff) & "/" & Str(Imp_sum) & ")-COM_IMP.Max_Contrib,4));"
                 BD.QueryUpdate(Sql_Cierre)
@@ -589,6 +590,7 @@ Module Cierre
                 Imp_sum = NZ(BD.QueryView("SELECT Sum(COM_IMP.CI_X) AS SUM_CI_X FROM COM_IMP Where Ref_prod=" & TAC_dr("Ref_Prod")).Rows(0).Item(0), 0)
 
                 If Imp_sum = 0 Then
+                    Not_Realized = 0
                 Else
                     'Calculates the absolute value of the Diff (calc_Vol-Survey_Vol) prorated by the Outlet impact 
                     BD.QueryUpdate("UPDATE COM_IMP Set CI_MAX=COM_IMP.CI_X*-" & Str(Diff) & "/" & Str(Imp_sum) & " Where Ref_prod=" & TAC_dr("Ref_Prod") & ";")
