@@ -38,10 +38,11 @@ Partial Public Class DORVANEXBrowser
                 End Using
                 '' Any exception will returns false.
             Catch ex As WebException
-                Dim resp As HttpWebResponse = DirectCast(ex.Response, HttpWebResponse)
-                If resp.StatusCode = HttpStatusCode.NotFound Then
-                Else
-                End If
+                Using resp As HttpWebResponse = DirectCast(ex.Response, HttpWebResponse)
+                    If resp IsNot Nothing AndAlso resp.StatusCode = HttpStatusCode.NotFound Then
+                    Else
+                    End If
+                End Using
                 Return False
             End Try
         Catch ex As Exception
@@ -199,7 +200,9 @@ Partial Public Class DORVANEXBrowser
                         Or br.ToUpper = "SUPER" _
                         Or br.ToUpper = "NOT INCLUDED" _
                         Or br.ToUpper = "UNDER CONSTRUCTION" Then
-                        photoList.Images.Add(foundFile.Substring(foundFile.LastIndexOf("\") + 1).ToString, Image.FromFile(foundFile))
+                        Using img As Image = Image.FromFile(foundFile)
+                            photoList.Images.Add(foundFile.Substring(foundFile.LastIndexOf("\") + 1).ToString, New Bitmap(img))
+                        End Using
                         PhotoListName(photoIndex) = foundFile.Substring(foundFile.LastIndexOf("\") + 1).ToString.ToUpper
                         photoIndex = photoIndex + 1
                     End If
@@ -373,7 +376,7 @@ Partial Public Class DORVANEXBrowser
             Next
             row = dta.Rows(0)
             tslCurrenProduct.Text = "Active Product: " & row("ABREVIACION")
-            ActiveProduct = 1
+            ActiveProduct = row("REF_PROD")
 
             If ApplicationEmpresaUser = "TEST" Then
                 tsmDORVANEX.Visible = False
@@ -468,13 +471,16 @@ Partial Public Class DORVANEXBrowser
                 End If
             End If
             If TypeName(ctrl) = "MenuStrip" Then
-                For Each m As ToolStripMenuItem In MenuStrip1.Items
+                For Each mi As ToolStripItem In MenuStrip1.Items
+                    If Not TypeOf mi Is ToolStripMenuItem Then Continue For
+                    Dim m As ToolStripMenuItem = DirectCast(mi, ToolStripMenuItem)
                     Try
                         m.Text = Translated_Str(m.Text)
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try
-                    For Each m1 As ToolStripMenuItem In m.DropDownItems
+                    For Each m1 As ToolStripItem In m.DropDownItems
+                        If Not TypeOf m1 Is ToolStripMenuItem Then Continue For
                         Try
                             m1.Text = Translated_Str(m1.Text)
                         Catch ex As Exception
