@@ -350,13 +350,13 @@ Partial Public Class DORVANEXBrowser
             For Each dcOUTL As DataColumn In myOutl.Columns
                 If column.ColumnName = dcOUTL.ColumnName And dcOUTL.ColumnName <> "ID" Then
                     If column.DataType Is Type.GetType("System.DateTime") Then
-                        ' Null dates fall back to Now and are skipped, so only real dates reach
+                        ' Null dates are skipped, so only real dates reach
                         ' the update.
-                        If NZ(oneRow(column.ColumnName), Now) <> Now Then
+                        If Not IsDBNull(oneRow(column.ColumnName)) Then
                             strupdate += dcOUTL.ColumnName + "='" + AssembleDate(oneRow(column.ColumnName)) + "',"
                         End If
                     Else
-                        If NZ(oneRow(column.ColumnName).ToString, "-1") <> "-1" Then
+                        If NZ(oneRow(column.ColumnName), "-1").ToString <> "-1" Then
                             strupdate += dcOUTL.ColumnName + "='" + oneRow(column.ColumnName).ToString.Replace("'", "''") + "',"
                         End If
                     End If
