@@ -260,7 +260,7 @@ Partial Public Class DORVANEXBrowser
         colDmdColr(7) = "80F7F79A"
         colDmdColr(8) = "CCF7F79A"
 
-        colDmdColr(9) = "ffF5BC51"
+        colDmdColr(9) = "48F5BC51"
         colDmdColr(10) = "80F5BC51"
         colDmdColr(11) = "CCF5BC51"
 
@@ -379,10 +379,9 @@ Partial Public Class DORVANEXBrowser
         End If
 
         Dim Traffic As DataTable = BD.QueryView("select lat, lon, f.traffic_id as ID, FLUJOS." & productCol & " as contTraffic from FLUJOS_COORDINATES as f inner join FLUJOS on f.Traffic_ID=FLUJOS.TrafficID order by f.traffic_id, seqNum ")
-        ' With no rows it shows a message and closes this form before any drawing.
+        ' With no rows it shows a message and stops before any drawing.
         If Traffic.Rows.Count = 0 Then
             MsgBox("there isn't traffic")
-            Close()
             Exit Sub
         End If
 
