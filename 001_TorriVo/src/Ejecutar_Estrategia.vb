@@ -114,7 +114,13 @@ Public Class Ejecutar_Estrategia
                 If aNode.Checked And aNode.Level = 3 Then
                     webBrowser.Document.InvokeScript("PriceZonesClear")
                     webBrowser.Document.InvokeScript("clearOverlayperimeterCircle")
+                    Dim prevTacticId As Integer = MY_TACTIC_ID
+                    Dim prevTacticName As String = Tactic_Name_Exe
+                    MY_TACTIC_ID = aNode.Tag
+                    Tactic_Name_Exe = aNode.Text
                     ViewAreaTop80(aNode.Tag)
+                    MY_TACTIC_ID = prevTacticId
+                    Tactic_Name_Exe = prevTacticName
                     ' Unchecking raises AfterCheck, which unchecks the tactic's outlets too.
                     aNode.Checked = False
                     Dim arreglooutlid As New List(Of String)
@@ -152,7 +158,13 @@ Public Class Ejecutar_Estrategia
                 If aNode.Checked And aNode.Level = 3 Then
                     webBrowser.Document.InvokeScript("PriceZonesClear")
                     webBrowser.Document.InvokeScript("clearOverlayperimeterCircle")
+                    Dim prevTacticId As Integer = MY_TACTIC_ID
+                    Dim prevTacticName As String = Tactic_Name_Exe
+                    MY_TACTIC_ID = aNode.Tag
+                    Tactic_Name_Exe = aNode.Text
                     ViewAreaAll(aNode.Tag)
+                    MY_TACTIC_ID = prevTacticId
+                    Tactic_Name_Exe = prevTacticName
                     aNode.Checked = False
                     Dim dtmaxarea As DataTable
                     dtmaxarea = BD.QueryView("select max(AREA_ID) from AREAS")
@@ -271,8 +283,8 @@ Public Class Ejecutar_Estrategia
 
             Next
 
-            ' The label and id shown come from the form's current tactic (the last one clicked),
-            ' not from the query. Batch callers therefore label every area with that tactic.
+            ' The label and id shown come from the form's current tactic, not from the query.
+            ' Batch callers set it to the tactic being drawn.
             pos = {3, MY_TACTIC_ID, "TACTIC: " + Tactic_Name_Exe, My.Settings.TA_Color, Nothing}
 
             webBrowser.Document.InvokeScript("TA_CR_Show", pos)
@@ -1030,10 +1042,12 @@ Public Class Ejecutar_Estrategia
         Dim OUTL_ID As Integer = OUTL_source
         rs = BD.queryDataTable("Select TACTIC_ID, outl_id, laty_num, lonx_num, Tac_Type From OUTL_TAC Where OUTL_ID=" & OUTL_source & " And TACTIC_ID=" & TAC_ID_SOURCE.ToString)
         ' Refuses an outlet whose exact coordinates already exist in the target tactic.
-        rs_2 = BD.queryDataTable("Select count(*) From OUTL_TAC Where laty_num=" & rs.Rows(0)("laty_num") & " and lonx_num =" & rs.Rows(0)("lonx_num") & " And TACTIC_ID=" & MY_TACTIC_ID)
-        If rs_2.Rows(0).Item(0) > 0 Then
-            MsgBox("Error: You are trying to add an outlet with duplicate coordinates...Outlet " & OUTL_source & " was not pasted.")
-            Exit Sub
+        If rs.Rows.Count > 0 AndAlso Not IsDBNull(rs.Rows(0)("laty_num")) AndAlso Not IsDBNull(rs.Rows(0)("lonx_num")) Then
+            rs_2 = BD.queryDataTable("Select count(*) From OUTL_TAC Where laty_num=" & rs.Rows(0)("laty_num") & " and lonx_num =" & rs.Rows(0)("lonx_num") & " And TACTIC_ID=" & MY_TACTIC_ID)
+            If rs_2.Rows(0).Item(0) > 0 Then
+                MsgBox("Error: You are trying to add an outlet with duplicate coordinates...Outlet " & OUTL_source & " was not pasted.")
+                Exit Sub
+            End If
         End If
 
         If rs.Rows.Count > 0 Then
@@ -1093,7 +1107,9 @@ Public Class Ejecutar_Estrategia
                 ' Each name gets a leading space and a trailing comma so the Replace below matches
                 ' whole names only: " OUTL_ID," does not match inside " P1_OUTL_ID,". TACTIC_ID
                 ' and OUTL_ID must not be the last column, or the cut comma stops the replacement.
-                fields += " " + column.ColumnName + ","
+                If Not column.ColumnName = "ID" Then
+                    fields += " " + column.ColumnName + ","
+                End If
             Next
             ' Upper-casing makes the Replace patterns match however the columns are cased.
             fields = fields.Substring(0, fields.Length - 1).ToUpper
@@ -1144,16 +1160,18 @@ Public Class Ejecutar_Estrategia
 
             Else
                 Try
-                    Dim Correo As New Net.Mail.MailMessage(From, [To], Suj, Message)
-                    Dim File As New Net.Mail.Attachment(AttachmentPath)
-                    Correo.Attachments.Add(File)
-                    Correo.Bcc.Add(From)
+                    Using Correo As New Net.Mail.MailMessage(From, [To], Suj, Message)
+                        Dim File As New Net.Mail.Attachment(AttachmentPath)
+                        Correo.Attachments.Add(File)
+                        Correo.Bcc.Add(From)
 
-                    Dim servidor As New Net.Mail.SmtpClient
-                    ' Sends through an SMTP server on the local machine.
-                    servidor.Host = "localhost"
-                    servidor.Send(Correo)
-                    Return ""
+                        Using servidor As New Net.Mail.SmtpClient
+                            ' Sends through an SMTP server on the local machine.
+                            servidor.Host = "localhost"
+                            servidor.Send(Correo)
+                        End Using
+                        Return ""
+                    End Using
                 Catch ex As Exception
                     Return ex.Message
                 End Try
@@ -1297,8 +1315,11 @@ Public Class Ejecutar_Estrategia
     Private Sub ToolStripButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton3.Click
         ' Looks the id up by node text. Rename and copy keep names unique, so the first row is
         ' taken.
-        webBrowser.Document.InvokeScript("ShowMarkersTactic", {BD.QueryView("Select TACTIC_ID From TACTIC Where TACTIC_DESC ='" + EscapeSqlText(TreeView1.SelectedNode.Text) + "'").Rows(0)(0)})
-        SelectecTacticID = BD.QueryView("Select TACTIC_ID From TACTIC Where TACTIC_DESC ='" + EscapeSqlText(TreeView1.SelectedNode.Text) + "'").Rows(0)(0)
+        Dim dtTactic As DataTable = BD.QueryView("Select TACTIC_ID From TACTIC Where TACTIC_DESC ='" + EscapeSqlText(TreeView1.SelectedNode.Text) + "'")
+        If dtTactic.Rows.Count > 0 Then
+            webBrowser.Document.InvokeScript("ShowMarkersTactic", {dtTactic.Rows(0)(0)})
+            SelectecTacticID = dtTactic.Rows(0)(0)
+        End If
     End Sub
 
     Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
@@ -1357,7 +1378,7 @@ Public Class Ejecutar_Estrategia
         End Sub
 
         Sub New(ByVal sortOrder As Integer, ByVal t As TreeNode)
-            If Not lSortOrder = System.Windows.Forms.SortOrder.None AndAlso Not lSortOrder = System.Windows.Forms.SortOrder.None Then
+            If Not sortOrder = System.Windows.Forms.SortOrder.None Then
                 lSortOrder = sortOrder
             Else
                 lSortOrder = 1 'default
