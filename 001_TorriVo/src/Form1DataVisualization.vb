@@ -8,9 +8,8 @@ Public Class Form1DataVisualization
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         FillComboBoxProd(cboProducts, BCGbd.BD.QueryView("SELECT DISTINCT PRODS.Ref_PROD, PRODS.PROD_NAME FROM PRODS;"), False)
-        ' The product id comes from the combo position, not its ID column, so the first row gives
-        ' 1 and row order must match the ids.
-        Dim prod_id As Integer = cboProducts.SelectedIndex + 1
+        ' The product id comes from the combo's bound ID column, so row order does not matter.
+        Dim prod_id As Integer = CInt(cboProducts.SelectedValue)
 
         Me.Text = "DORVANEX: " & Market_Name & " / Quad Analysis By Brand - Multiple Variables"
 
@@ -144,7 +143,7 @@ Public Class Form1DataVisualization
         chart.ChartAreas("AREA").CursorX.AutoScroll = True
         chart.ChartAreas("AREA").CursorY.AutoScroll = True
 
-        chart.ChartAreas("AREA").AxisX.ScaleView.Zoom(4, 3)
+        chart.ChartAreas("AREA").AxisX.ScaleView.Zoom(0, max_locval)
         chart.ChartAreas("AREA").CursorX.IsUserEnabled = True
         chart.ChartAreas("AREA").CursorX.IsUserSelectionEnabled = True
         chart.ChartAreas("AREA").AxisX.ScrollBar.IsPositionedInside = True
