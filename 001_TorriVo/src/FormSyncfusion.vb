@@ -92,9 +92,9 @@ Public Class FormSyncfusion
             str_dealer += " group by OUTL_ID, `AVG`, OUTL_NAME;"
 
             str_label = " Select Max(CALC_AVG), Max(LOC_AVG), Avg(CALC_AVG)"
-            str_label += " From ((Select sum(CALC_VOL) As CALC_AVG, Sum(LOC_VOL) As Loc_AVG "
+            str_label += " From ((Select sum(" + Var + ") As CALC_AVG, Sum(LOC_VOL) As Loc_AVG "
             str_label += " From(VVSR_TAC) "
-            str_label += " Where(CALC_VOL > 0 And TACTIC_ID = 0 And (Ref_prod = 1 Or Ref_Prod = 2)) "
+            str_label += " Where(" + Var + " > 0 And TACTIC_ID = 0 And (Ref_prod = 1 Or Ref_Prod = 2)) "
             str_label += " Group by VVSR_TAC.OUTL_ID)) as Tab2"
 
             ' Item(1) is the largest per-outlet location total and Item(0) the largest sales
@@ -126,6 +126,8 @@ Public Class FormSyncfusion
         ' Company is added first and Dealer second; the click handler relies on series indexes 0
         ' and 1 in that order.
         ChartControl1.Series.Clear()
+        COMPANY.Points.Clear()
+        Dealer.Points.Clear()
         With ChartControl1
 
             .Series.Add(COMPANY) ' Creates one company series
