@@ -15,9 +15,9 @@ Public Class FrmTradeArea
         ' The same GetDistance call appears in the select list, the filter and the sort, so all
         ' three must change together; the radius is the setting shown in the title.
         sSql = "Select DMD_ID As ID, HSEHLD_CNT As 'Unid Res.', AUTO_CNT As Autos, MED_HH_INC_AMT As Ingresos, " & _
-                "GetDistance(" & Lat & "," & Lon & ",LATY_NUM,LONX_NUM) As Dist " & _
-               "From D Where GetDistance(" & Lat & "," & Lon & ",LATY_NUM,LONX_NUM)<=" & My.Settings.TA_Distancia & _
-               " Order By GetDistance(" & Lat & "," & Lon & ",LATY_NUM,LONX_NUM);"
+                "GetDistance(" & Lat.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & "," & Lon.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & ",LATY_NUM,LONX_NUM) As Dist " & _
+               "From D Where GetDistance(" & Lat.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & "," & Lon.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & ",LATY_NUM,LONX_NUM)<=" & Convert.ToString(My.Settings.TA_Distancia, System.Globalization.CultureInfo.InvariantCulture) & _
+               " Order By GetDistance(" & Lat.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & "," & Lon.ToString("R", System.Globalization.CultureInfo.InvariantCulture) & ",LATY_NUM,LONX_NUM);"
         MyTable = BD.queryDataTable(sSql)
 
         With DataGridView1
