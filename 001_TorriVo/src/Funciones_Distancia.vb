@@ -13,7 +13,8 @@ Module Funciones_Distancia
     ''' <summary>
     ''' Builds the CR rows (pairs of outlets and their distance) for the Tac_Type 2 outlets of one
     ''' tactic, optionally swaps short straight-line distances for road distances, then runs the
-    ''' simulation. Every path that raises no exception ends in Run_Simulation_2012.
+    ''' simulation. Every path that raises no exception ends in Run_Simulation_2012, unless the CR
+    ''' upload fails.
     ''' </summary>
     Public Sub Create_CR_withoutProduct(ByVal mainForm As Form, ByVal tactic_ID As Integer, ByVal runMany As Boolean)
         ' These module fields are kept because RequestCompletedrouting finishes by running the
@@ -101,7 +102,7 @@ Module Funciones_Distancia
                                                tactic_ID & ", " & _
                                                dr_dist.Item("OUTL_ID") & ", " & _
                                                dr_dist_others.Item("OUTL_ID") & ", " & _
-                                               distr_km & ")")
+                                               distr_km.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
                             End If
                         End If
                     Next
@@ -178,7 +179,7 @@ Module Funciones_Distancia
                 Dim Destination As GMap.NET.PointLatLng = New GMap.NET.PointLatLng(tbCalcRoute.Rows(i_address).Item("LATY_NUM"), tbCalcRoute.Rows(i_address).Item("LONX_NUM"))
                 Try
                     ' The route request is synchronous, one request per pair. Any exception in
-                    ' this block is swallowed, and that pair keeps CONV_RATE null.
+                    ' this block is caught, and that pair falls back to its ORIG_CR value.
                     Dim R As GMap.NET.MapRoute = GMap.NET.MapProviders.GoogleMapProvider.Instance.GetRoute(Origin, Destination, False, False, 16)
                     Dim R_Layer As GMap.NET.WindowsForms.GMapRoute = New GMap.NET.WindowsForms.GMapRoute(R.Points, "My route")
                     ' fromID is where the route starts, which in some UNION branches is the CR
@@ -195,7 +196,10 @@ Module Funciones_Distancia
                         Dim stop_here As Integer = 0
                     End If
                 Catch ex As Exception
-
+                    Dim res_fail() As DataRow = tbCalcRouteCR.Select("fr_outl_id=" & tbCalcRoute.Rows(i_address).Item("fromID") & " and to_outl_id=" & tbCalcRoute.Rows(i_address).Item("ToID"))
+                    If (res_fail.Length > 0) Then
+                        res_fail(0).Item("CONV_RATE") = res_fail(0).Item("ORIG_CR")
+                    End If
                 End Try
                 ' Progress uses the index before this row finishes, so the last row shows below
                 ' 100%.
@@ -206,9 +210,11 @@ Module Funciones_Distancia
 
             Next
 
-            ' The return value is ignored. If the update fails, the cleared rows stay null in the
-            ' database.
-            BatchUpdate_CR(tbCalcRouteCR, 0) 'we run this code to upload first to avoid duplicating 
+            ' If the update fails, the simulation is not run.
+            If Not BatchUpdate_CR(tbCalcRouteCR, 0) Then 'we run this code to upload first to avoid duplicating 
+                MsgBox("CR upload failed, the simulation was not run.")
+                Exit Sub
+            End If
             Modelo.Run_Simulation_2012(mainForm, tactic_ID, Utilities2.MyProgessBarTactic, Utilities2.mystatusStripTactic, runMany)
         Else
             Modelo.Run_Simulation_2012(mainForm, tactic_ID, Utilities2.MyProgessBarTactic, Utilities2.mystatusStripTactic, runMany)
@@ -217,7 +223,7 @@ Module Funciones_Distancia
     ''' <summary>
     ''' Callback for one asynchronous directions request. It handles the reply for row i_address,
     ''' then issues the request for the next row, so calls run one after another. After the last row
-    ''' it uploads and runs the simulation with the stored module fields.
+    ''' it uploads and, if that succeeds, runs the simulation with the stored module fields.
     ''' </summary>
     Private Sub RequestCompletedrouting(ByVal result As IAsyncResult)
         Dim requesrouting As System.Net.HttpWebRequest = result.AsyncState
@@ -292,8 +298,11 @@ Module Funciones_Distancia
             Utilities2.mystatusStripTactic.Text = IIf(Language = "Spanish", " Subiendo Resultados del CR: ", " Uploading CR: ")
             Application.DoEvents()
             ' Uploads the collected values once, after the last reply.
-            BatchUpdate_CR(tbCalcRouteCR, 1)
-            Modelo.Run_Simulation_2012(MainFormNew, tactic_IDNew, Utilities2.MyProgessBarTactic, Utilities2.mystatusStripTactic, runManyNew)
+            If BatchUpdate_CR(tbCalcRouteCR, 1) Then
+                Modelo.Run_Simulation_2012(MainFormNew, tactic_IDNew, Utilities2.MyProgessBarTactic, Utilities2.mystatusStripTactic, runManyNew)
+            Else
+                MsgBox("CR upload failed, the simulation was not run.")
+            End If
         End If
     End Sub
     ''' <summary>
@@ -356,13 +365,13 @@ Module Funciones_Distancia
                                                                                                              "Distance As Conv_Rate, " & _
                                                                                                              dr_dist.Item("OUTL_ID") & " as fr_outl_id " & _
                                                                                              "FROM LatLon_Reference " & _
-                                                                                             "Where Distance<=5.0")
+                                                                                             "Where Distance<=5.0 and SITE_ID<>" & dr_dist.Item("OUTL_ID"))
                     BD.QueryUpdate("INSERT INTO CR (TACTIC_ID, fr_outl_id, Conv_Rate, to_outl_id) " & _
                                                                                              "SELECT " & tactic_ID & " AS TACTIC_ID, " & _
                                                                                                              "SITE_ID as fr_outl_id, " & _
                                                                                                              "Distance As Conv_Rate, " & _
                                                                                                              dr_dist.Item("OUTL_ID") & " as to_outl_id " & _
-                                                                                             "FROM LatLon_Reference  Where Distance<=5.0")
+                                                                                             "FROM LatLon_Reference  Where Distance<=5.0 and SITE_ID<>" & dr_dist.Item("OUTL_ID"))
                     BD.QueryUpdate("insert into CR (TACTIC_ID, fr_outl_id, to_outl_id, Conv_Rate) " & _
                                                                         "Values (" & tactic_ID & ", " & _
                                                                         dr_dist.Item("OUTL_ID") & ", " & _
@@ -427,8 +436,8 @@ Module Funciones_Distancia
         BD.QueryUpdate("insert into LatLon_Reference (SITE_ID, LATY_NUM, LONX_NUM)  " & _
                        "SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.LATY_NUM, VVSR_PROCESSING.LONX_NUM " & _
                        " FROM VVSR_PROCESSING  where ref_prod=" & LatLonProd & ";")
-        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud & _
-                                                    "," & Longitud & _
+        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                                    "," & Longitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                                                     ",LATY_NUM,LONX_NUM)")
 
         ' Sites whose distance could not be computed get 0, so they pass every Distance<= filter.
@@ -444,8 +453,8 @@ Module Funciones_Distancia
                        "SELECT distinct VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.LATY_NUM, VVSR_PROCESSING.LONX_NUM " & _
                        " FROM VVSR_PROCESSING  where Tac_Type<>2 ;")
 
-        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud & _
-                                                    "," & Longitud & _
+        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+                                                    "," & Longitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
                                                     ",LATY_NUM,LONX_NUM)")
 
         BD.QueryUpdate("UPDATE LatLon_Reference SET Distance = 0.0 where Distance is null")
