@@ -105,8 +105,8 @@ Public Module Honduras_Var
     ''' <summary>
     ''' Copies the current outlet row (drVarScr) and the market row (drMKT) into module fields. A
     ''' null column reads as 0. CInt rounds a fractional value to the nearest integer with ties to
-    ''' even, so 12.5 hours becomes 12 and 13.5 becomes 14. drMKT must already hold a row, because
-    ''' the market averages are read on every call.
+    ''' even, so 12.5 hours becomes 12 and 13.5 becomes 14. When drMKT holds no row, the market
+    ''' averages keep their current values.
     ''' </summary>
     Private Sub InitGlobalVars()
 
@@ -194,6 +194,7 @@ Public Module Honduras_Var
         SELLING_AREA = CInt(NZ(drVarScr.Item("SELLING_AREA"), 0))
         CREDIT_CARD = CInt(NZ(drVarScr.Item("CREDIT_CARD"), 0))
 
+        If drMKT IsNot Nothing Then
         MKT_AVG_PRICE_1 = CDbl(NZ(drMKT.Item("MKT_AVG_PRICE_1"), 0))
         MKT_AVG_PRICE_2 = CDbl(NZ(drMKT.Item("MKT_AVG_PRICE_2"), 0))
         MKT_AVG_PRICE_3 = CDbl(NZ(drMKT.Item("MKT_AVG_PRICE_3"), 0))
@@ -203,6 +204,7 @@ Public Module Honduras_Var
         MKT_AVG_PRICE_7 = CDbl(NZ(drMKT.Item("MKT_AVG_PRICE_7"), 0))
         MKT_AVG_PRICE_8 = CDbl(NZ(drMKT.Item("MKT_AVG_PRICE_8"), 0))
         MKT_AVG_PRICE_9 = CDbl(NZ(drMKT.Item("MKT_AVG_PRICE_9"), 0))
+        End If
 
     End Sub
 
@@ -211,6 +213,7 @@ Public Module Honduras_Var
         Dim cmdUpdVVSR As New MySql.Data.MySqlClient.MySqlCommand
         Dim conUpdVVSR As New MySql.Data.MySqlClient.MySqlConnection(BD.getConnecionString)
         conUpdVVSR.Open()
+        Try
 
         ' Only the first MKT row is used, and it supplies the market averages for every outlet. If
         ' the table is empty, drMKT keeps whatever row it held from an earlier run.
@@ -258,7 +261,7 @@ Public Module Honduras_Var
                         ", Merch_SCR=" & MyOffrAnsV & _
                         ", Price_SCR=" & MyPriceScore & _
                         ", Traffic_SCR=" & MyTraffScore & _
-                        ", Survey_Vol=" & drVarScr("P1_VOL") & ", Br_Name=" & """" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(drVarScr("P1_BR_NAME").ToString) & """" & _
+                        ", Survey_Vol=" & NZ(drVarScr("P1_VOL"), 0) & ", Br_Name=" & """" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(drVarScr("P1_BR_NAME").ToString) & """" & _
                         " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=1) And (TACTIC_ID=" & MyTacticID & "));")
 
                 Catch ex As Exception
@@ -271,8 +274,10 @@ Public Module Honduras_Var
         End If
 
         MyTrans.Commit()
+        Finally
         conUpdVVSR.Close()
         conUpdVVSR.Dispose()
+        End Try
         dt.Dispose()
         dtMKT.Dispose()
 
