@@ -342,7 +342,7 @@ Module Japan
                         ' without a decimal separator. Br_Name is escaped with
                         ' MySqlHelper.EscapeString and quoted; the numeric and ID values are
                         ' concatenated unquoted.
-                        sql = "Update VVSR_PROCESSING Set Fac_Scr =" & P1Scr4 & ", Merch_SCR=" & P1Scr5 & ", Price_SCR=" & P1Scr6 & ", Traffic_SCR=" & P1Scr7 & ", Survey_Vol=" & drVarScr("P1_VOL") & ", Br_Name=" & Chr(34) & MySqlHelper.EscapeString(drVarScr("P1_BR_NAME").ToString()) & Chr(34) & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=" & prodnum & ") And (TACTIC_ID=" & mytacticid & "));"
+                        sql = "Update VVSR_PROCESSING Set Fac_Scr =" & P1Scr4 & ", Merch_SCR=" & P1Scr5 & ", Price_SCR=" & P1Scr6 & ", Traffic_SCR=" & P1Scr7 & ", Survey_Vol=" & NZ(drVarScr("P1_VOL"), 0) & ", Br_Name=" & Chr(34) & MySqlHelper.EscapeString(drVarScr("P1_BR_NAME").ToString()) & Chr(34) & " where ((OUTL_ID=" & drVarScr("OUTL_ID") & ") And (Ref_Prod=" & prodnum & ") And (TACTIC_ID=" & mytacticid & "));"
                         ' The UPDATE only changes an existing row matching OUTL_ID, Ref_Prod 1 and
                         ' TACTIC_ID. It inserts nothing when no row matches.
                         BD.QueryUpdate(sql)
@@ -469,9 +469,9 @@ Module Japan
         If (LOCATION_CORNER = 1) And (SecondaryTraff = 0) Then SecondaryTraff = 2000
 
 
-        ' Only primary traffic decides this branch. With PRI_TRAF_LK 0, or a code outside 1-10,
-        ' the result is 0 whatever the side street carries.
-        If (PrimaryTraff + PrimaryTraff) > 0 Then
+        ' Primary and secondary traffic together decide this branch. With neither street
+        ' carrying traffic, the result is 0.
+        If (PrimaryTraff + SecondaryTraff) > 0 Then
 
             If Version1 >= 3 Then
                 ' Worked example for Version >= 3. Code 5 (12500) on 2 front lanes (0.9) gives 1.6
@@ -1382,16 +1382,16 @@ Module Japan
     End Function
     Private Function CookedNoodlesSize_Pts() As Double
         Dim tempValue As Double = 0
-        'This is incorrect shoulb be Gondola_Size_Cooked_Noodles not Dairy
-        If GONDOLA_SIZE_DAIRY = 0 Then tempValue = 0
-        If GONDOLA_SIZE_DAIRY = 1 Then tempValue = 0
-        If GONDOLA_SIZE_DAIRY = 2 Then tempValue = 0.5
-        If GONDOLA_SIZE_DAIRY = 3 Then tempValue = 1
-        If GONDOLA_SIZE_DAIRY = 4 Then tempValue = 2
-        If GONDOLA_SIZE_DAIRY = 5 Then tempValue = 4
-        If GONDOLA_SIZE_DAIRY = 6 Then tempValue = 6
-        If GONDOLA_SIZE_DAIRY = 7 Then tempValue = 7
-        If GONDOLA_SIZE_DAIRY = 8 Then tempValue = 8
+        'Sized from Gondola_Size_Cooked_Noodles
+        If GONDOLA_SIZE_COOKED_NOODLES = 0 Then tempValue = 0
+        If GONDOLA_SIZE_COOKED_NOODLES = 1 Then tempValue = 0
+        If GONDOLA_SIZE_COOKED_NOODLES = 2 Then tempValue = 0.5
+        If GONDOLA_SIZE_COOKED_NOODLES = 3 Then tempValue = 1
+        If GONDOLA_SIZE_COOKED_NOODLES = 4 Then tempValue = 2
+        If GONDOLA_SIZE_COOKED_NOODLES = 5 Then tempValue = 4
+        If GONDOLA_SIZE_COOKED_NOODLES = 6 Then tempValue = 6
+        If GONDOLA_SIZE_COOKED_NOODLES = 7 Then tempValue = 7
+        If GONDOLA_SIZE_COOKED_NOODLES = 8 Then tempValue = 8
         ' Store type = traditional
         If TYPE_BUSINESS_LK = 4 Then tempValue = tempValue * 1
         If TYPE_BUSINESS_LK = 3 Then tempValue = tempValue * 1
