@@ -28,7 +28,8 @@ Module Jenks_ClassificationMethod
         For initialize1 = 0 To UBound(gap)
             gap(initialize1) = -1
         Next
-        ' At least one row is required. The first row's gap is 0 because lower starts equal to it.
+        ' An empty table has nothing to classify. The first row's gap is 0 because lower starts equal to it.
+        If temp_db.Rows.Count = 0 Then Exit Sub
         current = CDbl(temp_db.Rows(0).Item(Field_Name))
         lower = CDbl(temp_db.Rows(0).Item(Field_Name))
 
@@ -97,8 +98,8 @@ Module Jenks_ClassificationMethod
                 End If
             Next
         Next
-        ' Only four of the five breaks are shown.
-        MsgBox(breaks(0) & " -- " & breaks(1) & " -- " & breaks(2) & " -- " & breaks(3))
+        ' All five breaks are shown.
+        MsgBox(breaks(0) & " -- " & breaks(1) & " -- " & breaks(2) & " -- " & breaks(3) & " -- " & breaks(4))
     End Sub
 
 End Module
