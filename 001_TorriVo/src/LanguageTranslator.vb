@@ -8,6 +8,7 @@ Public Class LanguageTranslator
 
         Dim BingSourceLanguage = "ja"
         Dim BingTargetLanguage = "en"
+        Dim bingservice As TranslatorService1.LanguageServiceClient = Nothing
         Try
 
             ' Setting credentials on the client's proxy writes them onto the process-wide default
@@ -15,7 +16,7 @@ Public Class LanguageTranslator
             creds = CredentialCache.DefaultCredentials
             wc.Proxy.Credentials = creds
 
-            Dim bingservice As TranslatorService1.LanguageServiceClient = New TranslatorService1.LanguageServiceClient()
+            bingservice = New TranslatorService1.LanguageServiceClient()
 
             Dim translatedText As String = bingservice.Translate(BingAppId, Input, BingSourceLanguage, BingTargetLanguage)
             Return translatedText
@@ -29,6 +30,13 @@ Public Class LanguageTranslator
             If (Not (wc) Is Nothing) Then
                 wc.Dispose()
                 wc = Nothing
+            End If
+            If bingservice IsNot Nothing Then
+                Try
+                    bingservice.Close()
+                Catch
+                    bingservice.Abort()
+                End Try
             End If
         End Try
     End Function
