@@ -178,7 +178,7 @@ Partial Module LatinAmerica
         If store_sales > 126 Then store_sales = 126
 
         'ADD SUGGESSTED SALES GAL PER PRODUCT SCORE
-        Dim sfp_sales As Object = store_sfp_score
+        Dim sfp_sales As Object = store_sales
         ' Scaled by the regional product ratio, then boosted 35% and capped at 138.6. For example,
         ' weighted 100 and ratio 80 give 0.01 * 100 * 80 = 80, and 80 * 1.35 = 108.
         store_sales = 0.01 * (sfp_sales * MKT_PRODUCT_RATIO)
