@@ -317,10 +317,10 @@ Partial Module LatinAmerica
             varScores(4, 4) = limit_Var_Range(P4VS7_VAR_SCR_Result())
 
         Catch ex As Exception
-            ' The partly filled array is still returned after an error. Cells set before the
-            ' failing call keep their scores and the rest stay 0, so callers cannot tell a failed
-            ' cell from a real score of 0.
+            ' The partly filled array is not returned after an error. The message is shown and
+            ' the exception then goes on to the caller.
             MessageBox.Show(ex.ToString, "Error Calculating Variable Scores :-(...")
+            Throw
         End Try
 
         Return varScores
