@@ -41,12 +41,14 @@ Partial Public Class OnePAGER
 
         PrintDocument1.DefaultPageSettings.Landscape = False
 
-        ' If neither id is positive, the message is shown but loading still goes on with that id.
+        ' If neither id is positive, the message is shown and the form closes without loading.
         If (MainModule.nSubjectNum <= 0) Then
             If MainModule.Estacion > 0 Then
                 MainModule.nSubjectNum = MainModule.Estacion
             Else
                 MsgBox("Store Id missing...")
+                Me.Close()
+                Exit Sub
             End If
         End If
 
