@@ -38,7 +38,7 @@ Partial Public Class OnePAGER
                             Me.ToolTip1.SetToolTip(Me.comboBCGa, Me.comboBCGa.Text)
                         End If
 
-                        Me.ToolTip1.SetToolTip(Me.comboBCGa, Me.comboBCGa.Text)
+                        If Not IsDBNull(dr2(Me.comboBCGa.Tag)) Then Me.ToolTip1.SetToolTip(Me.comboBCGa, Me.comboBCGa.Text)
 
                         Me.comboBCGa.SelectedValue = IIf(IsDBNull(dr(Me.comboBCGa.Tag)), 0, dr(Me.comboBCGa.Tag))
                         Me.comboBCGa.ForeColor = Color.Chocolate
@@ -76,7 +76,7 @@ Partial Public Class OnePAGER
                     Else 'texto
                         ' A null text shows as empty.
                         ctl.Text = Utilitarios.NZ(dr(ctl.Tag), "")
-                        If Utilitarios.NZ(dr(ctl.Tag), 0) <> Utilitarios.NZ(dr2(ctl.Tag), 0) Then
+                        If CStr(Utilitarios.NZ(dr(ctl.Tag), "")) <> CStr(Utilitarios.NZ(dr2(ctl.Tag), "")) Then
                             Me.ToolTip1.SetToolTip(ctl, Utilitarios.NZ(dr2(ctl.Tag), ""))
                             ctl.ForeColor = Color.Chocolate
                         End If
@@ -116,6 +116,7 @@ Partial Public Class OnePAGER
         Me.Panel1.DrawToBitmap(bmp, Me.Panel1.ClientRectangle)
         ' HasMorePages is never set, so the output is always a single page.
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         Me.BackColor = Color.WhiteSmoke
 
     End Sub
@@ -167,6 +168,7 @@ Partial Public Class OnePAGER
             End With
             ' True keeps the image on the clipboard after the application exits.
             Clipboard.SetDataObject(bm, True)
+            bm.Dispose()
         End With
     End Sub
 End Class
