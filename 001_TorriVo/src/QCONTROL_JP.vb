@@ -223,6 +223,8 @@ Module QCONTROL_JP
         OUTL_NAME = rsO("OUTL_NAME")
 
         P1_A_OVRD = rsO("P1_A_OVRD")
+        P1_O_OVRD = rsO("P1_O_OVRD")
+        P1_OVRD_B_SCR_B1_NUM = rsO("P1_OVRD_B_SCR_B1_NUM")
 
         SHUKEI_CODE = rsO("SHUKEI_CODE")
 
@@ -364,7 +366,7 @@ Module QCONTROL_JP
 
         End If
 
-        If NVL(dr_erroecheck("LOCATION_INSIDE_OTHER") = 1) And NVL(dr_erroecheck("SEC_TRAF_LK")) > 0 Then
+        If NVL(dr_erroecheck("LOCATION_INSIDE_OTHER")) = 1 And NVL(dr_erroecheck("SEC_TRAF_LK")) > 0 Then
             Error_Message_JP = " Outlet has 1 Directional Location with Secondary Traffic count"
             Fill_In_List(Error_Message_JP, "SEC_TRAF_LK")
 
@@ -375,14 +377,14 @@ Module QCONTROL_JP
             Fill_In_List(Error_Message_JP, "TYPE_OF_OPERATION")
 
         End If
-        If NVL(dr_erroecheck("LOT_DEPTH_RANGE_LK") = 0) Then
+        If NVL(dr_erroecheck("LOT_DEPTH_RANGE_LK")) = 0 Then
             Error_Message_JP = ",Outlet does not have Lot Size - Depth"
             Fill_In_List(Error_Message_JP, "LOT_DEPTH_RANGE_LK")
 
         End If
         If (NVL(LONX_NUM) = 0) Or (NVL(LATY_NUM) = 0) Then
             Error_Message_JP = ",Outlet has no Latitude or Longitude"
-            Fill_In_List(Error_Message_JP, "LOT_DEPTH_RANGE_LK")
+            Fill_In_List(Error_Message_JP, "LONX_NUM")
 
         End If
         ' NVL returns strings, so + here joins text rather than adding, e.g. "0" + "1" gives "01",
