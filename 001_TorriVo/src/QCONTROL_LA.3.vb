@@ -71,7 +71,7 @@ Partial Module QCONTROL_LA
             End If
             If (NZ(dr_erroecheck("DSL_GRD2_SFP"), 0) > 0) And (NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE"), 0) = 0 And NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE"), 0) = 0) Then
                 Error_Message_Lat = "Outlet has Diesel Grade 2 fueling positions but no prices indicated"
-                Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD1_PRICE")
+                Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD2_PRICE")
             End If
             '3.105
 
@@ -104,14 +104,14 @@ Partial Module QCONTROL_LA
             ' Each grade's positions may not exceed the total SFP across attendant and self,
             ' canopy and no canopy.
             If (NZ(dr_erroecheck("DSL_ATTD_CANOPY_SFP"), 0) + NZ(dr_erroecheck("DSL_ATTD_NO_CANOPY_SFP"), 0) + NZ(dr_erroecheck("DSL_SELF_CANOPY_SFP"), 0) + NZ(dr_erroecheck("DSL_SELF_NO_CANOPY_SFP"), 0) <
-               dr_erroecheck("DSL_GRD1_SFP")) Then
+               NZ(dr_erroecheck("DSL_GRD1_SFP"), 0)) Then
                 Error_Message_Lat = "Grade 1 Simultaneous fueling positions is > than all Diesel fueling positions"
                 Fill_In_List(Error_Message_Lat, "DSL_GRD1_SFP")
             End If
 
 
             If (NZ(dr_erroecheck("DSL_ATTD_CANOPY_SFP"), 0) + NZ(dr_erroecheck("DSL_ATTD_NO_CANOPY_SFP"), 0) + NZ(dr_erroecheck("DSL_SELF_CANOPY_SFP"), 0) + NZ(dr_erroecheck("DSL_SELF_NO_CANOPY_SFP"), 0) <
-              dr_erroecheck("DSL_GRD2_SFP")) Then
+              NZ(dr_erroecheck("DSL_GRD2_SFP"), 0)) Then
                 Error_Message_Lat = "Grade 2 Simultaneous fueling positions is > than all Diesel fueling positions"
                 Fill_In_List(Error_Message_Lat, "DSL_GRD2_SFP")
             End If
@@ -175,7 +175,7 @@ Partial Module QCONTROL_LA
                     ' lifts the 4-per-pump limit and 1 applies the 2-per-pump limit. Example: 3
                     ' pumps with 9 nozzles passes the limit of 12 but fails the mechanical limit
                     ' of 6.
-                    If NZ(dr_erroecheck("DSL_ATTD_NOZ"), 0) > 4 * NZ(dr_erroecheck("DSL_ATTD_PUMPS"), 0) And dr_erroecheck("MULTI_HOSE_MPD") = 0 Then
+                    If NZ(dr_erroecheck("DSL_ATTD_NOZ"), 0) > 4 * NZ(dr_erroecheck("DSL_ATTD_PUMPS"), 0) And NZ(dr_erroecheck("MULTI_HOSE_MPD"), 0) = 0 Then
                         Error_Message_Lat = "Outlet does not have Multi Hose MPD and number of Diesel nozzles is too large"
                         Fill_In_List(Error_Message_Lat, "DSL_ATTD_PUMPS")
                     End If
@@ -214,13 +214,13 @@ Partial Module QCONTROL_LA
 
 
                 ' A posted flag of 1 requires the matching price to be filled in.
-                If NZ(dr_erroecheck("DSL_ATTD_GRD1_PRICE"), 0) = 0 And dr_erroecheck("DSL_ATTD_GRD1_PRICE_POST") = 1 Then
+                If NZ(dr_erroecheck("DSL_ATTD_GRD1_PRICE"), 0) = 0 And NZ(dr_erroecheck("DSL_ATTD_GRD1_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel attendant Grade 1 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD1_PRICE")
                 End If
 
 
-                If NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE"), 0) = 0 And dr_erroecheck("DSL_ATTD_GRD2_PRICE_POST") = 1 Then
+                If NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE"), 0) = 0 And NZ(dr_erroecheck("DSL_ATTD_GRD2_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel attendant Grade 2 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_ATTD_GRD2_PRICE")
                 End If
@@ -284,7 +284,7 @@ Partial Module QCONTROL_LA
                 '3.0.42
                 If Version <= 5 Then
                     ' Same nozzle-per-pump limits as the attendant checks, applied to self pumps.
-                    If NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * dr_erroecheck("DSL_SELF_PUMPS") And dr_erroecheck("MULTI_HOSE_MPD") = 0 Then
+                    If NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * NZ(dr_erroecheck("DSL_SELF_PUMPS"), 0) And NZ(dr_erroecheck("MULTI_HOSE_MPD"), 0) = 0 Then
                         Error_Message_Lat = "Outlet does not have Multi Hose MPD and number of nozzles is too large"
                         Fill_In_List(Error_Message_Lat, "DSL_SELF_PUMPS")
                     End If
@@ -295,7 +295,7 @@ Partial Module QCONTROL_LA
                         Fill_In_List(Error_Message_Lat, "MECHANICAL_PUMPS")
                     End If
                 Else
-                    If NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * dr_erroecheck("DSL_SELF_PUMPS") And dr_erroecheck("TYPE_OF_PUMP") <> 3 Then
+                    If NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) > 4 * NZ(dr_erroecheck("DSL_SELF_PUMPS"), 0) And NZ(dr_erroecheck("TYPE_OF_PUMP"), 0) <> 3 Then
                         Error_Message_Lat = "Outlet does not have Multi Hose MPD and number of nozzles is too large"
                         Fill_In_List(Error_Message_Lat, "TYPE_OF_PUMP")
                     End If
@@ -307,7 +307,7 @@ Partial Module QCONTROL_LA
                 End If
 
                 '3.105
-                If (dr_erroecheck("DSL_SELF_CANOPY_SFP") + dr_erroecheck("DSL_SELF_NO_CANOPY_SFP")) > dr_erroecheck("DSL_SELF_NOZ") Then
+                If (NZ(dr_erroecheck("DSL_SELF_CANOPY_SFP"), 0) + NZ(dr_erroecheck("DSL_SELF_NO_CANOPY_SFP"), 0)) > NZ(dr_erroecheck("DSL_SELF_NOZ"), 0) Then
                     Error_Message_Lat = "The Sum of self Diesel fueling positions is > than the self number of nozzles"
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_CANOPY_SFP ")
                 End If
@@ -320,13 +320,13 @@ Partial Module QCONTROL_LA
                 End If
 
 
-                If NZ(dr_erroecheck("DSL_SELF_GRD1_PRICE"), 0) = 0 And dr_erroecheck("DSL_SELF_GRD1_PRICE_POST") = 1 Then
+                If NZ(dr_erroecheck("DSL_SELF_GRD1_PRICE"), 0) = 0 And NZ(dr_erroecheck("DSL_SELF_GRD1_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel Self Grade 1 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_GRD1_PRICE")
                 End If
 
 
-                If NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE"), 0) = 0 And dr_erroecheck("DSL_SELF_GRD2_PRICE_POST") = 1 Then
+                If NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE"), 0) = 0 And NZ(dr_erroecheck("DSL_SELF_GRD2_PRICE_POST"), 0) = 1 Then
                     Error_Message_Lat = "Outlet has diesel Self Grade 2 price posted but no price indicated"
                     Fill_In_List(Error_Message_Lat, "DSL_SELF_GRD2_PRICE")
                 End If
