@@ -219,7 +219,7 @@ Partial Module QCONTROL_LA
 
         'IF IT IS NOT A 2 GASOLINE LOCATION BUT 2 ADDRESS HAD VOLUMES ENTERED
 
-        If dr_erroecheck.Item("SITE_LOCATION") = 1 Then
+        If NZ(dr_erroecheck.Item("SITE_LOCATION"), 0) = 1 Then
 
             ' A site location of 1 expects every secondary traffic field to be zero.
             If NZ(dr_erroecheck.Item("ADDRESS2_TRAFFIC"), 0) > 0 Then
