@@ -80,7 +80,7 @@ Partial Module QCONTROL_LA
                     Call Fill_In_List(Error_Message_Lat, "CNG_PRICE")
                 End If
 
-                If ((NZ(dr_erroecheck.Item("CNG_NOZ"), 0) > (4 * dr_erroecheck.Item("CNG_PUMPS"))) _
+                If ((NZ(dr_erroecheck.Item("CNG_NOZ"), 0) > (4 * NZ(dr_erroecheck.Item("CNG_PUMPS"), 0))) _
                     And (NZ(dr_erroecheck.Item("MULTI_HOSE_MPD"), 0) = 0)) Then
                     Error_Message_Lat = "Outlet does not have Multi Hose MPD and number of GNV attendant nozzles is too large"
                     Call Fill_In_List(Error_Message_Lat, "CNG_PUMPS")
@@ -104,7 +104,7 @@ Partial Module QCONTROL_LA
                     Call Fill_In_List(Error_Message_Lat, "CNG_CANOPY_SFP")
                 End If
 
-                If (NZ(dr_erroecheck.Item("CNG_PRICE"), 0) = 0) And (dr_erroecheck.Item("CNG_PRICE_POST") = 1) Then
+                If (NZ(dr_erroecheck.Item("CNG_PRICE"), 0) = 0) And (NZ(dr_erroecheck.Item("CNG_PRICE_POST"), 0) = 1) Then
                     Error_Message_Lat = "Outlet has GNV attendant Grade 1 price posted but no price indicated"
                     Call Fill_In_List(Error_Message_Lat, "CNG_PRICE")
                 End If
