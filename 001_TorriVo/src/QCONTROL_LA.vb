@@ -128,7 +128,7 @@ Partial Module QCONTROL_LA
             ' With a fallback of -1, a null SITE_LOCATION never matches this block.
             If NZ(dr_erroecheck("SITE_LOCATION"), -1) = 1 Then
 
-                If NZ(dr_erroecheck("ADDRESS_SECONDARY"), "") = " " Then
+                If NZ(dr_erroecheck("ADDRESS_SECONDARY"), "") <> "" Then
 
                     Error_Message_Lat = "Secondary street indicated and site location does not require secondary"
                     Fill_In_List(Error_Message_Lat, "ADDRESS_SECONDARY")
@@ -182,7 +182,7 @@ Partial Module QCONTROL_LA
             If NZ(dr_erroecheck("PMT_CRED_CARD_ACCEPTOR"), 0) = 1 And NZ(dr_erroecheck("CREDIT_CARD_BANK"), 0) = 0 Then
 
                 Error_Message_Lat = "Pay at the pump location is selected but Credit card option is not"
-                Fill_In_List(Error_Message_Lat, "ACCESS_2_PRIMARY_ST")
+                Fill_In_List(Error_Message_Lat, "CREDIT_CARD_BANK")
 
             End If
 
@@ -334,9 +334,9 @@ Partial Module QCONTROL_LA
                 End If
 
 
-                ' The pump counts are added together. For example, 2 + 0 + 1 + 0 + 0 = 3 is
+                ' The attendant pump counts, GNV's included, are added together. For example, 2 + 0 + 1 = 3 is
                 ' greater than 0, so a row with HOURS_ATTD_NOT_OFRD = 24 is flagged.
-                If (NZ(dr_erroecheck("GAS_ATTD_PUMPS"), 0) + NZ(dr_erroecheck("GAS_SELF_PUMPS"), 0) + NZ(dr_erroecheck("DSL_ATTD_PUMPS"), 0) + NZ(dr_erroecheck("DSL_SELF_PUMPS"), 0) + NZ(dr_erroecheck("CNG_PUMPS"), 0)) > 0 And NZ(dr_erroecheck("HOURS_ATTD_NOT_OFRD"), 0) = 24 Then
+                If (NZ(dr_erroecheck("GAS_ATTD_PUMPS"), 0) + NZ(dr_erroecheck("DSL_ATTD_PUMPS"), 0) + NZ(dr_erroecheck("CNG_PUMPS"), 0)) > 0 And NZ(dr_erroecheck("HOURS_ATTD_NOT_OFRD"), 0) = 24 Then
 
                     Error_Message_Lat = "Outlet offers attendant fuel but has no attendant hours open"
                     Fill_In_List(Error_Message_Lat, "HOURS_ATTD_NOT_OFRD")
