@@ -245,7 +245,7 @@ Module QControlHonduras
                 Error_MessageHonduras = "Store is in a Corner location, but some of the following info is missing on the secondary street: Barrier, Thru lanes or Traffic"
                 Fill_In_List(Error_MessageHonduras, "ADDRESS2_BARRIER")
             End If
-            If (NVL(ACCESS_TYPE) = 1 And NVL(ADDRESS1_THRU_LANES) = 0 Or NVL(ADDRESS1_TRAFFIC) = 0) Then
+            If (NVL(ACCESS_TYPE) = 1 And (NVL(ADDRESS1_THRU_LANES) = 0 Or NVL(ADDRESS1_TRAFFIC) = 0)) Then
                 Error_MessageHonduras = "Store is mid block location, but some of the following info is missing on the primary street: Thru lanes or Traffic"
                 Fill_In_List(Error_MessageHonduras, "ADDRESS1_TRAFFIC")
             End If
@@ -403,11 +403,11 @@ Module QControlHonduras
     End Function
 
     Public Function eD_R48()
-        Return NVL(PARK_SPACES_INTERNAL) > 999 Or NVL(PARK_SPACES_INTERNAL) < 0
+        Return NVL(PARK_SPACES_INTERNAL) > 200 Or NVL(PARK_SPACES_INTERNAL) < 0
     End Function
 
     Public Function eD_R49()
-        Return NVL(OPEN_CASE) > 99 Or NVL(OPEN_CASE) < 0
+        Return NVL(OPEN_CASE) > 30 Or NVL(OPEN_CASE) < 0
 
     End Function
 
