@@ -28,15 +28,21 @@ Partial Public Class RO_JP
         MAX = dt_ROData.Rows.Count - 1
         For J = 0 To MAX
             dr_ROData = dt_ROData.Rows(J)
-            If (IsDBNull(mycomboicon.Text)) Then Exit Sub
+            If mycomboicon.Text = "" Then Exit Sub
             Commer_Pos = 0
             I = Len(NZ(Val(CStr(mycomboicon.Text)), 1))
             Commer_Pos = InStr(1, mycomboicon.Text, "/")
-            If Commer_Pos = 0 Then
-                nSubjectNum = CInt(mycomboicon.Text)
-            Else
-                nSubjectNum = CInt(Mid(mycomboicon.Text, 1, Commer_Pos - 1))
-            End If
+            Try
+                If Commer_Pos = 0 Then
+                    nSubjectNum = CInt(mycomboicon.Text)
+                Else
+                    nSubjectNum = CInt(Mid(mycomboicon.Text, 1, Commer_Pos - 1))
+                End If
+            Catch ex As InvalidCastException
+                Exit Sub
+            Catch ex As OverflowException
+                Exit Sub
+            End Try
             ' Both sides are compared as strings, so this works whatever type the OUTL_ID column
             ' holds.
             If dr_ROData.Item("OUTL_ID").ToString = nSubjectNum.ToString Then
@@ -56,7 +62,7 @@ Partial Public Class RO_JP
                 If TypeOf cntl Is ComboDORVANEX Then
                     combo = cntl
                     combo.Items.Clear()
-                    combo.SelectedIndex = 0
+                    combo.SelectedIndex = -1
                 ElseIf TypeOf cntl Is TextBox Then
                     ' A Tag starting with "#" marks a numeric field, which is cleared to 0 rather
                     ' than blank. getData uses the same convention.
