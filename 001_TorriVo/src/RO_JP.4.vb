@@ -22,8 +22,8 @@ Partial Public Class RO_JP
 
         ElseIf TypeOf cntl Is Windows.Forms.TextBox Then
             If Microsoft.VisualBasic.Left(cntl.Tag, 1) = "#" Then
-                Update_Str = Update_Str + Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1) + "=" + Str(IIf(IsDBNull(cntl.Text) Or (cntl.Text = ""), 0, cntl.Text)) + ", "
-                dr_ROData(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(IIf(IsDBNull(cntl.Text) Or (cntl.Text = ""), 0, cntl.Text))
+                Update_Str = Update_Str + Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1) + "=" + Str(IIf(IsDBNull(cntl.Text) Or (cntl.Text = "") Or Not IsNumeric(cntl.Text), 0, cntl.Text)) + ", "
+                dr_ROData(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(IIf(IsDBNull(cntl.Text) Or (cntl.Text = "") Or Not IsNumeric(cntl.Text), 0, cntl.Text))
             Else
                 Update_Str = Update_Str & cntl.Tag & "=""" & Replace(cntl.Text, """", """""") & """, "
                 dr_ROData.Item(cntl.Tag) = cntl.Text
@@ -152,6 +152,8 @@ Partial Public Class RO_JP
                                 Tag_to_compare = Microsoft.VisualBasic.Right(cntl_control.Tag, Len(cntl_control.Tag) - 1).ToString
                             ElseIf cntl_control.Tag <> Nothing Then
                                 Tag_to_compare = cntl_control.Tag
+                            Else
+                                Tag_to_compare = ""
                             End If
                             If Tag_to_compare = Me.DataGridView1(1, e.RowIndex).Value.ToString Then
                                 Me.TabControl1.SelectedIndex = i
@@ -163,6 +165,8 @@ Partial Public Class RO_JP
                             Tag_to_compare = Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                         ElseIf cntl.Tag <> Nothing Then
                             Tag_to_compare = cntl.Tag
+                        Else
+                            Tag_to_compare = ""
                         End If
                         If Tag_to_compare = Me.DataGridView1(1, e.RowIndex).Value.ToString Then
                             Me.TabControl1.SelectedIndex = i
