@@ -75,7 +75,13 @@ Partial Public Class RO_JP
 
                         ElseIf TypeOf (cntl) Is System.Windows.Forms.ComboBox Then
                             Dim cbo = DirectCast(cntl, System.Windows.Forms.ComboBox)
-                            DR.Item(cbo.Tag) = cbo.Text
+                            If Microsoft.VisualBasic.Left(cbo.Tag, 1) = "#" Then
+                                DR.Item(Microsoft.VisualBasic.Right(cbo.Tag, Len(cbo.Tag) - 1)) = Val(cbo.Text)
+                            ElseIf Microsoft.VisualBasic.Left(cbo.Tag, 1) = "%" Then
+                                DR.Item(Microsoft.VisualBasic.Right(cbo.Tag, Len(cbo.Tag) - 1)) = cbo.Text
+                            Else
+                                DR.Item(cbo.Tag) = cbo.Text
+                            End If
 
                         ElseIf TypeOf (cntl) Is TextBox Then
 
@@ -141,6 +147,10 @@ Partial Public Class RO_JP
             Dim title = "Create a New Template"
             Dim defaultValue = "NewName"
             Dim namenext = InputBox(newName, title, defaultValue)
+            If namenext = "" Then
+                MsgBox("Template creation was not completed.")
+                Exit Sub
+            End If
             ' Single quotes are doubled for the single-quoted literals in the lookup, delete and
             ' insert. Double quotes are doubled separately for the double-quoted literal in the
             ' Where clause below.
