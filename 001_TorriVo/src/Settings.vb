@@ -56,7 +56,7 @@ Public Class Settings
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         ' Updates every row. Curve is saved as -1 when nothing is picked.
-        BD.QueryUpdate("Update Settings set Dist=" & TA_DIST.Value.ToString & ", Curve=" & Me.TA_CURVE.SelectedIndex & " Where 1=1;")
+        BD.QueryUpdate("Update Settings set Dist=" & TA_DIST.Value.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", Curve=" & Me.TA_CURVE.SelectedIndex & " Where 1=1;")
 
     End Sub
 
