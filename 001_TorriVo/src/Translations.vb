@@ -43,7 +43,7 @@ Module Translations
                 IsoLang = "en"
 
                 ' Create the data for the POST command
-                postDataStatus = String.Format("js=y&prev=_t&hl=ja&ie=UTF-8&layout=1&eotf=1&text={0}+&file=&sl=ja&tl=" + IsoLang, Trans_Strg.Replace(" ", "+"))
+                postDataStatus = String.Format("js=y&prev=_t&hl=ja&ie=UTF-8&layout=1&eotf=1&text={0}+&file=&sl=ja&tl=" + IsoLang, Uri.EscapeDataString(Trans_Strg))
 
                 ' CONVERT THIS TO a byte array
                 postDataToBytes = encoding.GetBytes(postDataStatus)
