@@ -52,7 +52,9 @@ Partial Module Util_Functions
 
                 '   Because the server Photo path is a physical Lan path we should use Picturebox path property to load 
 
-                pb.Image = Image.FromFile(ImageURL)
+                Dim oldImage As Image = pb.Image
+                pb.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(ImageURL)))
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 Return True
             End If
 
@@ -88,7 +90,7 @@ Partial Module Util_Functions
         ' answers for web addresses.
         If Not dir.ToUpper.StartsWith("HTTP") Then Return IO.File.Exists(dir)
         Try
-            Dim browser As New WebBrowser
+            Using browser As New WebBrowser
             Dim componentEnumerator As mshtml.IHTMLDocument2
             browser.Url = New Uri(dir)
             Delay(3)
@@ -98,6 +100,7 @@ Partial Module Util_Functions
             Else
                 exist_flag = True
             End If
+            End Using
         Catch ex As Exception
             exist_flag = False
             Return False
