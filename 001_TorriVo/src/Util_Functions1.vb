@@ -46,7 +46,13 @@ Module Util_Functions1
                 pb.Image = System.Drawing.Bitmap.FromStream(imageStream)
                 Return True
             Else
-                pb.Image = System.Drawing.Bitmap.FromFile(ImageURL)
+                Using fs As New System.IO.FileStream(ImageURL, FileMode.Open, FileAccess.Read)
+                    Using img As System.Drawing.Image = System.Drawing.Image.FromStream(fs)
+                        Dim oldImage As System.Drawing.Image = pb.Image
+                        pb.Image = New System.Drawing.Bitmap(img)
+                        If oldImage IsNot Nothing Then oldImage.Dispose()
+                    End Using
+                End Using
                 Return True
             End If
         Catch ex As Exception
@@ -56,7 +62,7 @@ Module Util_Functions1
     End Function
     Public Function Web_Exist(ByVal dir As String) As Boolean
         Try
-            Dim webControl = New System.Windows.Forms.WebBrowser()
+            Using webControl As New System.Windows.Forms.WebBrowser()
             webControl.Url = New Uri(dir)
 
             ' WebBrowser navigates asynchronously, so this wait gives the page time to load. If
@@ -72,6 +78,7 @@ Module Util_Functions1
             End If
 
             Return True
+            End Using
         Catch ex As Exception
             Return False
         End Try
