@@ -440,6 +440,7 @@ Module Utilitarios1
             End If
         Catch ex As Exception
             MsgBox("Error in Does OUTL Exist routine: " & vbCrLf & ex.Message)
+            Throw
         End Try
     End Function
 End Module
