@@ -6,7 +6,7 @@ Class clsPriceAreas
         Try
             BD.QueryInsert("CREATE TABLE IF NOT EXISTS `PZ` ( `ID` INT(10) NOT NULL AUTO_INCREMENT, `SO` INT(10) NOT NULL, `Competitor_ID` INT(10) NOT NULL, `Type_Comp` VARCHAR(5) NOT NULL, `CIA_ID` INT(10) NOT NULL, `Ref_Prod` SMALLINT(6) NOT NULL,  `Vol_Change` INT(10) NOT NULL, `Vol_SO_EFFECT` INT(10) NOT NULL, `ZONE_ID` INT(10) NOT NULL, `KC` TINYINT(4) NOT NULL, `ACTIVE` SMALLINT(6) NOT NULL DEFAULT '1', `COMMENTS` VARCHAR(200) NOT NULL DEFAULT '', 	PRIMARY KEY (`ID`) ) COLLATE='utf8_general_ci' ENGINE = InnoDB ROW_FORMAT=DEFAULT")
             BD.QueryDelete("Delete  From PZ;")
-            Dim Tb1 As DataTable = BD.queryDataTable("Select * From OUTL Where P1_BR_NAME='TERPEL' or P1_BR_NAME='ACCEL' And (Type_Of_Operation<5) And (P1_Vol>0)")
+            Dim Tb1 As DataTable = BD.queryDataTable("Select * From OUTL Where (P1_BR_NAME='TERPEL' or P1_BR_NAME='ACCEL') And (Type_Of_Operation<5) And (P1_Vol>0)")
             For I = 0 To Tb1.Rows.Count - 1
                 BD.QueryInsert("INSERT Into PZ (`SO` ,	`Competitor_ID`, `CIA_ID`, `Ref_Prod`, `Vol_Change`, `Type_Comp` )  Select `SO` , `Competitor_ID`, " & Tb1.Rows(I)("OUTL_ID") & ", 1, Vol_Change, 'PRIM' From `GAS_TACTIC_RESULT`  " & " Where(SO = " & Tb1.Rows(I)("OUTL_ID") & " )" & " Order By VOL_CHANGE Desc Limit 0," & (Min_N_KC + 1))
                 Dim TbResult As DataTable = BD.queryDataTable("Select `SO` , `Competitor_ID`, " & I & ", 1, Vol_Change From `GAS_TACTIC_RESULT`   Where(SO = " & Tb1.Rows(I)("OUTL_ID") & " And Vol_Change>" & Min_VOL_Change & " And (SO <> Competitor_ID))" & " Order By VOL_CHANGE Desc Limit 0," & Min_N_KC)
