@@ -27,8 +27,7 @@ Public Class frmAdjustPriceZones
                         Exit Sub
                     End If
                 Next
-                DataGridView1.Rows(r).Cells(0).Value = 1
-                BD.QueryInsert("insert into PZ(SO, Competitor_id, type_comp, ref_prod, vol_SO_EFFECT, active, KC,COMMENTS) values('" & SqlText(DataGridView1.Rows(r).Cells("SO").Value) & "','" & _
+                BD.QueryInsert("insert into PZ(CIA_ID, SO, Competitor_id, type_comp, ref_prod, vol_SO_EFFECT, active, KC,COMMENTS) values(" & cia_id & ",'" & SqlText(DataGridView1.Rows(r).Cells("SO").Value) & "','" & _
                                SqlText(DataGridView1.Rows(r).Cells("Competitor_id").Value) & "','" & _
                                SqlText(DataGridView1.Rows(r).Cells("type_comp").Value) & "','" & _
                                SqlText(DataGridView1.Rows(r).Cells("ref_prod").Value) & "','" & _
@@ -36,6 +35,7 @@ Public Class frmAdjustPriceZones
                                SqlText(DataGridView1.Rows(r).Cells("ACTIVE1").Value) & "','" & _
                                 SqlText(DataGridView1.Rows(r).Cells("KC").Value) & "','" & _
                                SqlText(DataGridView1.Rows(r).Cells("COMMENTS").Value) & "')")
+                DataGridView1.Rows(r).Cells(0).Value = BD.QueryView("select max(ID) from PZ").Rows(0)(0)
                 DataGridView1.Rows(r).Cells(0).Tag = ""
             End If
         Next
