@@ -68,12 +68,12 @@ Public Class frmAutoTactics2
                     ' Only columns present in both OUTL and OUTL_TAC are copied, never ID.
                     If column.ColumnName = column_n.ColumnName And column_n.ColumnName <> "ID" Then
                         If column.DataType Is Type.GetType("System.DateTime") Then
-                            If NZ(dr(column.ColumnName), Now) <> Now Then
+                            If Not IsDBNull(dr(column.ColumnName)) Then
                                 strUpdate = strUpdate & column_n.ColumnName & "='" & AssembleDate(dr(column.ColumnName)) & "'" & ","
                             End If
                         Else
                             ' Values whose text is "-1" are left out.
-                            If NZ(dr(column.ColumnName).ToString, "-1") <> "-1" Then
+                            If Not IsDBNull(dr(column.ColumnName)) AndAlso dr(column.ColumnName).ToString <> "-1" Then
                                 strUpdate = strUpdate & column_n.ColumnName & "='" & Replace(dr(column.ColumnName).ToString, "'", "''") & "',"
                             End If
                         End If
@@ -102,7 +102,7 @@ Public Class frmAutoTactics2
         If TypeOf cboFolder.SelectedValue Is DataRowView Then Exit Sub
         ' Subfolders are the distinct non-empty Level2 values under the chosen Level1. Quotes are
         ' doubled.
-        FillComboBox(cboSubfolder, QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 like '" & Replace(CStr(cboFolder.SelectedValue), "'", "''") & "' and level2 <> '' order by Level2"), True, "")
+        FillComboBox(cboSubfolder, QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 = '" & Replace(CStr(cboFolder.SelectedValue), "'", "''") & "' and level2 <> '' order by Level2"), True, "")
     End Sub
   
 End Class
