@@ -34,5 +34,11 @@ Public Class frmCRtest
         ' The row limit comes from the spinner, which ranges from 0 to 1000.
         sqlstring = "SELECT tab1.*,  EDS.LATY_NUM, EDS.LONX_NUM, '' as Dist FROM  (SELECT OUTL1.OUTL_ID AS fromID, OUTL1.LATY_NUM as lat1, OUTL1.LONX_NUM as lon1, CR.TO_OUTL_ID FROM OUTL as OUTL1 INNER JOIN CR ON OUTL1.OUTL_ID=CR.FR_OUTL_ID where    CR.TACTIC_ID=0 ) AS tab1 INNER JOIN OUTL AS EDS ON EDS.OUTL_ID=tab1.TO_OUTL_ID ORDER BY RAND() limit " & NumericUpDown1.Value
         DataGridView1.DataSource = BCGbd.BD.QueryView(sqlstring)
+        DataGridView1.Columns("lat1").Visible = False
+        DataGridView1.Columns("lon1").Visible = False
+        DataGridView1.Columns("LATY_NUM").Visible = False
+        DataGridView1.Columns("LONX_NUM").Visible = False
+        DataGridView1.Columns("fromID").HeaderText = "From"
+        DataGridView1.Columns("TO_OUTL_ID").HeaderText = "To"
     End Sub
 End Class
