@@ -71,7 +71,7 @@ Partial Public Class frmGasLat_Edit
                 myRadioButton = CType(cntl, RadioButton)
 
                 If myRadioButton.Tag <> "" Then
-                    If myRadioButton.Tag.ToString().Substring(0, 1) <> "" Then
+                    If myRadioButton.Tag.ToString().Substring(0, 1) = "*" Then
                         Exit Sub
                     End If
 
@@ -90,6 +90,7 @@ Partial Public Class frmGasLat_Edit
 
         Catch ex As Exception
             MsgBox("Error: " & ex.Message & "-::-" & cntl.tag)
+            Throw
         End Try
 
     End Sub
@@ -211,11 +212,11 @@ Partial Public Class frmGasLat_Edit
                     BD.QueryUpdate(Update_Str)
 
                 Next
+                MsgBox("Store attributes have been saved")
             Catch ex As Exception
                 MsgBox(ex.Message)
             End Try
             NEW_RECORD = False
-            MsgBox("Store attributes have been saved")
 
         Else
             Save_Attributes_to_OUTL()
@@ -267,6 +268,7 @@ Partial Public Class frmGasLat_Edit
                                     TAG = Strings.Right(subCntl.Tag, Len(subCntl.Tag) - 1).ToString
                                 Else
 
+                                    TAG = ""
                                     If subCntl.Tag <> Nothing Then
                                         TAG = subCntl.Tag
                                     End If
@@ -285,6 +287,7 @@ Partial Public Class frmGasLat_Edit
                                 TAG = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                             Else
 
+                                TAG = ""
                                 If cntl.Tag <> Nothing Then
                                     TAG = cntl.Tag
                                 End If
