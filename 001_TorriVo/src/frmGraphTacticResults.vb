@@ -139,8 +139,8 @@ Public Class frmGraphTacticResults
     ''' 0.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        Generate_Graph(MyOUTLID, MyGphTacID)
         ' Disabling the timer makes the graph draw only once.
         Timer1.Enabled = False
+        Generate_Graph(MyOUTLID, MyGphTacID)
     End Sub
 End Class
