@@ -98,7 +98,8 @@ Public Class frmGraphicStrategia
             Sql_Strg = "select tab1.*, convert(concat(tab1.TACTIC_ID , '-' , tab1.OUTL_NAME), char) as lbl, DSL, GAS+DSL as liq from (select v.OUTL_ID,TACTIC_ID, v.OUTL_NAME, v.BR_Name, Round(v." & varDisplay & ") as Gas from VVSR_TAC as v where Tac_Type=2  and (v.Ref_Prod=1) and (" & whereTactic & ")) as tab1 inner join (select v.OUTL_ID,TACTIC_ID, v.OUTL_NAME, v.BR_Name, Round(v." & varDisplay & " )as DSL from VVSR_TAC as v where Tac_Type=2  and (v.Ref_Prod=2) and (" & whereTactic & ")) as tab2 on tab1.OUTL_ID=tab2.OUTL_ID and tab1.TACTIC_ID=tab2.TACTIC_ID  order by liq Desc"
             dt1 = BD.queryDataTable(Sql_Strg)
         Catch ex As Exception
-            MsgBox("Error in query ")
+            MsgBox("Error in query: " & ex.Message)
+            Exit Sub
         End Try
 
         Dim rw As DataRow
@@ -193,6 +194,7 @@ Public Class frmGraphicStrategia
         ' Mapea/Añade el objeto GraphPane(es) que se ha creado(s) con un “Objeto Multigrafico/” o “MasterPane” para agrupar todo
         ' en una sola gráfica.
         myPane.Add(myPane2)
+        Me.myPane = myPane2
 
         ' Fuerza a re-dibujar el grafico completo
         base.AxisChange()
