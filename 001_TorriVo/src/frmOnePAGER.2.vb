@@ -42,6 +42,8 @@ Partial Public Class frmOnePAGER
                 myOutlID = Estacion
             Else
                 MsgBox("Store Id missing...")
+                Me.Close()
+                Exit Sub
             End If
         End If
         Form_Header.Text = "Atributos de la Estación - " & myOutlID
