@@ -20,6 +20,7 @@ Partial Public Class frmOnePAGER
         Panel1.DrawToBitmap(Bitmap1, Panel1.ClientRectangle)
         ' Passing True keeps the picture on the clipboard after the application exits.
         Clipboard.SetDataObject(Bitmap1, True)
+        Bitmap1.Dispose()
 
     End Sub
 
