@@ -158,17 +158,35 @@ Partial Public Class frmOnePAGERHondurasEdit
                     CMatriz = INSIDEA
 
 
+                Case "ADDRESS1_BARRIER"
                     Dim ADDRESS1_BARRIER() As String = {"None", "Total", "Partial"}
+                    CMatriz = ADDRESS1_BARRIER
+                Case "NEAR_FAR_CORNER"
                     Dim NEAR_FAR_CORNER() As String = {"None", "NEAR", "FAR"}
+                    CMatriz = NEAR_FAR_CORNER
+                Case "FORECOURT_LAYOUT"
                     Dim FORECOURT_LAYOUT() As String = {"None", "Paralelo", "Four Square", "SG Fila Unica", "SG Multiplas Filas", "Outros"}
+                    CMatriz = FORECOURT_LAYOUT
+                Case "PAYMENT_LOCATION"
                     Dim PAYMENT_LOCATION() As String = {"None", "Pump Island", "Sales Office"}
+                    CMatriz = PAYMENT_LOCATION
+                Case "LOTFRONT"
                     Dim LOTFRONTLINE() As String = {"None", "20M or Less", "21-30M", "31-40M", "41-60M", "61-100M", "More than 100M"}
+                    CMatriz = LOTFRONTLINE
+                Case "LOTDEPTH"
                     Dim LOTRIGHTDEPTH() As String = {"None", "Less than 40", "40-80", "81-120M", "121-160", "More than 160"}
+                    CMatriz = LOTRIGHTDEPTH
+                Case "CST_STORE_TYPE"
                     Dim CST_STORE_TYPE() As String = {"None", "C. Store", "Snack Shop", "Stand-Alone"}
+                    CMatriz = CST_STORE_TYPE
 
+                Case "CST_GONDOLAS_SIZE"
                     Dim CST_GONDOLAS_SIZE() As String = {"None", "Small", "Medium", "Large"}
+                    CMatriz = CST_GONDOLAS_SIZE
 
+                Case "WSH_FAC_TYPE"
                     Dim WSH_FAC_TYPE() As String = {"None", "Manual", "Automatic"}
+                    CMatriz = WSH_FAC_TYPE
 
 
             End Select
@@ -346,11 +364,12 @@ Partial Public Class frmOnePAGERHondurasEdit
         Me.BackColor = Color.White
         ' The bitmap matches the tab page's client area. HasMorePages is never set, so the output
         ' is always one page and anything beyond the printable area is cut off.
-        Dim bmap As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
-        TabPage1.DrawToBitmap(bmap, TabPage1.ClientRectangle)
-        ' The image is offset 20 by 20 in the page's graphics units, measured from the top-left
-        ' corner of the page.
-        e.Graphics.DrawImage(bmap, 20, 20)
+        Using bmap As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
+            TabPage1.DrawToBitmap(bmap, TabPage1.ClientRectangle)
+            ' The image is offset 20 by 20 in the page's graphics units, measured from the top-left
+            ' corner of the page.
+            e.Graphics.DrawImage(bmap, 20, 20)
+        End Using
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
