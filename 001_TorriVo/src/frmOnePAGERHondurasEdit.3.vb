@@ -70,6 +70,12 @@ Partial Public Class frmOnePAGERHondurasEdit
     End Sub
 #End Region
 
+    Private Function ParseOrZero(ByVal s As String) As Double
+        Dim d As Double
+        If Double.TryParse(s, d) Then Return d
+        Return 0
+    End Function
+
     Sub setData(ByRef Update_Str As String, ByVal cntl As Object)
 
         If TypeOf (cntl) Is ComboDORVANEX Then
@@ -85,7 +91,7 @@ Partial Public Class frmOnePAGERHondurasEdit
         ElseIf TypeOf (cntl) Is System.Windows.Forms.TextBox Then
 
             If Strings.Left(cntl.Tag, 1) = "#" Then
-                Update_Str += Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(If(IsDBNull(cntl.Text) OrElse cntl.Text.trim = "", 0, Double.Parse(cntl.Text))) & ", "
+                Update_Str += Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(If(IsDBNull(cntl.Text) OrElse cntl.Text.trim = "", 0, ParseOrZero(cntl.Text))) & ", "
             Else
                 Update_Str += cntl.Tag & "=""" & Replace(cntl.Text, """", """""") & """, "
             End If
