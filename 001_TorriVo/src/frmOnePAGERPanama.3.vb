@@ -23,12 +23,13 @@ Partial Public Class frmOnePAGERPanama
         PrintDocument1.DefaultPageSettings.Landscape = False
 
         ' An ID at or below zero falls back to the current station; if that is also unset, the
-        ' message is shown and loading continues with the unset ID.
+        ' message is shown and loading stops.
         If myOutlID <= 0 Then
             If Estacion > 0 Then
                 myOutlID = Estacion
             Else
                 MsgBox("Store Id missing...")
+                Return
             End If
 
         End If
