@@ -294,6 +294,7 @@ Partial Public Class frmOnePAGERPanama
         Panel1.DrawToBitmap(bm, Me.Panel1.ClientRectangle)
         ' The panel image is drawn 20 units in from the top-left corner of the page graphics.
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
 
 
         Me.BackColor = Color.WhiteSmoke
@@ -333,6 +334,7 @@ Partial Public Class frmOnePAGERPanama
         Dim bm As New Bitmap(Me.Panel1.ClientRectangle.Width(), Me.Panel1.ClientRectangle.Height())
         Panel1.DrawToBitmap(bm, Me.Panel1.ClientRectangle)
         e.Graphics.DrawImage(bm, 20, 20)
+        bm.Dispose()
 
 
 
