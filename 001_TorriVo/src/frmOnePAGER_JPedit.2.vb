@@ -107,7 +107,7 @@ Partial Public Class frmOnePAGER_JPedit
                 If TypeOf cntl Is ComboDORVANEX Then
                     combo = cntl
                     combo.Items.Clear()
-                    combo.SelectedIndex = 0
+                    combo.SelectedIndex = -1
                 ElseIf TypeOf cntl Is TextBox Then
                     If Strings.Left(cntl.Tag, 1) = "#" Then
                         cntl.Text() = 0
@@ -186,7 +186,7 @@ Partial Public Class frmOnePAGER_JPedit
             myRadioButton = cntl
             If myRadioButton.Tag <> "" Then
 
-                If Not myRadioButton.Tag.ToString.Substring(0, 1) = "" Then Exit Sub
+                If myRadioButton.Tag.ToString.Substring(0, 1) = "" Then Exit Sub
                 If myRadioButton.Checked = True Then
                     Update_Str = Update_Str & myRadioButton.Tag & "=1" & ", "
                     dr(myRadioButton.Tag) = 1
@@ -223,10 +223,12 @@ Partial Public Class frmOnePAGER_JPedit
             Next
             ' Drops the trailing ", " left by the last setData call, so "Set A=1, B=2, " ends as
             ' "Set A=1, B=2".
-            Update_Str = Update_Str.Substring(0, Update_Str.Length - 2)
-            ' The WHERE clause takes OUTL_ID from dr, so dr must be loaded before saving.
-            Update_Str = Update_Str & " Where OUTL_ID=" & dr("OUTL_ID")
-            BD.QueryUpdate(Update_Str)
+            If Update_Str.EndsWith(", ") Then
+                Update_Str = Update_Str.Substring(0, Update_Str.Length - 2)
+                ' The WHERE clause takes OUTL_ID from dr, so dr must be loaded before saving.
+                Update_Str = Update_Str & " Where OUTL_ID=" & dr("OUTL_ID")
+                BD.QueryUpdate(Update_Str)
+            End If
 
         Next
         Cursor = Cursors.Default
