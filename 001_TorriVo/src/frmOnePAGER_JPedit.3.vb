@@ -79,6 +79,8 @@ Partial Public Class frmOnePAGER_JPedit
                 Query = Query & " Where OUTL_ID=" & iID
                 BD.QueryUpdate(Query)
             Next
+            dt = BD.QueryView("select * from OUTL where OUTL_ID=" & iID)
+            dr = dt.Rows(0)
             NEW_RECORD = False
             MsgBox("Store attributes have been saved")
 
@@ -132,6 +134,7 @@ Partial Public Class frmOnePAGER_JPedit
                 For Each cntl In TabControl1.TabPages(i).Controls
                     If TypeName(cntl) = "GroupBox" Then
                         For Each ctl In cntl.Controls
+                            id = ""
                             If Strings.Left(ctl.Tag, 1) = "#" Then
                                 id = Strings.Right(ctl.Tag, Len(ctl.Tag) - 1).ToString
                             ElseIf ctl.Tag <> Nothing Then
@@ -144,6 +147,7 @@ Partial Public Class frmOnePAGER_JPedit
                         Next
                     Else
 
+                        id = ""
                         If Strings.Left(cntl.Tag, 1) = "#" Then
                             id = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                         ElseIf cntl.Tag <> Nothing Then
