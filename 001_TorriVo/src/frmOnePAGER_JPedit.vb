@@ -100,6 +100,7 @@ Partial Public Class frmOnePAGER_JPedit
         TabPage1.DrawToBitmap(bmp, TabPage1.ClientRectangle)
         ' The snapshot is placed 20 units in from the page's top-left corner.
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         Me.BackColor = color.WhiteSmoke
     End Sub
 
