@@ -111,16 +111,23 @@ Partial Public Class frmGasLat_Edit
 
                         DLookup_Array = DLookup_Array_7
 
+                    Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
                         Dim DLookup_Array_9(2) As String
                         DLookup_Array_9(0) = "None"
                         DLookup_Array_9(1) = "Total"
                         DLookup_Array_9(2) = "Partial"
 
+                        DLookup_Array = DLookup_Array_9
+
+                    Case "NEAR_FAR_CORNER"
                         Dim DLookup_Array_14(2) As String
                         DLookup_Array_14(0) = "None"
                         DLookup_Array_14(1) = "NEAR"
                         DLookup_Array_14(2) = "FAR"
 
+                        DLookup_Array = DLookup_Array_14
+
+                    Case "FORECOURT_LAYOUT", "CNG_LAYOUT"
                         Dim DLookup_Array_16(5) As String
                         DLookup_Array_16(0) = "None"
                         DLookup_Array_16(1) = "Paralelo"
@@ -129,11 +136,17 @@ Partial Public Class frmGasLat_Edit
                         DLookup_Array_16(4) = "SG Multiplas Filas"
                         DLookup_Array_16(5) = "Outros"
 
+                        DLookup_Array = DLookup_Array_16
+
+                    Case "PAYMENT_LOCATION"
                         Dim DLookup_Array_12(2) As String
                         DLookup_Array_12(0) = "None"
                         DLookup_Array_12(1) = "Pump Island"
                         DLookup_Array_12(2) = "Sales Office"
 
+                        DLookup_Array = DLookup_Array_12
+
+                    Case "LOTFRONT", "LOTDEPTH"
                         Dim DLookup_Array_15(6) As String
                         DLookup_Array_15(0) = "None"
                         DLookup_Array_15(1) = "20M or Less"
@@ -143,6 +156,9 @@ Partial Public Class frmGasLat_Edit
                         DLookup_Array_15(5) = "61-100M"
                         DLookup_Array_15(6) = "More than 100M"
 
+                        DLookup_Array = DLookup_Array_15
+
+                    Case "CST_SELLING_AREA"
                         Dim DLookup_Array_2(5) As String
                         DLookup_Array_2(0) = "None"
                         DLookup_Array_2(1) = "Less than 40"
@@ -151,22 +167,33 @@ Partial Public Class frmGasLat_Edit
                         DLookup_Array_2(4) = "121-160"
                         DLookup_Array_2(5) = "More than 160"
 
+                        DLookup_Array = DLookup_Array_2
+
+                    Case "CST_STORE_TYPE"
                         Dim DLookup_Array_13(3) As String
                         DLookup_Array_13(0) = "None"
                         DLookup_Array_13(1) = "C. Store"
                         DLookup_Array_13(2) = "Snack Shop"
                         DLookup_Array_13(3) = "Stand-Alone"
 
+                        DLookup_Array = DLookup_Array_13
+
+                    Case "CST_GONDOLAS_SIZE"
                         Dim DLookup_Array_17(3) As String
                         DLookup_Array_17(0) = "None"
                         DLookup_Array_17(1) = "Small"
                         DLookup_Array_17(2) = "Medium"
                         DLookup_Array_17(3) = "Large"
 
+                        DLookup_Array = DLookup_Array_17
+
+                    Case "WSH_FAC_TYPE"
                         Dim DLookup_Array_20(2) As String
                         DLookup_Array_20(0) = "None"
                         DLookup_Array_20(1) = "Manual"
                         DLookup_Array_20(2) = "Automatic"
+
+                        DLookup_Array = DLookup_Array_20
 
                 End Select
 
@@ -573,6 +600,37 @@ Partial Public Class frmGasLat_Edit
                 DLookup_Array_20(1) = "Manual"
                 DLookup_Array_20(2) = "Automatica"
 
+                Select Case Nombre_Array
+                    Case "TYPE_OF_OPERATION"
+                        DLookup_Array = DLookup_Array_7
+                    Case "TYPE_LOCATION"
+                        DLookup_Array = DLookup_Array_6
+                    Case "HYPERMARKET_TYPE"
+                        DLookup_Array = DLookup_Array_5
+                    Case "SITE_LOCATION"
+                        DLookup_Array = DLookup_Array_9
+                    Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                        DLookup_Array = DLookup_Array_0
+                    Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                        DLookup_Array = DLookup_Array_10
+                    Case "NEAR_FAR_CORNER"
+                        DLookup_Array = DLookup_Array_4
+                    Case "FORECOURT_LAYOUT", "CNG_LAYOUT"
+                        DLookup_Array = DLookup_Array_16
+                    Case "PAYMENT_LOCATION"
+                        DLookup_Array = DLookup_Array_14
+                    Case "LOTFRONT", "LOTDEPTH"
+                        DLookup_Array = DLookup_Array_15
+                    Case "CST_SELLING_AREA"
+                        DLookup_Array = DLookup_Array_17
+                    Case "CST_STORE_TYPE"
+                        DLookup_Array = DLookup_Array_18
+                    Case "CST_GONDOLAS_SIZE"
+                        DLookup_Array = DLookup_Array_19
+                    Case "WSH_FAC_TYPE"
+                        DLookup_Array = DLookup_Array_20
+                End Select
+
         End Select
 
     End Function
@@ -589,6 +647,7 @@ Partial Public Class frmGasLat_Edit
 
         TabPage1.DrawToBitmap(bmp, TabPage1.ClientRectangle)
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
         ' The background is always restored to WhiteSmoke, whatever color the form had before
         ' printing.
         Me.BackColor = Color.WhiteSmoke
