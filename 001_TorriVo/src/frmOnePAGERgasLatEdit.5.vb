@@ -54,7 +54,7 @@ Partial Public Class frmOnePAGERgasLatEdit
         ElseIf TypeOf (cntl) Is RadioButton Then
             myRadioButton = cntl
             If Not myRadioButton.Tag = "" Then
-                If Not myRadioButton.Tag.ToString.Substring(0, 1) = "" Then Exit Sub
+                If myRadioButton.Tag.ToString.Substring(0, 1) = "*" Then Exit Sub
                 If myRadioButton.Checked Then
                     Update_Str &= myRadioButton.Tag & "=1" & ", "
                     dr.Item(myRadioButton.Tag) = 1
@@ -152,11 +152,11 @@ Partial Public Class frmOnePAGERgasLatEdit
                         Update_Str &= " Where OUTL_ID=" & txtOUTL_ID.Text
                         QueryUpdate(Update_Str)
                     Next
+                    MsgBox("Store attributes have been saved")
                 Catch ex As Exception
                     MsgBox(ex.Message)
                 End Try
                 NEW_RECORD = False
-                MsgBox("Store attributes have been saved")
             End If
         Else
             Save_Attributes_to_OUTL()
