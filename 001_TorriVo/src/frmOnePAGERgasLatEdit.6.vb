@@ -20,6 +20,8 @@ Partial Public Class frmOnePAGERgasLatEdit
                                 selTAG = Microsoft.VisualBasic.Right(ctrl.Tag, Len(ctrl.Tag) - 1).ToString
                             ElseIf ctrl.Tag <> vbNullString Then
                                 selTAG = ctrl.Tag
+                            Else
+                                selTAG = vbNullString
                             End If
                             ' The loop keeps going after a match, so if several controls match,
                             ' the last one keeps the focus and its tab stays selected.
@@ -33,6 +35,8 @@ Partial Public Class frmOnePAGERgasLatEdit
                             selTAG = Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                         ElseIf cntl.Tag <> vbNullString Then
                             selTAG = cntl.Tag
+                        Else
+                            selTAG = vbNullString
                         End If
                         If selTAG = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                             TabControl1.SelectedIndex = j
