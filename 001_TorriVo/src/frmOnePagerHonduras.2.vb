@@ -305,13 +305,14 @@ Partial Public Class frmOnePagerHonduras
         ' rather than to whatever colour it had before.
         Me.BackColor = Color.White
         ' The Bitmap constructor throws if the tab's client area has zero width or height.
-        Dim bmp As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
+        Using bmp As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
 
         TabPage1.DrawToBitmap(bmp, TabPage1.ClientRectangle)
 
         ' The offset of 20,20 is in the page's graphics units, which by default are hundredths of
         ' an inch.
         e.Graphics.DrawImage(bmp, 20, 20)
+        End Using
         Me.BackColor = Color.WhiteSmoke
 
     End Sub
