@@ -163,7 +163,9 @@ Partial Public Class frmQuad
         Dim pic As Bitmap
         ' The logo file is looked up by brand name, falling back to the model's default icon when
         ' it is missing.
-        pic = Bitmap.FromFile(DoesImageexist(Logos_Dir & br_name & ".BMP"), True)
+        Using img As Image = Image.FromFile(DoesImageexist(Logos_Dir & br_name & ".BMP"), True)
+            pic = New Bitmap(img)
+        End Using
         myCurve.Symbol.Size = 14
         myCurve.Symbol.Border.IsVisible = False
         myCurve.Symbol.Fill = New ZedGraph.Fill(pic, Drawing2D.WrapMode.Clamp)
@@ -270,7 +272,7 @@ Partial Public Class frmQuad
 
             Dim OpWhereCondit As String = ""
             If Tipo_Operacion.Text <> "ALL" Then
-                OpWhereCondit = " And (VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue & ")"
+                OpWhereCondit = " And (" & If(IS_THIS_AN_AREA Or IS_THIS_A_TACTIC1, "VVSR_TAC", "VVSR") & ".Type_of_Operation=" & Tipo_Operacion.SelectedValue & ")"
             End If
 
             Dim Qry, Qry1 As String
@@ -405,7 +407,7 @@ Partial Public Class frmQuad
                             " and  (VVSR_TAC." & CalcVol & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by VVSR_TAC.OUTL_ID) as tab1) as Avg_Vol," & _
                                 " max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol,  min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol," & _
                                 " count(Max_Vol) as N_Outlt " & _
-                            " from (select sum(Calc_Vol) as Max_Vol , sum(" & CalcVol & ") as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol  " & _
+                            " from (select sum(Calc_Vol) as Max_Vol , sum(Loc_Vol) as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol  " & _
                             " From VVSR_TAC " & _
                             " inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" & myareaID & _
                         "" & _
@@ -415,14 +417,14 @@ Partial Public Class frmQuad
             " and  (VVSR_TAC." & CalcVol & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol," & _
                 " max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol,  min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol," & _
                 " count(Max_Vol) as N_Outlt " & _
-                    " from (select sum(Calc_Vol) as Max_Vol , sum(" & CalcVol & ") as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol  " & _
+                    " from (select sum(Calc_Vol) as Max_Vol , sum(Loc_Vol) as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol  " & _
                     " From VVSR_TAC " & _
                                 " where  Tactic_ID=" & tactic_id1 & " and  ((" & BrandString & ") And (VVSR_TAC." & CalcVol & ">0) And (Ref_Prod=1 or Ref_Prod=2) " & If(Tipo_Operacion.Text = "ALL", ")", ") And VVSR_TAC.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & " " & " group by VVSR_TAC.OUTL_ID) as tab2"
                     Else
                         Sql_Strg = "select (select avg(sum1) as `AVG_VOL` from (select sum(" & CalcVol & ") as sum1 from VVSR where (VVSR." & CalcVol & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol," & _
                                   " max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol,  min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol," & _
                                   " count(Max_Vol) as N_Outlt " & _
-                                      " from (select sum(Calc_Vol) as Max_Vol , sum(" & CalcVol & ") as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol  " & _
+                                      " from (select sum(Calc_Vol) as Max_Vol , sum(Loc_Vol) as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol  " & _
                                       " From VVSR INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID " & _
                                       " where ((" & BrandString & ") And (VVSR." & CalcVol & ">0) And (Ref_Prod=1 or Ref_Prod=2) " & _
                                          If(Tipo_Operacion.Text = "ALL", ")", ") And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & " " & " group by VVSR.OUTL_ID) as tab2"
@@ -652,8 +654,8 @@ Partial Public Class frmQuad
             ' The label sits 2 Y-axis units above its point. At typical volumes this is almost
             ' level with the symbol.
             text = New TextObj(pt.Tag, pt.X, pt.Y + myAlpha, CoordType.AxisXYScale, AlignH.Left, AlignV.Center)
-            ' Drawing behind everything keeps the labels under the logos and lines.
-            text.ZOrder = ZOrder.H_BehindAll
+            ' Drawing behind the curves keeps the labels under the logos and lines.
+            text.ZOrder = ZOrder.E_BehindCurves
             ' Hide the border and the fill
             text.FontSpec.Border.IsVisible = False
             text.FontSpec.Fill.IsVisible = False
@@ -747,7 +749,7 @@ Partial Public Class frmQuad
         If zg1.GraphPane.FindNearestPoint(New PointF(e.X, e.Y), zg1.GraphPane.CurveList, curve, index) Then
             ' The point's tag must convert to an integer outlet ID. Of the Labels choices, only
             ' "ID" puts OUTL_ID into the tag.
-            ItemId = curve(index).Tag
+            If Not Integer.TryParse(Convert.ToString(curve(index).Tag), ItemId) Then Exit Sub
         Else
             Exit Sub
         End If
