@@ -142,7 +142,10 @@ Public Class frmQuad1
             ' If neither the brand logo nor the default image exists, the empty path makes
             ' Image.FromFile throw. The Catch in Matriz_desempeño then ends drawing, and the
             ' remaining brands are skipped.
-            Dim img As Bitmap = Image.FromFile(DoesImageexist(MainModule.Logos_Dir & br_name & ".BMP"), True)
+            Dim img As Bitmap
+            Using fileImg As Image = Image.FromFile(DoesImageexist(MainModule.Logos_Dir & br_name & ".BMP"), True)
+                img = New Bitmap(fileImg)
+            End Using
             ' Here we set the size of the symbols, although we do not use this for image symbol type.
             Lcurve.Symbol.Size = 14
             ' Hide the symbol border
@@ -216,17 +219,17 @@ Public Class frmQuad1
                     Sql_Strg = " (select sum(average)  from ( select avg( " & vol_field_Name & ")  as average from VVSR " &
                               " inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR.OUTL_ID and AREAS_OUTL.AREA_ID=" & myareaID & " " &
                                " where REF_PROD=1 and " & vol_field_Name & " >0 " &
-                               " UNION  select avg( " & vol_field_Name & ") as average from VVSR " &
+                               " UNION ALL select avg( " & vol_field_Name & ") as average from VVSR " &
                                " inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR.OUTL_ID and AREAS_OUTL.AREA_ID=" & myareaID & " " &
                                " where REF_PROD=2 and " & vol_field_Name & " >0) as tab2 ) ;"
                 ElseIf IS_THIS_A_TACTIC1 Then
                     Sql_Strg = " (select sum(average)  from ( select avg( " & vol_field_Name & ")  as average from VVSR_TAC " &
                                " where  Tactic_ID=" & tactic_id1 & " and REF_PROD=1 and " & vol_field_Name & " >0 " &
-                               " UNION  select avg( " & vol_field_Name & ") as average from VVSR_TAC " &
+                               " UNION ALL select avg( " & vol_field_Name & ") as average from VVSR_TAC " &
                                " where  Tactic_ID=" & tactic_id1 & " and REF_PROD=2 and " & vol_field_Name & " >0) as tab2 ) ;"
                 Else
                     Sql_Strg = " (select sum(average)  from ( select avg( " & vol_field_Name & ")  as average from VVSR where REF_PROD=1 and " & vol_field_Name & " >0 " &
-                               " UNION  select avg( " & vol_field_Name & ") as average from VVSR where REF_PROD=2 and " & vol_field_Name & " >0) as tab2 ) ;"
+                               " UNION ALL select avg( " & vol_field_Name & ") as average from VVSR where REF_PROD=2 and " & vol_field_Name & " >0) as tab2 ) ;"
                 End If
             Else
                 If IS_THIS_AN_AREA Then
@@ -266,21 +269,23 @@ Public Class frmQuad1
                         ' For product 5 each outlet's gas and DSL rows are summed into one point.
                         ' Example: Loc_Vol 300 for gas and 200 for DSL plot at x = 500. AVG is the
                         ' mean of those per-outlet sums.
-                        TargetString = "Select VVSR_TAC.OUTL_ID, convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, " &
+                        TargetString = "Select VVSR_TAC.OUTL_ID, OUTL.CLIENT_ID, convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, " &
                                         "sum(" + vol_field_Name + ") As Calc_Vol1,  sum(Loc_Vol) as Loc_Vol," &
                                         "(select avg(sum1) from (select sum(Loc_Vol) as sum1 from VVSR_TAC " &
                                         " inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" & myareaID &
                                         " where  Tactic_ID=0 and (Ref_Prod=1 or Ref_Prod=2) group by VVSR_TAC.OUTL_ID) as tab1) as`AVG`, VVSR_TAC.OUTL_NAME " &
                                         " From VVSR_TAC " &
                                         " inner join AREAS_OUTL on AREAS_OUTL.OUTL_ID=VVSR_TAC.OUTL_ID and AREAS_OUTL.AREA_ID=" & myareaID &
-                                        " WHERE  Tactic_ID=0 and ((VVSR_TAC.`BR_NAME`=""" & SqlText(dt.Rows(k)(0)) & """) And (VVSR_TAC." & vol_field_Name & ">0) " & strTipoOperacion & " And (VVSR_TAC.Ref_Prod=1 or VVSR_TAC.Ref_Prod=2)) group by VVSR_TAC.OUTL_ID, `AVG`, OUTL_NAME;"
+                                        " LEFT JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " &
+                                        " WHERE  Tactic_ID=0 and ((VVSR_TAC.`BR_NAME`=""" & SqlText(dt.Rows(k)(0)) & """) And (VVSR_TAC." & vol_field_Name & ">0) " & strTipoOperacion & " And (VVSR_TAC.Ref_Prod=1 or VVSR_TAC.Ref_Prod=2)) group by VVSR_TAC.OUTL_ID, `AVG`, VVSR_TAC.OUTL_NAME;"
                     ElseIf IS_THIS_A_TACTIC1 Then
-                        TargetString = "Select VVSR_TAC.OUTL_ID, convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, " &
+                        TargetString = "Select VVSR_TAC.OUTL_ID, OUTL.CLIENT_ID, convert(concat(VVSR_TAC.OUTL_ID, ' ',VVSR_TAC.OUTL_NAME), char) as OUTL_lbl, " &
                                          "sum(" + vol_field_Name + ") As Calc_Vol1,  sum(Loc_Vol) as Loc_Vol," &
                                          "(select avg(sum1) from (select sum(Loc_Vol) as sum1 from VVSR_TAC" &
                                          " where  Tactic_ID=" & tactic_id1 & " and (Ref_Prod=1 or Ref_Prod=2) group by VVSR_TAC.OUTL_ID) as tab1) as`AVG`, VVSR_TAC.OUTL_NAME " &
                                          " From VVSR_TAC " &
-                                         " WHERE  Tactic_ID=" & tactic_id1 & " and ((VVSR_TAC.`BR_NAME`=""" & SqlText(dt.Rows(k)(0)) & """) And (VVSR_TAC." & vol_field_Name & ">0) " & strTipoOperacion & " And (VVSR_TAC.Ref_Prod=1 or VVSR_TAC.Ref_Prod=2)) group by OUTL_ID, `AVG`, OUTL_NAME;"
+                                         " LEFT JOIN OUTL ON VVSR_TAC.OUTL_ID = OUTL.OUTL_ID " &
+                                         " WHERE  Tactic_ID=" & tactic_id1 & " and ((VVSR_TAC.`BR_NAME`=""" & SqlText(dt.Rows(k)(0)) & """) And (VVSR_TAC." & vol_field_Name & ">0) " & strTipoOperacion & " And (VVSR_TAC.Ref_Prod=1 or VVSR_TAC.Ref_Prod=2)) group by VVSR_TAC.OUTL_ID, `AVG`, VVSR_TAC.OUTL_NAME;"
                     Else
                         TargetString = "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " &
                                        "sum(" + vol_field_Name + ") As Calc_Vol1,  sum(Loc_Vol) as Loc_Vol," &
@@ -355,7 +360,7 @@ Public Class frmQuad1
                     ElseIf IS_THIS_A_TACTIC1 Then
                         Sql_Strg = "select max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol, " & _
                         " min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, count(Max_Vol) as N_Outlt " & _
-                        " from (select sum(Calc_Vol) as Max_Vol , sum(" + vol_field_Name + ") as Max_LVol, " & _
+                        " from (select sum(" + vol_field_Name + ") as Max_Vol , sum(Loc_Vol) as Max_LVol, " & _
                         " sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol   From VVSR_TAC " & _
                         " where  Tactic_ID=" & tactic_id1 & " and  ((" & BrandString & _
                         ") And (VVSR_TAC." + vol_field_Name + ">0) And " & _
@@ -364,7 +369,7 @@ Public Class frmQuad1
                     Else
                         Sql_Strg = "select max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol, " & _
                         " min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, count(Max_Vol) as N_Outlt " & _
-                        " from (select sum(Calc_Vol) as Max_Vol , sum(" + vol_field_Name + ") as Max_LVol, " & _
+                        " from (select sum(" + vol_field_Name + ") as Max_Vol , sum(Loc_Vol) as Max_LVol, " & _
                         " sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol   From VVSR " & _
                         "INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID " & _
                         " where ((" & BrandString & _
