@@ -218,7 +218,7 @@ Public Class frmQuadTM_Tactic1
 
 
             Dim filter As String = ""
-            If Tipo_Operacion.Text <> "ALL" Then filter = " And (VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue & ")"
+            If Tipo_Operacion.Text <> "ALL" Then filter = " And (VVSR_TAC.Type_of_Operation=" & Tipo_Operacion.SelectedValue & ")"
 
             If cboProducto.SelectedValue = 5 Then 'para GAS + DSL
                 myDatareader = queryDataTable("Select Distinct `p1_BR_NAME` From OUTL Where type_of_operation<5 and JEFE_ZONA_ID= " & Me.cboTM.SelectedValue)
@@ -246,7 +246,7 @@ Public Class frmQuadTM_Tactic1
                      " and (o1.TYPE_OF_OPERATION<5) and (JEFE_ZONA_ID=" & Me.cboTM.SelectedValue & ")" & _
                      " And (VVSR_TAC.BR_NAME=""" _
                      & myDatareader.Rows(i).Item(0) & """) " & _
-                     " And (TACTIC_ID=" & myTacID & ") " & _
+                     " And (TACTIC_ID=" & myTacID & ") " & filter & _
                      " Group by VVSR_TAC.OUTL_ID ;"
 
                     createCurve(myDatareader.Rows(i).Item(0), mySelect, Color.Blue)
@@ -259,6 +259,7 @@ Public Class frmQuadTM_Tactic1
 
                 myDatareader = queryDataTable(sql2)
 
+                For i = 0 To myDatareader.Rows.Count - 1
                 Dim mySelect As String = _
                                "Select VVSR.OUTL_ID ,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & avgField & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, " & _
                                "((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, " & _
@@ -271,6 +272,7 @@ Public Class frmQuadTM_Tactic1
                                If(Me.Tipo_Operacion.Text = "ALL", " And VVSR.Type_of_Operation<3", " And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & ";"
 
                 createCurve(myDatareader.Rows(i).Item(0), mySelect, Color.Blue)
+                Next
 
 
                 Dim sql3 As String = "Select Distinct `p1_BR_NAME` From OUTL Where  type_of_operation=3 and JEFE_ZONA_ID= " & Me.cboTM.SelectedValue & " and p" & cboProducto.SelectedValue & "_offr_ans=1"
@@ -280,6 +282,7 @@ Public Class frmQuadTM_Tactic1
 
                 ' Black curve is operation type 3 when "ALL" is chosen. With a specific type, this
                 ' query uses the same type as the blue one.
+                For i = 0 To myDatareader.Rows.Count - 1
                 Dim mySelect3 As String = _
                                 "Select VVSR.OUTL_ID,OUTL.CLIENT_ID, VVSR.OUTL_NAME, convert(concat(VVSR.OUTL_ID, ' ',VVSR.OUTL_NAME), char) as OUTL_lbl, " & avgField & " As Calc_Vol1, Loc_Vol, VVSR.Fac_SCR, " & _
                     "((Select avg(Loc_Vol) from VVSR  where Ref_Prod=" & cboProducto.SelectedValue & ")) as`AVG`, " & _
@@ -292,6 +295,7 @@ Public Class frmQuadTM_Tactic1
                             If(Me.Tipo_Operacion.Text = "ALL", " And VVSR.Type_of_Operation=3", " And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & ";"
 
                 createCurve(myDatareader.Rows(i).Item(0), mySelect3, Color.Black)
+                Next
             End If
                 Dim dTable4avgs As DataTable
                 Dim myRow1 As DataRow
@@ -307,7 +311,7 @@ Public Class frmQuadTM_Tactic1
                     ' outlet.
                     Sql_Strg = "select (select avg(sum1) as `AVG_VOL` from (select sum(" & avgField & ") as sum1 from VVSR where (VVSR." & avgField & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol, max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol, " & _
                         " min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, count(Max_Vol) as N_Outlt  from (select" & _
-                        " sum(Calc_Vol) as Max_Vol , sum(" & avgField & ") as Max_LVol, " & _
+                        " sum(Calc_Vol) as Max_Vol , sum(Loc_Vol) as Max_LVol, " & _
                         " sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol  " & _
                         " From VVSR INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID " & _
                         " where  " & _
@@ -607,6 +611,7 @@ Public Class frmQuadTM_Tactic1
                 ' Tag is only an OUTL_ID when the Label combo is on "ID". With "Name" or "ID &
                 ' Name", CInt fails and the outer Catch silently ends the click. Reference-line
                 ' points carry no tag, and CInt(Nothing) yields 0, so OUTL_ID 0 is looked up.
+                If Me.Labels.Text = "Client ID" Then Exit Sub
                 outl_id = CInt(pt.Tag)
             Else
                 Exit Sub
