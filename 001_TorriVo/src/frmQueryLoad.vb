@@ -43,10 +43,10 @@ Public Class frmQueryLoad
                 MsgBox("please select at one")
                 Exit Sub
             End If
-            ' Quotes are doubled so a name containing an apostrophe stays one literal. Under LIKE,
-            ' a name containing % or _ can match other names too; only the first row returned is
+            ' Quotes are doubled so a name containing an apostrophe stays one literal. The name is
+            ' compared exactly; only the first row returned is
             ' used.
-            Dim d As DataTable = BD.QueryView("select ID from QUERIES where Name like'" & ListBox1.SelectedItem.ToString.Replace("'", "''") & "'")
+            Dim d As DataTable = BD.QueryView("select ID from QUERIES where Name ='" & ListBox1.SelectedItem.ToString.Replace("'", "''") & "'")
             If d.Rows.Count > 0 Then
                 LoadQueryID = d.Rows(0).Item(0)
             Else
@@ -57,6 +57,7 @@ Public Class frmQueryLoad
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
         Catch x As Exception
+            MsgBox(x.Message)
         End Try
     End Sub
 
