@@ -245,8 +245,9 @@ Partial Public Class frmRO_JP
 
           Case TypeOf cntl Is ComboDORVANEX
             combo = cntl
+            combo.DataSource = Nothing
             combo.Items.Clear()
-            combo.SelectedIndex = 0
+            combo.SelectedIndex = -1
 
           Case TypeOf cntl Is TextBox
             ' A Tag starting with "#" marks a numeric field, which is reset to 0 instead of
