@@ -21,7 +21,7 @@ Partial Public Class frmRO_JP
                                 Dim nt As ComboBox
                                 nt = ctr
                                 SQL = SQL & nt.Tag & ","
-                                SQL2 = SQL2 & Chr(34) & nt.Text & Chr(34) & ","
+                                SQL2 = SQL2 & Chr(34) & Replace(nt.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ","
                             ElseIf TypeOf ctr Is TextBox Then
                                 If Strings.Left(ctr.Tag, 1) = "#" Then
                                     If ctr.Text.Length = 0 Then ctr.Text = 0
@@ -29,7 +29,7 @@ Partial Public Class frmRO_JP
                                     SQL2 = SQL2 & Double.Parse(ctr.Text) & ","
                                 Else
                                     SQL = SQL & ctr.Tag & ","
-                                    SQL2 = SQL2 & Chr(34) & ctr.Text & Chr(34) & ","
+                                    SQL2 = SQL2 & Chr(34) & Replace(ctr.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ","
                                 End If
                             ElseIf TypeOf ctr Is CheckBox Then
                                 myCheckbox = ctr
@@ -63,7 +63,7 @@ Partial Public Class frmRO_JP
                             Dim nt As ComboBox
                             nt = cntl
                             SQL = SQL & nt.Tag & ","
-                            SQL2 = SQL2 & Chr(34) & nt.Text & Chr(34) & ","
+                            SQL2 = SQL2 & Chr(34) & Replace(nt.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ","
                         ElseIf TypeOf cntl Is TextBox Then
                             If Strings.Left(cntl.Tag, 1) = "#" Then
                                 If cntl.Text.Length = 0 Then cntl.Text = 0
@@ -71,7 +71,7 @@ Partial Public Class frmRO_JP
                                 SQL2 = SQL2 & Double.Parse(cntl.Text) & ","
                             Else
                                 SQL = SQL & cntl.Tag & ","
-                                SQL2 = SQL2 & Chr(34) & cntl.Text & Chr(34) & ","
+                                SQL2 = SQL2 & Chr(34) & Replace(cntl.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ","
                             End If
                         ElseIf TypeOf cntl Is CheckBox Then
                             myCheckbox = cntl
@@ -130,11 +130,11 @@ Partial Public Class frmRO_JP
             Str = "Create a New Template"
             o = "NewName"
             o = InputBox(sql, Str, o)
-            If BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & o & "'").Rows.Count > 0 Then
+            If BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & Replace(CStr(o), "'", "''") & "'").Rows.Count > 0 Then
                 dr = New DialogResult
                 dr = System.Windows.Forms.MessageBox.Show(Me, "Template Exist.  Do you want to replace it?  ", "Creating...", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                 If dr = System.Windows.Forms.DialogResult.Yes Then
-                    BD.QueryDelete("Delete from OUTL_TEMPLATE Where Plantilla_NAME='" & o & "'")
+                    BD.QueryDelete("Delete from OUTL_TEMPLATE Where Plantilla_NAME='" & Replace(CStr(o), "'", "''") & "'")
                 Else
                     MsgBox("Template creation was not completed.")
                     Return
@@ -142,7 +142,7 @@ Partial Public Class frmRO_JP
             End If
 
             Me.Cursor = Cursors.WaitCursor
-            sql = "replace into OUTL_TEMPLATE (Plantilla_NAME) Values ('" & o & "');"
+            sql = "replace into OUTL_TEMPLATE (Plantilla_NAME) Values ('" & Replace(CStr(o), "'", "''") & "');"
             BD.QueryInsert(sql)
 
             Dim strSQL As String = ""
@@ -166,7 +166,7 @@ Partial Public Class frmRO_JP
                     End If
                 Next
                 strSQL = strSQL.Substring(0, strSQL.Length - 2)
-                strSQL = strSQL & " Where Plantilla_NAME=" & Chr(34) & o & Chr(34) & ";"
+                strSQL = strSQL & " Where Plantilla_NAME=" & Chr(34) & Replace(CStr(o), Chr(34), Chr(34) & Chr(34)) & Chr(34) & ";"
 
                 BD.QueryUpdate(strSQL)
 
@@ -191,7 +191,7 @@ Partial Public Class frmRO_JP
 
             Me.Cursor = Cursors.WaitCursor
 
-            dTable = BD.queryDataTable("SELECT * from OUTL_TEMPLATE Where PLantilla_Name=" & Chr(34) & cbo_Templates.Text & Chr(34) & ";")
+            dTable = BD.queryDataTable("SELECT * from OUTL_TEMPLATE Where PLantilla_Name=" & Chr(34) & Replace(cbo_Templates.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ";")
             dRow = dTable.Rows(0)
 
             For Each column As DataColumn In dTable.Columns
