@@ -82,7 +82,13 @@ Partial Public Class frmRO_JP
             loginCredentials = CredentialCache.DefaultCredentials
             wc.Proxy.Credentials = loginCredentials
             Dim client As New TranslatorService1.LanguageServiceClient()
-            translatedText = client.Translate(BingAppId, TextBox73.Text, fromlanguage, tolanguage)
+            Try
+                translatedText = client.Translate(BingAppId, TextBox73.Text, fromlanguage, tolanguage)
+                client.Close()
+            Catch
+                client.Abort()
+                Throw
+            End Try
         Catch ex As Exception
             ' A failure here is reported, but the second service still runs and the first result
             ' shows empty.
