@@ -82,7 +82,7 @@ Partial Public Class frmRO_JP_Edit
                         ElseIf TypeName(Ctl) = "TextBox" Then
                             ' The same leading "#" that getData strips off the tag puts digit-only
                             ' input on this box.
-                            If Ctl.Tag.StartsWith("#") Then AddHandler Ctl.KeyPress, AddressOf EventKeyPress
+                            If Ctl.Tag IsNot Nothing AndAlso Ctl.Tag.StartsWith("#") Then AddHandler Ctl.KeyPress, AddressOf EventKeyPress
                         End If
                     Next
                 Else
@@ -95,7 +95,7 @@ Partial Public Class frmRO_JP_Edit
                             MsgBox(z.Message)
                         End Try
                     ElseIf TypeName(ctrl) = "TextBox" Then
-                        If ctrl.Tag.StartsWith("#") Then AddHandler ctrl.KeyPress, AddressOf EventKeyPress
+                        If ctrl.Tag IsNot Nothing AndAlso ctrl.Tag.StartsWith("#") Then AddHandler ctrl.KeyPress, AddressOf EventKeyPress
                     End If
                 End If
             Next
