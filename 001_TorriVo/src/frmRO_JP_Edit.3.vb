@@ -147,6 +147,7 @@ Partial Public Class frmRO_JP_Edit
         ' The image is drawn unscaled at a fixed offset, so a tab page larger than the printable
         ' area is cut off. HasMorePages is never set, so one page prints.
         e.Graphics.DrawImage(b, 20, 20)
+        b.Dispose()
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
@@ -251,7 +252,7 @@ Partial Public Class frmRO_JP_Edit
                 If TypeOf cntl Is ComboDORVANEX Then
                     combo = DirectCast(cntl, ComboDORVANEX)
                     combo.Items.Clear()
-                    combo.SelectedIndex = 0
+                    combo.SelectedIndex = -1
 
                 ElseIf TypeOf cntl Is TextBox Then
                     If Strings.Left(cntl.Tag, 1) = "#" Then
@@ -270,7 +271,7 @@ Partial Public Class frmRO_JP_Edit
             Next
         Next
 
-        ' dr must already hold the outlet row, or this line throws.
-        Me.Text = "STORE ATRIBUTES: " & dr("OUTL_ID") & " / " & dr("Outl_Name")
+        ' The title is set only once dr holds the outlet row.
+        If dr IsNot Nothing Then Me.Text = "STORE ATRIBUTES: " & dr("OUTL_ID") & " / " & dr("Outl_Name")
     End Sub
 End Class
