@@ -35,8 +35,8 @@ Partial Public Class frmRO_JP_Edit
 
         ElseIf TypeOf cntl Is TextBox Then
             If Strings.Left(cntl.Tag, 1) = "#" Then 'si el TEXTBOX comienza con "#" se le quita para usarlo en el Update
-                Update_Str &= Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, cntl.Text)) & ", "
-                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, cntl.Text))
+                Update_Str &= Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "" Or Not IsNumeric(cntl.Text), 0, cntl.Text)) & ", "
+                dr(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "" Or Not IsNumeric(cntl.Text), 0, cntl.Text))
             Else
                 Update_Str &= cntl.Tag & "=" & Chr(34) & Replace(cntl.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ", "
                 dr(cntl.Tag) = cntl.Text
