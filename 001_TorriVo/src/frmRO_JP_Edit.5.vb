@@ -56,15 +56,17 @@ Partial Public Class frmRO_JP_Edit
         Dim myDestination As String = "en"
         Dim myTranslation_Bing As String = ""
         Dim myTranslation_Google As String = ""
+        Dim globalConf As TorriVo.TranslatorService1.LanguageServiceClient = Nothing
 
         Try
             ' The proxy uses the logged-in Windows user's credentials.
             netCred = System.Net.CredentialCache.DefaultCredentials
             wc.Proxy.Credentials = netCred
 
-            Dim globalConf As New TorriVo.TranslatorService1.LanguageServiceClient
+            globalConf = New TorriVo.TranslatorService1.LanguageServiceClient
 
             myTranslation_Bing = globalConf.Translate(BingAppId, TextBox73.Text, mySource, myDestination)
+            globalConf.Close()
 
 
         Catch ex As Exception
@@ -72,6 +74,9 @@ Partial Public Class frmRO_JP_Edit
             ' stays empty. The Google request below still runs.
             MessageBox.Show(String.Format("{0}{1}{2}.{3}", ex.Message, vbCrLf, System.Reflection.MethodInfo.GetCurrentMethod.ReflectedType, System.Reflection.MethodInfo.GetCurrentMethod.Name), "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
+            If globalConf IsNot Nothing Then
+                globalConf.Abort()
+            End If
             If wc IsNot Nothing Then
                 wc.Dispose()
                 wc = Nothing
