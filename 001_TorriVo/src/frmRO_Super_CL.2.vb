@@ -74,9 +74,10 @@ Partial Public Class frmRO_Super_CL
 
     Private Sub PrintDocument1_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         Me.BackColor = Color.White
-        Dim x As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
-        TabPage1.DrawToBitmap(x, TabPage1.ClientRectangle)
-        e.Graphics.DrawImage(x, 20, 20)
+        Using x As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
+            TabPage1.DrawToBitmap(x, TabPage1.ClientRectangle)
+            e.Graphics.DrawImage(x, 20, 20)
+        End Using
         Me.BackColor = Color.WhiteSmoke
     End Sub
 
@@ -172,7 +173,9 @@ Partial Public Class frmRO_Super_CL
                 If cntl.Text.Length = 0 Then
                     cntl.Text = 0
                 End If
-                Update_Str &= Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Double.Parse(cntl.Text))) & ", "
+                Dim parsedValue As Double = 0
+                Double.TryParse(CStr(cntl.Text), parsedValue)
+                Update_Str &= Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, parsedValue)) & ", "
             Else
                 Update_Str &= cntl.Tag & "=""" & CStr(cntl.Text).Replace("""", """""") & """, "
             End If
@@ -189,7 +192,7 @@ Partial Public Class frmRO_Super_CL
         ElseIf TypeOf cntl Is RadioButton Then
             myRadioButton = cntl
             If myRadioButton.Tag <> "" Then
-                If myRadioButton.Tag.ToString.Substring(0, 1) = "" Then
+                If myRadioButton.Tag.ToString.Substring(0, 1) <> "" Then
                     If myRadioButton.Checked Then
                         Update_Str &= myRadioButton.Tag & "=1" & ", "
                     Else
@@ -260,6 +263,10 @@ Partial Public Class frmRO_Super_CL
     End Sub
 
     Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save.Click
+        If Me.txtOUTL_ID.Text.Length = 0 Then
+            MsgBox("El Numero de Tiendas no puede estar vacio")
+            Exit Sub
+        End If
         Try
             Dim CheckNewOutlID As Integer = CInt(Me.txtOUTL_ID.Text)
         Catch ex As Exception
@@ -288,9 +295,10 @@ Partial Public Class frmRO_Super_CL
         IS_THIS_A_TACTIC = True
         If Tipo_Tactica.SelectedIndex > 0 Then
             Tipo_de_Tactica = CStr(Tipo_Tactica.SelectedIndex)
-            Dim f As New Save_Tac_Frm
-            f.setOutl(myOutlID)
-            f.ShowDialog(Me)
+            Using f As New Save_Tac_Frm
+                f.setOutl(myOutlID)
+                f.ShowDialog(Me)
+            End Using
             If NB_Cancel_Early Then Exit Sub
             If Tactic_File_Name <> "" Then
                 Create_Alter_EDS()
