@@ -23,6 +23,15 @@ Partial Public Class frmRO_Super_CL
         Return Replace(s, "'", "''")
     End Function
 
+    ''' <summary>
+    ''' Reads a numeric text box value. Empty or non-numeric text gives 0.
+    ''' </summary>
+    Private Function Numero_SQL(ByVal s As String) As Double
+        Dim d As Double = 0
+        If Not Double.TryParse(s, d) Then d = 0
+        Return d
+    End Function
+
     Private Sub Create_Alter_EDS()
 
 
@@ -54,11 +63,10 @@ Partial Public Class frmRO_Super_CL
                         ElseIf TypeOf childCntl Is TextBox Then
                             ' A tag starting with "#" marks a numeric column. The prefix is
                             ' stripped to give the column name, and the value is written unquoted.
-                            ' Double.Parse throws on empty or non-numeric text, and nothing in
-                            ' this routine catches that.
+                            ' Empty or non-numeric text is written as 0.
                             If Strings.Left(childCntl.Tag, 1) = "#" Then
                                 sInsert = sInsert & Strings.Right(childCntl.Tag, Len(childCntl.Tag) - 1) & ","
-                                sInsert2 = sInsert2 & Double.Parse(childCntl.Text) & ","
+                                sInsert2 = sInsert2 & Numero_SQL(childCntl.Text) & ","
                             Else
                                 sInsert = sInsert & childCntl.Tag & ","
                                 sInsert2 = sInsert2 & "'" & Texto_SQL(childCntl.Text) & "',"
@@ -115,7 +123,7 @@ Partial Public Class frmRO_Super_CL
                 ElseIf TypeOf cntl Is TextBox Then
                     If Strings.Left(cntl.Tag, 1) = "#" Then
                         sInsert = sInsert & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & ","
-                        sInsert2 = sInsert2 & Double.Parse(cntl.Text) & ","
+                        sInsert2 = sInsert2 & Numero_SQL(cntl.Text) & ","
                     Else
                         sInsert = sInsert & cntl.Tag & ","
                         sInsert2 = sInsert2 & "'" & Texto_SQL(cntl.Text) & "',"
