@@ -20,7 +20,7 @@ Public Class frmTacCompare
         cboTactic1.DropDownHeight = 300
 
         FillComboBox(cboProduct, BD.queryDataTable("Select Ref_Prod, Abreviacion From PRODS Where Modeled=1"), False, "")
-        cboTactic2.SelectedValue = ActiveProduct
+        cboProduct.SelectedValue = ActiveProduct
         ToolTip1.ShowAlways = True
         ' Set up ToolTip parameters
         ToolTip1.ReshowDelay = 10
@@ -136,7 +136,7 @@ Public Class frmTacCompare
         ' The compared tactic gets the same pooled, per-outlet calculation as the base, under
         ' mytacticid.
         If cboProduct.SelectedValue = 5 Then    'Criar Planeadas
-            SQLq = "Insert INTO Brand_TAC (`BR_NAME`,`Ref_Prod`,`Avg_Vol`,`Total_Vol`,`N_Sites`, `Mkt_Tot_Vol`,`Mkt_N_Sites`,`MS`, `OS`,`Mkt_Efft`) " &
+            SQLq = "Insert INTO Brand_TAC (`BR_NAME`,`Ref_Prod`,`Avg_Vol`,`Total_Vol`,`N_Sites`, `Mkt_Tot_Vol`,`Mkt_N_Sites`,`OS`, `MS`,`Mkt_Efft`) " &
                        "  Select GAS_DSL.BR_Name, 5, Avg(GAS_DSL.CALC_AFT_CIERRE) As Avg_Vol," &
                    " Sum(GAS_DSL.CALC_AFT_CIERRE) As Total_Vol, Count(GAS_DSL.CALC_AFT_CIERRE) As N_SITES," &
                    " (Select Sum(VVSR_TAC.CALC_AFT_CIERRE) As CALC_AFT_CIERRE" &
@@ -171,9 +171,9 @@ Public Class frmTacCompare
                    " Count(VVSR_TAC.CALC_AFT_CIERRE) AS N_Sites, " &
                    " (select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ") AND TACTIC_ID=" & mytacticid & ") AS Mkt_Tot_Vol," &
                    " (select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ") AS Mkt_N_Sites,  " &
-                   " Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1)AND TACTIC_ID=" & mytacticid & ")*100 AS MS,  " &
+                   " Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ")*100 AS MS,  " &
                    " Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ")*100 AS OS,  " &
-                   " (Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & "))/(Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1)AND TACTIC_ID=" & mytacticid & ")) AS ME  " &
+                   " (Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & "))/(Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ")) AS ME  " &
                    " FROM(VVSR_TAC) WHERE( ((VVSR_TAC.CALC_AFT_CIERRE) > 0) And((VVSR_TAC.Ref_Prod) = " & cboProduct.SelectedValue & ") AND TACTIC_ID=" & mytacticid & ")" &
                    " GROUP BY VVSR_TAC.BR_Name, VVSR_TAC.Ref_Prod  " &
                    " ORDER BY VVSR_TAC.Ref_Prod;"
@@ -622,10 +622,10 @@ Public Class frmTacCompare
         VisibleRows = If(DataGridView1.RowCount > 35, 35, DataGridView1.RowCount)
 
         ' Height covers at most 35 rows plus the header; 10 rows of 22 px give 220 + 35 = 255. The
-        ' next line adds the grid's X offset and 80 more.
+        ' next line adds the grid's Y offset and 80 more.
         MyHeight = VisibleRows * DataGridView1.RowTemplate.Height + DataGridView1.ColumnHeadersHeight
 
-        Me.Height = MyHeight + DataGridView1.Location.X + 80
+        Me.Height = MyHeight + DataGridView1.Location.Y + 80
 
         dsTemp1.Dispose()
     End Sub
@@ -710,6 +710,7 @@ Public Class frmTacCompare
         Dim g As Graphics = Me.CreateGraphics
         Dim sizer As Drawing.Size = Me.Size
         ' Create a Bitmap object of the forms dimensions.  Set the object  to an arbitrary size.
+        If formImage IsNot Nothing Then formImage.Dispose()
         formImage = New Bitmap(sizer.Width - 53, sizer.Height - 95, g)
         ' Creates a Graphics instance from the bitmap, formImage.
         Dim tg As Graphics = Graphics.FromImage(formImage)
@@ -731,6 +732,8 @@ Public Class frmTacCompare
 
         g.ReleaseHdc(dcTo)
         tg.ReleaseHdc(dcFrom)
+        tg.Dispose()
+        g.Dispose()
 
     End Sub
 
