@@ -33,6 +33,6 @@ Public Class frmTacticChangeFolder
         ' for a real folder name.
         If TypeOf cboFolder.SelectedValue Is DataRowView Then Exit Sub
         Call FillComboBox(cboSubfolder, BD.QueryView("select distinct Level2, Level2 from TACTIC where " & _
-                 " TACTIC_ID>0 AND Level1 like '" & Replace(Convert.ToString(cboFolder.SelectedValue), "'", "''") & "' and level2 <> '' order by Level2"), True, "")
+                 " TACTIC_ID>0 AND Level1 = '" & Replace(Convert.ToString(cboFolder.SelectedValue), "'", "''") & "' and level2 <> '' order by Level2"), True, "")
     End Sub
 End Class
