@@ -177,8 +177,9 @@ Public Class frmTraffic
             If txtTerritorio.Text.Trim.Length = 0 Then txtTerritorio.Text = 0
 
             ' These values go into the SQL unquoted, so each one must parse as a number.
+            Dim parsedNum As Double
             For Each numBox As TextBox In {txtOrder, txtGas, txtDSL, txtGNV, txtTerritorio}
-                If Not IsNumeric(numBox.Text) Then MsgBox("please enter a number") : Exit Sub
+                If Not Double.TryParse(numBox.Text, Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, parsedNum) Then MsgBox("please enter a number") : Exit Sub
             Next
 
             Dim SiteID2, SiteID3, PrimSec2, PrimSec3 As String
@@ -232,7 +233,7 @@ Public Class frmTraffic
                 Dim ID As Integer = NZ(BD.QueryView("select max(ID) from FLUJOS").Rows(0)(0), 0) + 1
                 Dim TrafficID As Integer = NZ(BD.QueryView("select max(TrafficID) from FLUJOS").Rows(0)(0), 0) + 1
 
-                BD.QueryInsert("insert into FLUJOS(ID,TrafficID, Nombre_OUTL,LongX,LatiY,StreetName,SiteID_1,PrimSec_1,SiteID_2,PrimSec_2,SiteID_3,PrimSec_3, GASOLINE_TRAFFIC, GNV_TRAFFIC, DIESEL_TRAFFIC,TYPE_OF_COUNT) values (" & ID & "," & TrafficID & ", '" & SqlText(Outl_name(cboSite1.SelectedIndex)) & "'," & lon & "," & lat & ",'" & SqlText(txtStreet.Text) & "'," & OUTL(cboSite1.SelectedIndex) & "," & cboPrimSec1.SelectedIndex + 1 & "," & SiteID2 & "," & PrimSec2 & "," & SiteID3 & "," & PrimSec3 & "," & txtGas.Text & "," & txtGNV.Text & "," & txtDSL.Text & "," & ComboDORVANEX1.SelectedIndex & ")")
+                BD.QueryInsert("insert into FLUJOS(ID,TrafficID, Nombre_OUTL,LongX,LatiY,StreetName,SiteID_1,PrimSec_1,SiteID_2,PrimSec_2,SiteID_3,PrimSec_3, GASOLINE_TRAFFIC, GNV_TRAFFIC, DIESEL_TRAFFIC,TYPE_OF_COUNT,TC_Territory,TC_Order) values (" & ID & "," & TrafficID & ", '" & SqlText(Outl_name(cboSite1.SelectedIndex)) & "'," & lon & "," & lat & ",'" & SqlText(txtStreet.Text) & "'," & OUTL(cboSite1.SelectedIndex) & "," & cboPrimSec1.SelectedIndex + 1 & "," & SiteID2 & "," & PrimSec2 & "," & SiteID3 & "," & PrimSec3 & "," & txtGas.Text & "," & txtGNV.Text & "," & txtDSL.Text & "," & ComboDORVANEX1.SelectedIndex & "," & txtTerritorio.Text & "," & txtOrder.Text & ")")
             End If
 
             Me.Close()
