@@ -56,9 +56,9 @@ Partial Public Class frmViewTactic
         End If
 
         ToolTip1.ShowAlways = True
-        ToolTip1.ReshowDelay = 10
         ' AutomaticDelay 100 gives a 100 ms initial delay and keeps the tooltip up for 1000 ms.
         ToolTip1.AutomaticDelay = 100
+        ToolTip1.ReshowDelay = 10
 
         ToolTip1.SetToolTip(Button1, "Refresh Report")
         ToolTip1.SetToolTip(Button2, "Copy to Clipboard")
