@@ -120,9 +120,14 @@ Partial Public Class frmViewTactic
                     newRow("Price Vol") = kRow("PRICE_Vol")
                     newRow("Oper Vol") = kRow("OPER_Vol")
                     newRow("Calc Vol") = kRow("CALC_Vol")
+                    If Daily_Vol.Checked = True Then
+                        For Each volCol As String In New String() {"Loc Vol", "Fac Vol", "Brand Vol", "Price Vol", "Oper Vol", "Calc Vol"}
+                            If Not IsDBNull(newRow(volCol)) Then newRow(volCol) = Math.Round(CDbl(newRow(volCol)) / 365, 0)
+                        Next
+                    End If
                     ' NZ turns a null Diff into 0 before rounding. ABS_Delta must be filled here,
                     ' or these rows have no key for the sort below.
-                    newRow("ABS_Delta") = IIf(NZ(kRow("Diff"), 0) < 1, Math.Round(NZ(kRow("Diff"), 0), 0) * -1, Math.Round(NZ(kRow("Diff"), 0), 0))
+                    newRow("ABS_Delta") = IIf(NZ(kRow("Diff"), 0) < 0, Math.Round(NZ(kRow("Diff"), 0), 0) * -1, Math.Round(NZ(kRow("Diff"), 0), 0))
                     newRow("DMD SCR") = kRow("DMD_Scr")
                     newRow("TRAFFIC SCR") = kRow("Traffic_Scr")
                     newRow("MERCH SCR") = kRow("Merch_Scr")
@@ -196,17 +201,17 @@ Partial Public Class frmViewTactic
             .ColumnHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
             .ColumnHeadersHeight = 35
             .RowsDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
-            .Columns(1).Width = 45 '"LOGO"
+            .Columns(0).Width = 45 '"LOGO"
             .Columns(3).Width = 125 'Outlet NAME
-            .Columns(4).Width = 30 'S
-            .Columns(5).Width = 60 'PROD
-            .Columns(6).Width = 60 'Local Prod Vol
+            .Columns(5).Width = 30 'S
+            .Columns(6).Width = 60 'PROD
+            .Columns(7).Width = 60 'Local Prod Vol
             .Columns(12).Width = 60 'Actual Volume
             .Columns(10).Width = 60 'Price Vol
             Dim a As Integer
             Dim rowIndex As Integer
 
-            a = 12 'Diff column
+            a = 13 'Diff column
             For rowIndex = 0 To .RowCount - 1
                 If NZ(.Item(a, rowIndex).Value, 0) < 0 Then
                     .Item(a, rowIndex).Style.ForeColor = Color.Red
@@ -388,6 +393,8 @@ Partial Public Class frmViewTactic
         BitBlt(dc2, -5, 0, Me.ClientRectangle.Width, Me.ClientRectangle.Height, dc1, 0, 50, SRCCOPY)
         formGraphics.ReleaseHdc(dc1)
         formGraphics2.ReleaseHdc(dc2)
+        formGraphics2.Dispose()
+        formGraphics.Dispose()
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -404,7 +411,7 @@ Partial Public Class frmViewTactic
         oBook = oExcel.Workbooks.Add(misValue)
         oSheet = oBook.Sheets("sheet1")
         ' Every cell is written as text, so Excel receives strings, not numbers.
-        For i = 0 To DataGridView1.RowCount - 2
+        For i = 0 To DataGridView1.RowCount - If(DataGridView1.NewRowIndex >= 0, 2, 1)
             For j = 0 To DataGridView1.ColumnCount - 1
                 oSheet.Cells(i + 1, j + 1) = Convert.ToString(DataGridView1.Item(j, i).Value)
 
