@@ -25,7 +25,7 @@ Partial Public Class frmViewTactic
                 Next
 
                 ' For a column header click RowIndex is -1, so this branch sets the first row's
-                ' Store cell. With no rows, Rows(0) throws, the Catch swallows it, and
+                ' Store cell. With no rows, Rows(0) throws, the Catch reports it, and
                 ' flagAnimation stays False.
                 If e.RowIndex = -1 Then
                     DataGridView1.CurrentCell = DataGridView1.Rows(0).Cells("Store")
@@ -382,7 +382,7 @@ Partial Public Class frmViewTactic
 
 
         Catch ex As Exception
-
+            System.Windows.Forms.MessageBox.Show(ex.Message, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Warning)
         End Try
 
     End Sub
