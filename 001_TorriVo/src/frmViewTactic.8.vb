@@ -26,21 +26,27 @@ Partial Public Class frmViewTactic
                     e.FormattingApplied = True
 
                     If DataGridView1.Rows(e.RowIndex).Cells("Brand").Value = "MARKET" Then
-                        DataGridView1.Rows(e.RowIndex).Cells("Brand").ToolTipText = "MARKET"
+                        DataGridView1.Rows(e.RowIndex).Cells("LOGOBRAND").ToolTipText = "MARKET"
                     Else
                         ' The path is Logos_Dir, then the brand text, then ".BMP", so Logos_Dir
                         ' must already end with a path separator.
                         If IO.File.Exists(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value & ".BMP") Then
-                            myBmp = Bitmap.FromFile(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value & ".BMP").GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            Using srcImg As Image = Bitmap.FromFile(Logos_Dir & DataGridView1.Rows(e.RowIndex).Cells("Brand").Value & ".BMP")
+                                myBmp = srcImg.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                            End Using
                             e.Value = myBmp
                         Else ' WHEN NO HAVE LOGO
                             ' These three models fall back to CVS.BMP and all others to
                             ' INDEPENDIENTE.BMP. If the fallback file is absent, the exception is
                             ' caught and the cell shows no logo.
                             If Model = "JPCST" Or Model = "HOCST" Or Model = "CLSUPER" Then
-                                myBmp = Bitmap.FromFile(Logos_Dir & "CVS.BMP").GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                                Using srcImg As Image = Bitmap.FromFile(Logos_Dir & "CVS.BMP")
+                                    myBmp = srcImg.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                                End Using
                             Else
-                                myBmp = Bitmap.FromFile(Logos_Dir & "INDEPENDIENTE.BMP").GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                                Using srcImg As Image = Bitmap.FromFile(Logos_Dir & "INDEPENDIENTE.BMP")
+                                    myBmp = srcImg.GetThumbnailImage(16, 16, CallBack, IntPtr.Zero)
+                                End Using
                             End If
                             e.Value = myBmp
                         End If
