@@ -92,21 +92,21 @@ Module Cierre
             Dim MaxCiDist As Double = 8 / 100
             'Create Sql Query to process CI per Outlet per Ref_Prods
             Sql_Cierre = "INSERT INTO COM_IMP ( OUTL_ID, CALC_VOL, Survey_Vol, Distance, Ref_Prod, CI_X, MAX_Contrib)   SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.CALC_VOL, VVSR_PROCESSING.Survey_VOL, if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR) AS Distance, VVSR_PROCESSING.Ref_Prod,   " & _
-             "Round(0.1*VVSR_PROCESSING.CALC_VOL*" & c16 & "/POW(" & c14 & "*3.14159," & c17 & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & c18 & "))/" & c11c12 & "))/" & c19 & "*0.003,4) AS CI_X, If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.4,4),Round(VVSR_PROCESSING.Survey_VOL*0.4,4)) as MAX_Contrib FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID   " & _
+             "Round(0.1*VVSR_PROCESSING.CALC_VOL*" & Str(c16) & "/POW(" & Str(c14) & "*3.14159," & Str(c17) & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Str(c18) & "))/" & Str(c11c12) & "))/" & Str(c19) & "*0.003,4) AS CI_X, If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.4,4),Round(VVSR_PROCESSING.Survey_VOL*0.4,4)) as MAX_Contrib FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID   " & _
              "WHERE ((VVSR_PROCESSING.OUTL_ID<>" & dr("OUTL_ID") & ")  " & _
                                         " AND (VVSR_PROCESSING.Ref_Prod=1)   " & _
                                         " AND (VVSR_PROCESSING.Tac_Type<>3))  " & _
                                             " AND (CR.TACTIC_ID=0 OR CR.TACTIC_ID= " & MyTacID & " ) " & _
-               " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & WaterTableDist & " and CR.FR_OUTL_ID=" & dr("OUTL_ID") & " UNION " & _
+               " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & Str(WaterTableDist) & " and CR.FR_OUTL_ID=" & dr("OUTL_ID") & " UNION " & _
              " SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.CALC_VOL, VVSR_PROCESSING.Survey_VOL, if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR) AS Distance, VVSR_PROCESSING.Ref_Prod,  " & _
-               " Round(0.1*" & MaxCiDist & "*VVSR_PROCESSING.CALC_VOL*" & c16 & "/POW(" & c14 & "*3.14159," & c17 & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & c18 & "))/" & c11c12 & "))/" & c19 & "*0.003,4) AS CI_X, " & _
+               " Round(0.1*" & Str(MaxCiDist) & "*VVSR_PROCESSING.CALC_VOL*" & Str(c16) & "/POW(" & Str(c14) & "*3.14159," & Str(c17) & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Str(c18) & "))/" & Str(c11c12) & "))/" & Str(c19) & "*0.003,4) AS CI_X, " & _
                "If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.004,4),Round(VVSR_PROCESSING.Survey_VOL*0.004,4)) as MAX_Contrib" & _
                " FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID  " & _
                " WHERE ((VVSR_PROCESSING.OUTL_ID<>" & dr("OUTL_ID") & ")  " & _
                                         " AND (VVSR_PROCESSING.Ref_Prod=2)  " & _
                                         " AND (VVSR_PROCESSING.Tac_Type<>3))  " & _
                                             " AND (CR.TACTIC_ID=0 OR CR.TACTIC_ID= " & MyTacID & " ) " & _
-           " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & WaterTableDist & " and CR.FR_OUTL_ID=" & dr("OUTL_ID")
+           " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & Str(WaterTableDist) & " and CR.FR_OUTL_ID=" & dr("OUTL_ID")
 
 
             ' The insert above gives each neighbour a weight CI_X =
@@ -129,6 +129,7 @@ Module Cierre
             ' A zero sum means no neighbour is within the cutoff or every weight rounded to 0. The
             ' share and cap steps are then skipped, which also avoids dividing by zero.
             If Sum_CI_X_M = 0.0 Then
+                Not_Realized = 0
             Else
                 ' Str always writes a period as the decimal separator, whatever the culture, so
                 ' the numbers parse in SQL. CI_MAX holds the signed share before capping.
@@ -153,7 +154,7 @@ Module Cierre
 
             ' The tactic outlet's own column gets its uplift minus what neighbours could not give.
             ' In the example above it gains 65, while its neighbours lose 40 and 25.
-            BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & dr("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Not_Realized & " Where (Ref_prod=" & my_Prods & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & dr("OUTL_ID") & ");")
+            BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & dr("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Str(Not_Realized) & " Where (Ref_prod=" & my_Prods & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & dr("OUTL_ID") & ");")
             BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & dr("OUTL_ID") & "=0 where isnull(CI_" & dr("OUTL_ID") & ");")
 
             tmpTACTICS.Columns.Clear()
@@ -418,7 +419,7 @@ Module Cierre
 
                 'Create Sql Query to process CI per Outlet per Ref_Prods
                 Sql_Cierre = "INSERT INTO COM_IMP ( OUTL_ID, CALC_VOL, Survey_Vol, Distance, Ref_Prod, CI_X, MAX_Contrib)   SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.CALC_VOL, VVSR_PROCESSING.Survey_VOL, if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR) AS Distance, VVSR_PROCESSING.Ref_Prod,   " & _
-                   "Round(0.1*VVSR_PROCESSING.CALC_VOL*" & c16 & "/POW(" & c14 & "*3.14159," & c17 & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & c18 & "))/" & c11c12 & "))/" & c19 & "*0.003,4) AS CI_X, If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.4,4),Round(VVSR_PROCESSING.Survey_VOL*0.4,4)) as MAX_Contrib FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID   " & _
+                   "Round(0.1*VVSR_PROCESSING.CALC_VOL*" & Str(c16) & "/POW(" & Str(c14) & "*3.14159," & Str(c17) & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Str(c18) & "))/" & Str(c11c12) & "))/" & Str(c19) & "*0.003,4) AS CI_X, If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.4,4),Round(VVSR_PROCESSING.Survey_VOL*0.4,4)) as MAX_Contrib FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID   " & _
                    "WHERE ((VVSR_PROCESSING.OUTL_ID<>" & dr("OUTL_ID") & ")  " & _
                 " 					AND (VVSR_PROCESSING.Ref_Prod=" & dr("Ref_Prod") & ")  " & _
                   " 								AND (VVSR_PROCESSING.Tac_Type<>3))  " & _
@@ -436,6 +437,7 @@ Module Cierre
 
                 Dim Sum_CI_X_M As Single = Class1.NZ(BD.QueryView("SELECT Sum(COM_IMP.CI_X) AS SUM_CI_X FROM COM_IMP Where Ref_prod=" & dr("Ref_Prod")).Rows(0)(0), 0)
                 If Sum_CI_X_M = 0.0 Then
+                    Not_Realized = 0
                 Else
                     BD.QueryUpdate("UPDATE COM_IMP Set CI_MAX=COM_IMP.CI_X*-" & Str(GtmfStep) & "/" & Str(Sum_CI_X_M) & " Where Ref_prod=" & dr("Ref_Prod") & ";")
 
