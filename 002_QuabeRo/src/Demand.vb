@@ -32,7 +32,7 @@ Public Module Demand
         ' and 2 both read CST_DEMAND.
         ProdD = {"", "", "", "", ""}
         If Model = "JPCST" OrElse Model = "HOCST" Then
-            ProdD = {"", "CST_DEMAND", "CST_DEMAND"}
+            ProdD = {"", "CST_DEMAND", "CST_DEMAND", "", ""}
         ElseIf Model = "NAGAS" Then
             ProdD = {"", "GAS_DEMAND", "CST_DEMAND"}
         ElseIf Model = "CLSUPER" Then
@@ -46,7 +46,7 @@ Public Module Demand
                 ' sums to 2000, so every CST_DEMAND is multiplied by 2.5 and D then totals 5000.
                 OutlVol = OUTL.Tables(0).Compute("Sum(P1_VOL)", "P1_VOL>0")
                 DmdVol = DMDinDMD.Tables(0).Compute("Sum(CST_DEMAND)", "")
-                Indx = "Update D Set CST_DEMAND=CST_DEMAND*" & OutlVol / DmdVol & ";"
+                Indx = "Update D Set CST_DEMAND=CST_DEMAND*" & (OutlVol / DmdVol).ToString(System.Globalization.CultureInfo.InvariantCulture) & ";"
                 BD.QueryUpdate(Indx)
             ElseIf Model = "LAGAS" Then
                 For i = 1 To 2
@@ -56,7 +56,7 @@ Public Module Demand
                         OutlVol = OUTL.Tables(0).Compute("Sum(P" & i & "_VOL)", "P" & i & "_VOL>0")
                         Indx = "Sum(" & ProdD(i) & ")"
                         DmdVol = BCGbd.BD.QueryView("Select Sum(" & ProdD(i) & ") From D;").Rows(0).Item(0)
-                        Indx = "Update D Set " & ProdD(i) & "=" & ProdD(i) & "*" & OutlVol / DmdVol & ";"
+                        Indx = "Update D Set " & ProdD(i) & "=" & ProdD(i) & "*" & (OutlVol / DmdVol).ToString(System.Globalization.CultureInfo.InvariantCulture) & ";"
                         BD.QueryUpdate(Indx)
                     End If
                 Next
