@@ -11,7 +11,8 @@ Public Module Funciones_Distancia
     Public tbCalcRouteCR As DataTable
     ''' <summary>
     ''' This builds CR rows for a tactic's type-2 outlets that have no rows yet. It optionally
-    ''' refines short pairs with road distances. Every branch ends by running the simulation.
+    ''' refines short pairs with road distances. Every branch ends by running the simulation,
+    ''' unless saving the routed rates fails.
     ''' </summary>
     Public Sub Create_CR_withoutProduct(mainForm As Form, pBar As ToolStripProgressBar, stBar As ToolStripLabel, tactic_ID As Integer, runMany As Boolean, atcf As Integer, Language As String)
         MainFormNew = mainForm
@@ -29,8 +30,8 @@ Public Module Funciones_Distancia
             For i As Integer = 0 To Dt_Outlets.Rows.Count - 1
                 dr_dist = Dt_Outlets.Rows(i)
                 If Not IS_It_Chained(dr_dist("OUTL_ID"), tactic_ID) Then
-                    ' JPCST sets the radius from CI_CURVE: 20 for 6, 8 for 7, otherwise 5. LAGAS
-                    ' uses 10, or 20 for TYPE_LOCATION 6.
+                    ' JPCST sets the radius from CI_CURVE: 20 for 6, 8 for 7, otherwise 5. Other
+                    ' models use 10, or 20 for TYPE_LOCATION 6.
                     If Model = "JPCST" Then
                         If dr_dist("CI_CURVE") = 6 Then
                             Distance_Max = 20
@@ -39,7 +40,7 @@ Public Module Funciones_Distancia
                         Else
                             Distance_Max = 5
                         End If
-                    ElseIf Model = "LAGAS" Then
+                    Else
                         Distance_Max = 10
                         If dr_dist("TYPE_LOCATION") = 6 Then
                             Distance_Max = 20
@@ -88,7 +89,7 @@ Public Module Funciones_Distancia
                             ' Distance takes longitude before latitude.
                             distance1 = Distance(Double.Parse(dr_dist("LONX_NUM").ToString), Double.Parse(dr_dist("LATY_NUM").ToString), Double.Parse(dr1("LONX_NUM").ToString), Double.Parse(dr1("LATY_NUM").ToString))
                             If distance1 < Distance_Max Then
-                                BD.QueryInsert("insert IGNORE into CR (TACTIC_ID, fr_outl_id, to_outl_id, Conv_Rate) Values (" & tactic_ID & ", " & dr_dist("OUTL_ID") & ", " & dr1("OUTL_ID") & ", " & distance1 & ")")
+                                BD.QueryInsert("insert IGNORE into CR (TACTIC_ID, fr_outl_id, to_outl_id, Conv_Rate) Values (" & tactic_ID & ", " & dr_dist("OUTL_ID") & ", " & dr1("OUTL_ID") & ", " & distance1.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")")
                             End If
                         End If
 
@@ -105,7 +106,7 @@ Public Module Funciones_Distancia
         If Dt_Outlets.Rows.Count > 0 And atcfSetting = 0 And atcf = 0 Then
             ' ATCF and ORIG_CR keep the straight-line value before routing overwrites CONV_RATE.
             ' ORIG_CR is also the fallback when routing fails.
-            BD.QueryUpdate("update CR set ATCF=CONV_RATE,ORIG_CR= CONV_RATE where FR_OUTL_ID <> TO_OUTL_ID and TACTIC_ID= " & tactic_ID)
+            BD.QueryUpdate("update CR set ATCF=CONV_RATE,ORIG_CR= CONV_RATE where FR_OUTL_ID <> TO_OUTL_ID and ORIG_CR is null and TACTIC_ID= " & tactic_ID)
             ' NULL in CONV_RATE marks the pairs to be routed. Only pairs under 10 straight-line
             ' miles qualify, and self pairs are excluded. Pairs of 10 miles or more keep their
             ' straight-line rate.
@@ -217,7 +218,7 @@ Public Module Funciones_Distancia
                     Application.DoEvents()
                 Next
 
-                BatchUpdate_CR(tbCalcRouteCR, 0)
+                If Not BatchUpdate_CR(tbCalcRouteCR, 0) Then Throw New Exception("The routed conversion rates could not be saved.")
 
                 Run_Simulation_2012(MainFormNew, tactic_ID, pBar, stBar, runMany, Language)
             End If
@@ -271,8 +272,8 @@ Public Module Funciones_Distancia
                 Debug.Print(IS_It_Chained(dr_dist("OUTL_ID"), tactic_ID))
                 If Not IS_It_Chained(dr_dist("OUTL_ID"), tactic_ID) Then
                     Populate_Latlon_Reference_4_Tactica(dr_dist("OUTL_ID"), dr_dist("LATY_NUM"), dr_dist("LONX_NUM"), CRProd)
-                    BD.QueryUpdate("INSERT INTO CR (TACTIC_ID, to_outl_id, Conv_Rate, fr_outl_id) SELECT " & tactic_ID & " AS TACTIC_ID, SITE_ID as to_outl_id, Distance As Conv_Rate, " & dr_dist("OUTL_ID") & " as fr_outl_id FROM LatLon_Reference Where Distance<=5.0")
-                    BD.QueryUpdate("INSERT INTO CR (TACTIC_ID, fr_outl_id, Conv_Rate, to_outl_id) SELECT " & tactic_ID & " AS TACTIC_ID, SITE_ID as fr_outl_id, Distance As Conv_Rate, " & dr_dist("OUTL_ID") & " as to_outl_id FROM LatLon_Reference  Where Distance<=5.0")
+                    BD.QueryUpdate("INSERT INTO CR (TACTIC_ID, to_outl_id, Conv_Rate, fr_outl_id) SELECT " & tactic_ID & " AS TACTIC_ID, SITE_ID as to_outl_id, Distance As Conv_Rate, " & dr_dist("OUTL_ID") & " as fr_outl_id FROM LatLon_Reference Where Distance<=5.0 and SITE_ID<>" & dr_dist("OUTL_ID"))
+                    BD.QueryUpdate("INSERT INTO CR (TACTIC_ID, fr_outl_id, Conv_Rate, to_outl_id) SELECT " & tactic_ID & " AS TACTIC_ID, SITE_ID as fr_outl_id, Distance As Conv_Rate, " & dr_dist("OUTL_ID") & " as to_outl_id FROM LatLon_Reference  Where Distance<=5.0 and SITE_ID<>" & dr_dist("OUTL_ID"))
                     BD.QueryUpdate("insert into CR (TACTIC_ID, fr_outl_id, to_outl_id, Conv_Rate) Values (" & tactic_ID & ", " & dr_dist("OUTL_ID") & ", " & dr_dist("OUTL_ID") & ", 0)")
                     Debug.Print("Calculating CR for: " & dr_dist("OUTL_ID") & "Product: " & CRProd)
                 End If
