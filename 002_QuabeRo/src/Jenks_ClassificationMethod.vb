@@ -100,7 +100,7 @@ Public Module Jenks_ClassificationMethod
             Next
 
         Next
-        MsgBox(A(0) & " -- " & A(1) & " -- " & A(2) & " -- " & A(3))
+        MsgBox(A(0) & " -- " & A(1) & " -- " & A(2) & " -- " & A(3) & " -- " & A(4))
 
     End Sub
 
