@@ -15,10 +15,10 @@ Module LA_DEMAND
     End Function
     Public Function DORVANEXRound(vVal, vDecPlaces)
         If vDecPlaces = 0 Then
-            Return (Int(vVal + 0.05))
+            Return (Int(vVal + 0.5))
         Else
             Dim factor = 10 ^ vDecPlaces
-            Return (Int(vVal * factor + 0.05) / factor)
+            Return (Int(vVal * factor + 0.5) / factor)
         End If
     End Function
 
