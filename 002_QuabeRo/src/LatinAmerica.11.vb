@@ -200,7 +200,7 @@ Partial Public Module LatinAmerica
         If WSH_TRUCKS = 1 Then
             ' Earns 4 per multiple of the market average, capped at 12, which is reached at three
             ' times the average.
-            If MKT_WSH_VOL_AVG > 0 Then WASH_SCORE = 4 * (WSH_VOL / MKT_WSH_VOL_AVG)
+            If Class1.NZ(MKT_WSH_VOL_AVG, 0) > 0 Then WASH_SCORE = 4 * (WSH_VOL / MKT_WSH_VOL_AVG)
             If WASH_SCORE > 12 Then WASH_SCORE = 12
         End If
 
@@ -270,7 +270,7 @@ Partial Public Module LatinAmerica
         If SERV_TRUCK_OIL_CHG = 1 Then
             ' Earns 6 per multiple of the market average, capped at 18. This comes on top of the
             ' flat 10 for offering truck oil change.
-            If MKT_OIL_CHANGE_AVG > 0 Then VOL = 6 * (OIL_CHANGE_VOL / MKT_OIL_CHANGE_AVG)
+            If Class1.NZ(MKT_OIL_CHANGE_AVG, 0) > 0 Then VOL = 6 * (OIL_CHANGE_VOL / MKT_OIL_CHANGE_AVG)
             If VOL > 18 Then VOL = 18
         End If
 
