@@ -48,13 +48,13 @@ Partial Public Module LatinAmerica
             dblATTD_GRD2_AVG_PRICE = NZ(MKT_DSL_PRICE_ATTD_GRD2_AVG, 0)
             dblSELF_GRD1_AVG_PRICE = NZ(MKT_DSL_PRICE_SELF_GRD1_AVG, 0)
             dblSELF_GRD2_AVG_PRICE = NZ(MKT_DSL_PRICE_SELF_GRD2_AVG, 0)
-            dblATTD_GRD1_HI = NZ(MKT_DSL_PRICE_ATTD_GRD1_AVG, 0) * MKT_DSL_ATTD_GRD1_HI_PCT
+            dblATTD_GRD1_HI = NZ(MKT_DSL_PRICE_ATTD_GRD1_AVG, 0) * NZ(MKT_DSL_ATTD_GRD1_HI_PCT, 0)
             dblATTD_GRD2_HI = NZ(MKT_DSL_PRICE_ATTD_GRD2_AVG, 0) * NZ(MKT_DSL_ATTD_GRD2_HI_PCT, 0)
-            dblSELF_GRD1_HI = NZ(MKT_DSL_PRICE_SELF_GRD1_AVG, 0) * MKT_DSL_SELF_GRD1_HI_PCT
+            dblSELF_GRD1_HI = NZ(MKT_DSL_PRICE_SELF_GRD1_AVG, 0) * NZ(MKT_DSL_SELF_GRD1_HI_PCT, 0)
             dblSELF_GRD2_HI = NZ(MKT_DSL_PRICE_SELF_GRD2_AVG, 0) * NZ(MKT_DSL_SELF_GRD2_HI_PCT, 0)
-            dblATTD_GRD1_LO = NZ(MKT_DSL_PRICE_ATTD_GRD1_AVG, 0) * MKT_DSL_ATTD_GRD1_LO_PCT
+            dblATTD_GRD1_LO = NZ(MKT_DSL_PRICE_ATTD_GRD1_AVG, 0) * NZ(MKT_DSL_ATTD_GRD1_LO_PCT, 0)
             dblATTD_GRD2_LO = NZ(MKT_DSL_PRICE_ATTD_GRD2_AVG, 0) * NZ(MKT_DSL_ATTD_GRD2_LO_PCT, 0)
-            dblSELF_GRD1_LO = NZ(MKT_DSL_PRICE_SELF_GRD1_AVG, 0) * MKT_DSL_SELF_GRD1_LO_PCT
+            dblSELF_GRD1_LO = NZ(MKT_DSL_PRICE_SELF_GRD1_AVG, 0) * NZ(MKT_DSL_SELF_GRD1_LO_PCT, 0)
             dblSELF_GRD2_LO = NZ(MKT_DSL_PRICE_SELF_GRD2_AVG, 0) * NZ(MKT_DSL_SELF_GRD2_LO_PCT, 0)
 
             Dim x, y, z, d, a, AttdResidual1 As Object
@@ -109,7 +109,7 @@ Partial Public Module LatinAmerica
 
             ' An offering with a positive price counts in myCount even when its market average is
             ' not positive. In that case it adds nothing here, which lowers the total.
-            If ATTD_PRICE_GRD1 > 0 And dblATTD_GRD1_AVG_PRICE > 0 Then
+            If ATTD_PRICE_GRD1 > 0 And dblATTD_GRD1_AVG_PRICE > 0 And myCount > 0 Then
                 expTemp = 0
                 myscoreTemp = 0
                 ' A positive value means the station is cheaper than the market average.
@@ -119,7 +119,7 @@ Partial Public Module LatinAmerica
                 ' negative: 0.05 - 0.5/6 = about -0.033 of its weight.
                 If myResidual < AttdResidual1 Then
                     expTemp = 0
-                ElseIf myResidual <= 0 Then
+                ElseIf myResidual <= 0 And AttdResidual1 <> 0 Then
 
                     ' Between the high bound and the average, the exponent runs linearly from z to
                     ' y, so expTemp rises from 0.5 to about 3.2. Example: an average of 1.00,
@@ -162,7 +162,7 @@ Partial Public Module LatinAmerica
                 ' mySc1 is an Integer, so each offering's term is rounded before it is summed.
                 mySc1 += myscoreTemp
             End If
-            If ATTD_PRICE_GRD2 > 0 And dblATTD_GRD2_AVG_PRICE > 0 Then
+            If ATTD_PRICE_GRD2 > 0 And dblATTD_GRD2_AVG_PRICE > 0 And myCount > 0 Then
 
                 expTemp = 0
                 myscoreTemp = 0
@@ -170,7 +170,7 @@ Partial Public Module LatinAmerica
 
                 If myResidual < AttdResidual2 Then
                     expTemp = 0
-                ElseIf myResidual <= 0 Then
+                ElseIf myResidual <= 0 And AttdResidual2 <> 0 Then
 
                     expPower = myResidual * (z - y) / AttdResidual2 + y
                     expTemp = Exp(expPower)
@@ -202,7 +202,7 @@ Partial Public Module LatinAmerica
                 myscoreTemp = (0.05 * ATTD_INV2 + (expTemp - 0.5) * (ATTD_INV2 / 6)) * (200 / myCount)
                 mySc1 += myscoreTemp
             End If
-            If SELF_PRICE_GRD1 > 0 And dblSELF_GRD1_AVG_PRICE > 0 Then
+            If SELF_PRICE_GRD1 > 0 And dblSELF_GRD1_AVG_PRICE > 0 And myCount > 0 Then
 
                 expTemp = 0
                 myscoreTemp = 0
@@ -210,7 +210,7 @@ Partial Public Module LatinAmerica
 
                 If myResidual < SelfResidual1 Then
                     expTemp = 0
-                ElseIf myResidual <= 0 Then
+                ElseIf myResidual <= 0 And SelfResidual1 <> 0 Then
 
                     expPower = myResidual * (z - y) / SelfResidual1 + y
                     expTemp = Exp(expPower)
@@ -242,14 +242,14 @@ Partial Public Module LatinAmerica
                 myscoreTemp = (0.05 * SELF_INV1 + (expTemp - 0.5) * (SELF_INV1 / 6)) * (200 / myCount)
                 mySc1 += myscoreTemp
             End If
-            If SELF_PRICE_GRD2 > 0 And dblSELF_GRD2_AVG_PRICE > 0 Then
+            If SELF_PRICE_GRD2 > 0 And dblSELF_GRD2_AVG_PRICE > 0 And myCount > 0 Then
 
                 expTemp = 0
                 myscoreTemp = 0
                 myResidual = dblSELF_GRD2_AVG_PRICE - SELF_PRICE_GRD2
                 If myResidual < SelfResidual2 Then
                     expTemp = 0
-                ElseIf myResidual <= 0 Then
+                ElseIf myResidual <= 0 And SelfResidual2 <> 0 Then
 
                     expPower = myResidual * (z - y) / SelfResidual2 + y
                     expTemp = Exp(expPower)
