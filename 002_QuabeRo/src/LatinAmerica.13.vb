@@ -190,6 +190,7 @@ Partial Public Module LatinAmerica
         If Pump_Ratio > 126 Then
             Pump_Ratio = 126
         End If
+        Gas_Pumps_Total = Pump_Ratio
         '*************************END CALCULATE GAS PUMP POINTS ***********************************************
 
 
