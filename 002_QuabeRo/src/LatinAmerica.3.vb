@@ -1,6 +1,7 @@
 Imports BCGbd
 Imports System.Windows.Forms
 Imports MySql.Data.MySqlClient
+Imports System.Globalization
 
 Partial Public Module LatinAmerica
 
@@ -45,7 +46,7 @@ Partial Public Module LatinAmerica
 
                     ' Each update only touches the row that matches this outlet, product number
                     ' and tactic, and changes nothing if that row is missing.
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr & ", Merch_SCR=" & vMerch_SCR & ", Price_SCR=" & vPrice_SCR & ", Traffic_SCR=" & vTraffic_SCR & ", Survey_Vol=" & drVarScr.Item("P1_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P1_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=1) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr.ToString(CultureInfo.InvariantCulture) & ", Merch_SCR=" & vMerch_SCR.ToString(CultureInfo.InvariantCulture) & ", Price_SCR=" & vPrice_SCR.ToString(CultureInfo.InvariantCulture) & ", Traffic_SCR=" & vTraffic_SCR.ToString(CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr.Item("P1_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P1_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=1) AND (TACTIC_ID=" & MyTacticID & "));")
 
                     ' Prod 2
                     vFac_Scr = limit_Var_Range(P2VS4_VAR_SCR_Result)
@@ -53,7 +54,7 @@ Partial Public Module LatinAmerica
                     vPrice_SCR = limit_Var_Range(P2VS6_VAR_SCR_Result)
                     vTraffic_SCR = limit_Var_Range(P2VS7_VAR_SCR_Result)
 
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr & ", Merch_SCR=" & vMerch_SCR & ", Price_SCR=" & vPrice_SCR & ", Traffic_SCR=" & vTraffic_SCR & ", Survey_Vol=" & drVarScr.Item("P2_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P2_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=2) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr.ToString(CultureInfo.InvariantCulture) & ", Merch_SCR=" & vMerch_SCR.ToString(CultureInfo.InvariantCulture) & ", Price_SCR=" & vPrice_SCR.ToString(CultureInfo.InvariantCulture) & ", Traffic_SCR=" & vTraffic_SCR.ToString(CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr.Item("P2_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P2_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=2) AND (TACTIC_ID=" & MyTacticID & "));")
 
                     ' Prod 3
                     vFac_Scr = limit_Var_Range(P3VS4_VAR_SCR_Result)
@@ -61,7 +62,7 @@ Partial Public Module LatinAmerica
                     vPrice_SCR = limit_Var_Range(P3VS6_VAR_SCR_Result)
                     vTraffic_SCR = limit_Var_Range(P3VS7_VAR_SCR_Result)
 
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr & ", Merch_SCR=" & vMerch_SCR & ", Price_SCR=" & vPrice_SCR & ", Traffic_SCR=" & vTraffic_SCR & ", Survey_Vol=" & drVarScr.Item("P3_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P3_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=3) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr.ToString(CultureInfo.InvariantCulture) & ", Merch_SCR=" & vMerch_SCR.ToString(CultureInfo.InvariantCulture) & ", Price_SCR=" & vPrice_SCR.ToString(CultureInfo.InvariantCulture) & ", Traffic_SCR=" & vTraffic_SCR.ToString(CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr.Item("P3_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P3_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=3) AND (TACTIC_ID=" & MyTacticID & "));")
 
                     ' Prod 4
                     vFac_Scr = limit_Var_Range(P4VS4_VAR_SCR_Result)
@@ -69,7 +70,7 @@ Partial Public Module LatinAmerica
                     vPrice_SCR = limit_Var_Range(P4VS6_VAR_SCR_Result)
                     vTraffic_SCR = limit_Var_Range(P4VS7_VAR_SCR_Result)
 
-                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr & ", Merch_SCR=" & vMerch_SCR & ", Price_SCR=" & vPrice_SCR & ", Traffic_SCR=" & vTraffic_SCR & ", Survey_Vol=" & drVarScr.Item("P4_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P4_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=4) AND (TACTIC_ID=" & MyTacticID & "));")
+                    BD.QueryUpdate("Update VVSR_PROCESSING set Fac_Scr =" & vFac_Scr.ToString(CultureInfo.InvariantCulture) & ", Merch_SCR=" & vMerch_SCR.ToString(CultureInfo.InvariantCulture) & ", Price_SCR=" & vPrice_SCR.ToString(CultureInfo.InvariantCulture) & ", Traffic_SCR=" & vTraffic_SCR.ToString(CultureInfo.InvariantCulture) & ", Survey_Vol=" & drVarScr.Item("P4_VOL") & ", Br_Name=""" & MySqlHelper.EscapeString(drVarScr.Item("P4_BR_NAME").ToString()) & """" & " where ((OUTL_ID=" & drVarScr.Item("OUTL_ID") & ") And (Ref_Prod=4) AND (TACTIC_ID=" & MyTacticID & "));")
                 Catch ex As Exception
                     MessageBox.Show(ex.ToString, "Calculando variables...")
                 End Try
