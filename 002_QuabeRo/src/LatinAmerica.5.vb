@@ -162,7 +162,7 @@ Partial Public Module LatinAmerica
         tempTotal = total
 
         If tempTotal > 126 Then tempTotal = 126
-        salesTotal = total
+        salesTotal = tempTotal
         ' The 138.6 cap applies only once salesTotal * ProdRatio reaches about 10267 (138.6 / 1.35
         ' / 0.01).
         tempTotal = 0.01 * (salesTotal * ProdRatio)
