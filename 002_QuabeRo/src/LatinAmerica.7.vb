@@ -27,8 +27,8 @@ Partial Public Module LatinAmerica
     Dim Credit_Sum_Denom_Diffinv As Object = 0
     Dim priceSc1_Sum As Object = 0
     If Price > 0 Then Credit_Sum_Denom_Diffinv += Mercado
-    ' Without a positive price and a positive market average, the score stays 0.
-    If Price > 0 And Price_Avg > 0 Then
+    ' Without a positive price, a positive market average and a nonzero Mercado, the score stays 0.
+    If Price > 0 And Price_Avg > 0 And Mercado <> 0 Then
       Dim priceValue As Object = 0
       Dim Credit_PriceSC As Object = 0
       Dim Substraction As Object = Price_Avg - Price
