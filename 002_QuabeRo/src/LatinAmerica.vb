@@ -90,11 +90,11 @@ Partial Public Module LatinAmerica
         Dim ProductTypeStr As String = "Gasoline"
         drVarScr = My_DR_OUTL_TAC
         Call InitGlobalVars()
-        ' A cell not reached before an exception is returned as 0.
+        ' On an exception no array is returned.
         Dim CEval(4, 4) As Integer
         Dim dblTemp As Double
         ' Every score property is read inside this Try, so a failure in any product stops the
-        ' rest, and the partly filled array is still returned.
+        ' rest, and the error is passed on to the caller.
         Try
             ' ProductTypeStr is set before each product's block so the error message names the
             ' product that failed.
@@ -133,9 +133,10 @@ Partial Public Module LatinAmerica
             CEval(4, 4) = limit_Var_Range(P4VS7_VAR_SCR_Result) ' GP%
 
         Catch ex As Exception
-            ' The error is shown and not rethrown, so the caller cannot tell a failed run from
+            ' The error is shown and rethrown, so the caller can tell a failed run from
             ' real zero scores. Reading "outl_id" here needs that column in the passed row.
             MessageBox.Show(ex.ToString, "Error Calculating Variable Scores :-(...   outl id:" & My_DR_OUTL_TAC("outl_id") & " Product:" & ProductTypeStr)
+            Throw
         End Try
 
 
