@@ -258,22 +258,22 @@ Partial Public Module NA_VAR_SCRS
     '5. RO POINTS ----vR19EC v2
     Public Function Ropatd_ATGradesOffr() As Double
         Ropatd_ATGradesOffr = 0
-        ' When P1_OFFR_ANS is 0, the three market base prices are added regardless of what the
+        ' When P1_OFFR_ANS is 0, the three market grade percentages are added regardless of what the
         ' site prices. Otherwise, each grade's market percentage is added only if the site has a
         ' price above 0 for it.
         If P1_OFFR_ANS = 0 Then
-            Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_Base_AT_Oct1_Prc_AMT
+            Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_OCT1_Pct
         Else
             If GAS_AT_OCT1_PRC_AMT > 0 Then Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_OCT1_Pct
         End If
         If P1_OFFR_ANS = 0 Then
-            Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_Base_AT_Oct2_Prc_AMT
+            Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_OCT2_Pct
         Else
             If GAS_AT_OCT2_PRC_AMT > 0 Then Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_OCT2_Pct
         End If
 
         If P1_OFFR_ANS = 0 Then
-            Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_Base_AT_Oct3_Prc_AMT
+            Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_OCT3_Pct
         Else
             If GAS_AT_OCT3_PRC_AMT > 0 Then Ropatd_ATGradesOffr = Ropatd_ATGradesOffr + MKT_Gas_OCT3_Pct
         End If
