@@ -114,8 +114,9 @@ Public Module Utilitarios
                 dt.Columns.Clear()
                 ' AVG ignores the NULLs from the IFs, so each column averages only outlets of that
                 ' type. A type with no outlets gives NULL. Round stores each average as a whole
-                ' number.
-                sqlstr = "Select  BR_NAME, Ref_Prod ,  Round(AVG(a1)) as '1', Round(AVG(a2)) as '2', Round(AVG(a3)) as '3', Round(AVG(a4)) as '4' " &
+                ' number, except the effectiveness ratios at 6 and 11, which keep their fraction.
+                Dim rndFn As String = If(Dtid0 = 6 OrElse Dtid0 = 11, "", "Round")
+                sqlstr = "Select  BR_NAME, Ref_Prod ,  " & rndFn & "(AVG(a1)) as '1', " & rndFn & "(AVG(a2)) as '2', " & rndFn & "(AVG(a3)) as '3', " & rndFn & "(AVG(a4)) as '4' " &
                 " from (" &
                 "  SELECT VVSR_TAC.BR_NAME, VVSR_TAC.Ref_Prod, " & Value(Dtid0) & " AS `The Value`,  " &
                 "    IF(OUTL.Type_Of_Operation IN (1)," & Value(Dtid0) & ",Null) AS 'a1',  " &
@@ -131,7 +132,7 @@ Public Module Utilitarios
                     For dtid1 = 0 To dt.Rows.Count - 1
                         dtrow = dt.Rows(dtid1)
                         sqlstr = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`) " &
-                    " VALUES ('" & MySqlHelper.EscapeString(dtrow(0).ToString()) & "', '" & DataTableDescription(Dtid0) & "', " & dtid & " , " & Class1.NZ(dtrow(2), 0) & ", " & Class1.NZ(dtrow(3), 0) & ", " & Class1.NZ(dtrow(4), 0) & ", " & Class1.NZ(dtrow(5), 0) & ", " & Class1.NZ(dtrow(1), 0) & ") ;"
+                    " VALUES ('" & MySqlHelper.EscapeString(dtrow(0).ToString()) & "', '" & DataTableDescription(Dtid0) & "', " & dtid & " , " & Str(Class1.NZ(dtrow(2), 0)) & ", " & Str(Class1.NZ(dtrow(3), 0)) & ", " & Str(Class1.NZ(dtrow(4), 0)) & ", " & Str(Class1.NZ(dtrow(5), 0)) & ", " & Class1.NZ(dtrow(1), 0) & ") ;"
                         Call BD.QueryUpdate(sqlstr)
                         ' The Total Market Volume row also supplies Market Share and Market
                         ' Effectiveness, so those two labels are written only here and not from
