@@ -36,14 +36,14 @@ Partial Module LatinAmerica
 
         'Calcular Highest Speed indices
 
-        Dim C19 As Object = MKT_DSL_PRICE_ATTD_GRD1_AVG * MKT_DSL_ATTD_GRD1_HI_PCT
+        Dim C19 As Object = Utilitarios.NZ(MKT_DSL_PRICE_ATTD_GRD1_AVG, 0) * Utilitarios.NZ(MKT_DSL_ATTD_GRD1_HI_PCT, 0)
         Dim C20 As Object = Utilitarios.NZ(MKT_DSL_PRICE_ATTD_GRD2_AVG, 0) * Utilitarios.NZ(MKT_DSL_ATTD_GRD2_HI_PCT, 0)
-        Dim C21 As Object = MKT_DSL_PRICE_SELF_GRD1_AVG * MKT_DSL_SELF_GRD1_HI_PCT
+        Dim C21 As Object = Utilitarios.NZ(MKT_DSL_PRICE_SELF_GRD1_AVG, 0) * Utilitarios.NZ(MKT_DSL_SELF_GRD1_HI_PCT, 0)
         Dim C22 As Object = Utilitarios.NZ(MKT_DSL_PRICE_SELF_GRD2_AVG, 0) * Utilitarios.NZ(MKT_DSL_SELF_GRD2_HI_PCT, 0)
         'Calcular Lowest Speed indices
-        Dim D19 As Object = MKT_DSL_PRICE_ATTD_GRD1_AVG * MKT_DSL_ATTD_GRD1_LO_PCT
+        Dim D19 As Object = Utilitarios.NZ(MKT_DSL_PRICE_ATTD_GRD1_AVG, 0) * Utilitarios.NZ(MKT_DSL_ATTD_GRD1_LO_PCT, 0)
         Dim D20 As Object = Utilitarios.NZ(MKT_DSL_PRICE_ATTD_GRD2_AVG, 0) * Utilitarios.NZ(MKT_DSL_ATTD_GRD2_LO_PCT, 0)
-        Dim D21 As Object = MKT_DSL_PRICE_SELF_GRD1_AVG * MKT_DSL_SELF_GRD1_LO_PCT
+        Dim D21 As Object = Utilitarios.NZ(MKT_DSL_PRICE_SELF_GRD1_AVG, 0) * Utilitarios.NZ(MKT_DSL_SELF_GRD1_LO_PCT, 0)
         Dim D22 As Object = Utilitarios.NZ(MKT_DSL_PRICE_SELF_GRD2_AVG, 0) * Utilitarios.NZ(MKT_DSL_SELF_GRD2_LO_PCT, 0)
 
 
@@ -117,7 +117,7 @@ Partial Module LatinAmerica
 
 
         'GRADE 1 SCORE CALCULATIONS
-        If (ATTD11 > 0 And PD11 > 0) Then
+        If (ATTD11 > 0 And PD11 > 0 And Z1 > 0) Then
             W = 0   'W
             Attr = 0   'V
             ' A positive FACTOR means the offer is cheaper than the market average.
@@ -127,7 +127,7 @@ Partial Module LatinAmerica
                 ' scaling.
                 W = 0     'If margin measures in $, no extrapolation
                 'If negative, the distance extrapolates towards INDEX = 0
-            ElseIf (FACTOR <= 0) Then
+            ElseIf (FACTOR <= 0 And P19 <> 0) Then
                 ' This is linear in log space, running from ln 0.5 at FACTOR = P up to 1.164 at
                 ' FACTOR = 0.
                 W = (((FACTOR * (LnPricePoint4 - FctB1)) / P19) + FctB1) 'Calcula el numerador de la Integral
@@ -149,8 +149,8 @@ Partial Module LatinAmerica
 
 
             Else
-                ' Reached only when every comparison above fails, as with a NaN FACTOR. 3.2 equals
-                ' the parity value Exp(1.164).
+                ' Reached when every comparison above fails, as with a NaN FACTOR or a zero P at
+                ' FACTOR 0. 3.2 equals the parity value Exp(1.164).
                 W = 3.2
 
             End If
@@ -167,7 +167,7 @@ Partial Module LatinAmerica
 
         'GRADE 2 SCORE CALCULATIONS
 
-        If (ATTD12 > 0 And PD12 > 0) Then
+        If (ATTD12 > 0 And PD12 > 0 And Z1 > 0) Then
             W = 0   'W
             Attr = 0   'V
 
@@ -176,7 +176,7 @@ Partial Module LatinAmerica
             If (FACTOR < P20) Then
                 W = 0     'If margin measures in $, no extrapolation
                 'If negative, the distance extrapolates towards INDEX = 0
-            ElseIf (FACTOR <= 0) Then
+            ElseIf (FACTOR <= 0 And P20 <> 0) Then
                 W = (((FACTOR * (LnPricePoint4 - FctB1)) / P20) + FctB1) 'Calcula el numerador de la Integral
                 W = Math.Exp(W)  'Calcula la Integral
                 If (W < 0.5) Then W = 0.5
@@ -210,14 +210,14 @@ Partial Module LatinAmerica
 
 
         ' GRADE 1 SCORE CALCULATIONS
-        If (SELF11 > 0 And PD13 > 0) Then
+        If (SELF11 > 0 And PD13 > 0 And Z1 > 0) Then
             W = 0   'W
             Attr = 0   'V
             FACTOR = PD13 - SELF11
             If (FACTOR < P21) Then
                 W = 0     'If margin measures in $, no extrapolation
                 'If negative, the distance extrapolates towards INDEX = 0
-            ElseIf (FACTOR <= 0) Then
+            ElseIf (FACTOR <= 0 And P21 <> 0) Then
                 W = (((FACTOR * (LnPricePoint4 - FctB1)) / P21) + FctB1) 'Calcula el numerador de la Integral
                 W = Math.Exp(W)  'Calcula la Integral
                 If (W < 0.5) Then W = 0.5
@@ -248,14 +248,14 @@ Partial Module LatinAmerica
 
 
         ' GRADE 2 SCORE CALCULATIONS
-        If (SELF12 > 0 And PD14 > 0) Then
+        If (SELF12 > 0 And PD14 > 0 And Z1 > 0) Then
             W = 0   'W
             Attr = 0   'V
             FACTOR = PD14 - SELF12
             If (FACTOR < P22) Then
                 W = 0     'If margin measures in $, no extrapolation
                 'If negative, the distance extrapolates towards INDEX = 0
-            ElseIf (FACTOR <= 0) Then
+            ElseIf (FACTOR <= 0 And P22 <> 0) Then
                 W = (((FACTOR * (LnPricePoint4 - FctB1)) / P22) + FctB1) 'Calcula el numerador de la Integral
                 W = Math.Exp(W)  'Calcula la Integral
                 If (W < 0.5) Then W = 0.5
