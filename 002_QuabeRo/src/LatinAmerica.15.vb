@@ -113,7 +113,7 @@ Partial Public Module LatinAmerica
         If G2_SSPrice > 0 Then R = R + G2_SSWeight
         If G3_SSPrice > 0 Then R = R + G3_SSWeight
 
-        If G1_FSPrice > 0 And G1_FSAvg > 0 Then
+        If G1_FSPrice > 0 And G1_FSAvg > 0 And R > 0 Then
             Score = 0
             tmpScore = 0
             ' X is positive when the station is cheaper than the market average.
@@ -122,7 +122,7 @@ Partial Public Module LatinAmerica
             ' negative, at about -6.7 times its weight share.
             If X < G1_FSU Then
                 Score = 0
-            ElseIf X <= 0 Then
+            ElseIf X <= 0 And G1_FSU <> 0 Then
                 ' The log score runs linearly from TAU at X = U to Mu at X = 0, which gives 0.5 to
                 ' about 3.2 before the clamps.
                 tmpScore = ((X * (TAU - Mu)) / G1_FSU + Mu)
@@ -152,13 +152,13 @@ Partial Public Module LatinAmerica
 
         ' Each remaining block repeats the grade 1 full-service curve with its own average, bands
         ' and weight, so changes to one block must be made to all six.
-        If G2_FSPrice > 0 And G2_FSAvg > 0 Then
+        If G2_FSPrice > 0 And G2_FSAvg > 0 And R > 0 Then
             Score = 0
             tmpScore = 0
             X = G2_FSAvg - G2_FSPrice
             If X < G2_FSU Then
                 Score = 0
-            ElseIf X <= 0 Then
+            ElseIf X <= 0 And G2_FSU <> 0 Then
                 tmpScore = ((X * (TAU - Mu)) / G2_FSU + Mu)
                 Score = Math.Exp(tmpScore)
                 If Score < 0.5 Then Score = 0.5
@@ -179,13 +179,13 @@ Partial Public Module LatinAmerica
             A = A + tmpScore
         End If
 
-        If G3_FSPrice > 0 And G3_FSAvg > 0 Then
+        If G3_FSPrice > 0 And G3_FSAvg > 0 And R > 0 Then
             Score = 0
             tmpScore = 0
             X = G3_FSAvg - G3_FSPrice
             If X < G3_FSU Then
                 Score = 0
-            ElseIf X <= 0 Then
+            ElseIf X <= 0 And G3_FSU <> 0 Then
                 tmpScore = ((X * (TAU - Mu)) / G3_FSU + Mu)
                 Score = Math.Exp(tmpScore)
                 If Score < 0.5 Then Score = 0.5
@@ -206,13 +206,13 @@ Partial Public Module LatinAmerica
             A = A + tmpScore
         End If
 
-        If G1_SSPrice > 0 And G1_SSAvg > 0 Then
+        If G1_SSPrice > 0 And G1_SSAvg > 0 And R > 0 Then
             Score = 0
             tmpScore = 0
             X = G1_SSAvg - G1_SSPrice
             If X < G1_SSU Then
                 Score = 0
-            ElseIf X <= 0 Then
+            ElseIf X <= 0 And G1_SSU <> 0 Then
                 tmpScore = ((X * (TAU - Mu)) / G1_SSU + Mu)
                 Score = Math.Exp(tmpScore)
                 If Score < 0.5 Then Score = 0.5
@@ -233,13 +233,13 @@ Partial Public Module LatinAmerica
             A = A + tmpScore
         End If
 
-        If G2_SSPrice > 0 And G2_SSAvg > 0 Then
+        If G2_SSPrice > 0 And G2_SSAvg > 0 And R > 0 Then
             Score = 0
             tmpScore = 0
             X = G2_SSAvg - G2_SSPrice
             If X < G2_SSU Then
                 Score = 0
-            ElseIf X <= 0 Then
+            ElseIf X <= 0 And G2_SSU <> 0 Then
                 tmpScore = ((X * (TAU - Mu)) / G2_SSU + Mu)
                 Score = Math.Exp(tmpScore)
                 If Score < 0.5 Then Score = 0.5
@@ -260,13 +260,13 @@ Partial Public Module LatinAmerica
             A = A + tmpScore
         End If
 
-        If G3_SSPrice > 0 And G3_SSAvg > 0 Then
+        If G3_SSPrice > 0 And G3_SSAvg > 0 And R > 0 Then
             Score = 0
             tmpScore = 0
             X = G3_SSAvg - G3_SSPrice
             If X < G3_SSU Then
                 Score = 0
-            ElseIf X <= 0 Then
+            ElseIf X <= 0 And G3_SSU <> 0 Then
                 tmpScore = ((X * (TAU - Mu)) / G3_SSU + Mu)
                 Score = Math.Exp(tmpScore)
                 If Score < 0.5 Then Score = 0.5
