@@ -38,7 +38,7 @@ Partial Public Module LatinAmerica
       ' −6.7.
       If Substraction < CNG_PRICE_DENOMINATOR Then
         priceValue = 0
-      ElseIf Substraction <= 0 Then
+      ElseIf Substraction <= 0 And CNG_PRICE_DENOMINATOR <> 0 Then
         ' The curve runs from e^1.164 ≈ 3.2 at the market average down to e^−0.6931 ≈ 0.5 at
         ' Price_Hi.
         priceSc_Exp = Substraction * (CNG_PRICE_Default - CNG_PRICE_SC_MIN_DIFF) / CNG_PRICE_DENOMINATOR + CNG_PRICE_SC_MIN_DIFF
