@@ -98,7 +98,7 @@ Partial Module LatinAmerica
         If self_grd2_price > 0 Then total_vol += vol_self_grd2
         If self_grd3_price > 0 Then total_vol += vol_self_grd3
         '----------------------------------------------------------------------------------------------
-        If att_grd1_price > 0 And BAx > 0 Then
+        If att_grd1_price > 0 And BAx > 0 And total_vol > 0 Then
             ' Reset so a value left from the previous product can't carry into this one.
             price_score_cell = 0 : total_score = 0
             ' A positive gap means the station is cheaper than the market average.
@@ -106,7 +106,7 @@ Partial Module LatinAmerica
             ' The price is above the high band, so the product scores 0.
             If P1x < b_grd1 Then
                 price_score_cell = 0
-            ElseIf P1x <= 0 Then
+            ElseIf P1x <= 0 And b_grd1 <> 0 Then
                 ' Priced between the average and the high band. The exponent moves from LP at gap
                 ' 0 to T at gap b_grd1, so the score falls from about 3.2 to 0.5.
                 a = ((P1x * (T - LP)) / b_grd1) + LP
@@ -136,14 +136,14 @@ Partial Module LatinAmerica
             PRICE_SCORE += total_score
         End If
         '----------------------------------------------------------------------------------------------
-        If att_grd2_price > 0 And BBx > 0 Then
+        If att_grd2_price > 0 And BBx > 0 And total_vol > 0 Then
             price_score_cell = 0 : total_score = 0
             ' The blocks below repeat the grade 1 attended rules for each remaining product, using
             ' that product's average, bands and volume.
             Dim P2x As Object = BBx - att_grd2_price
             If P2x < b_grd2 Then
                 price_score_cell = 0
-            ElseIf P2x <= 0 Then
+            ElseIf P2x <= 0 And b_grd2 <> 0 Then
                 a = ((P2x * (T - LP)) / b_grd2) + LP
                 price_score_cell = Math.Exp(a)
                 If price_score_cell < 0.5 Then price_score_cell = 0.5
@@ -163,12 +163,12 @@ Partial Module LatinAmerica
             PRICE_SCORE += total_score
         End If
         '----------------------------------------------------------------------------------------------
-        If att_grd3_price > 0 And BCx > 0 Then
+        If att_grd3_price > 0 And BCx > 0 And total_vol > 0 Then
             price_score_cell = 0 : total_score = 0
             Dim P3x As Object = BCx - att_grd3_price
             If P3x < b_grd3 Then
                 price_score_cell = 0
-            ElseIf P3x <= 0 Then
+            ElseIf P3x <= 0 And b_grd3 <> 0 Then
                 a = ((P3x * (T - LP)) / b_grd3) + LP
                 price_score_cell = Math.Exp(a)
                 If price_score_cell < 0.5 Then price_score_cell = 0.5
@@ -188,12 +188,12 @@ Partial Module LatinAmerica
             PRICE_SCORE += total_score
         End If
         '----------------------------------------------------------------------------------------------
-        If self_grd1_price > 0 And BDx > 0 Then
+        If self_grd1_price > 0 And BDx > 0 And total_vol > 0 Then
             price_score_cell = 0 : total_score = 0
             Dim P4x As Object = BDx - self_grd1_price
             If P4x < s_grd1 Then
                 price_score_cell = 0
-            ElseIf P4x <= 0 Then
+            ElseIf P4x <= 0 And s_grd1 <> 0 Then
                 a = ((P4x * (T - LP)) / s_grd1) + LP
                 price_score_cell = Math.Exp(a)
                 If price_score_cell < 0.5 Then price_score_cell = 0.5
@@ -213,12 +213,12 @@ Partial Module LatinAmerica
             PRICE_SCORE += total_score
         End If
         '----------------------------------------------------------------------------------------------
-        If self_grd2_price > 0 And BEx > 0 Then
+        If self_grd2_price > 0 And BEx > 0 And total_vol > 0 Then
             price_score_cell = 0 : total_score = 0
             Dim P5x As Object = BEx - self_grd2_price
             If P5x < s_grd2 Then
                 price_score_cell = 0
-            ElseIf P5x <= 0 Then
+            ElseIf P5x <= 0 And s_grd2 <> 0 Then
                 a = ((P5x * (T - LP)) / s_grd2) + LP
                 price_score_cell = Math.Exp(a)
                 If price_score_cell < 0.5 Then price_score_cell = 0.5
@@ -238,12 +238,12 @@ Partial Module LatinAmerica
             PRICE_SCORE += total_score
         End If
         '----------------------------------------------------------------------------------------------
-        If self_grd3_price > 0 And BFx > 0 Then
+        If self_grd3_price > 0 And BFx > 0 And total_vol > 0 Then
             price_score_cell = 0 : total_score = 0
             Dim P6x As Object = BFx - self_grd3_price
             If P6x < s_grd3 Then
                 price_score_cell = 0
-            ElseIf P6x <= 0 Then
+            ElseIf P6x <= 0 And s_grd3 <> 0 Then
                 a = ((P6x * (T - LP)) / s_grd3) + LP
                 price_score_cell = Math.Exp(a)
                 If price_score_cell < 0.5 Then price_score_cell = 0.5
