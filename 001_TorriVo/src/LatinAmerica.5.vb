@@ -101,8 +101,9 @@ Partial Module LatinAmerica
         If CNG_Price_Actual > 0 Then
             PriceScoreMain = PriceScoreMain + PriceScoreSub
         End If
-        ' Without a dealer price and a market average above zero, the score stays 0.
-        If (CNG_Price_Actual > 0 And Mkt_CNG_Price > 0) Then
+        ' Without a dealer price, a market average above zero and a nonzero PriceScoreSub, the
+        ' score stays 0.
+        If (CNG_Price_Actual > 0 And Mkt_CNG_Price > 0 And PriceScoreSub <> 0) Then
             CNG_PriceTemp = 0           'Price Temp Period 1
             CNG_PriceTempPeriod = 0           'Price Temp Period 2
             CNG_INTERIM_PRICE_SCORE = (Mkt_CNG_Price - CNG_Price_Actual) 'Reading a Price on the 1.8 page 'Forecast Window Price
@@ -113,7 +114,7 @@ Partial Module LatinAmerica
             ' MKT_CNG_Price_Hi_Avg, which reads 0.
             If (CNG_INTERIM_PRICE_SCORE < CNG_PriceSubTemp) Then
                 CNG_PriceTemp = 0
-            ElseIf (CNG_INTERIM_PRICE_SCORE <= 0) Then
+            ElseIf (CNG_INTERIM_PRICE_SCORE <= 0 And CNG_PriceSubTemp <> 0) Then
                 ' The exponent runs linearly from 1.164 at the market average down to
                 ' RightLine at the high band. Example: average 10, high percent 1.2 and dealer
                 ' 11 give interim -1, exponent about 0.235, reading about 1.27 and score about
