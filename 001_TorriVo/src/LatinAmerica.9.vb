@@ -166,7 +166,7 @@ Partial Module LatinAmerica
 
         '-   Car Washes
         If WSH_TRUCKS = 1 Then
-            If MKT_WSH_VOL_AVG > 0 Then
+            If Utilitarios.NZ(MKT_WSH_VOL_AVG, 0) > 0 Then
                 ' Volume equal to the market average gives 4, capped at 12, or three times the
                 ' average.
                 MOD_WSH_CNT = 4 * (WSH_VOL / MKT_WSH_VOL_AVG)
@@ -226,7 +226,7 @@ Partial Module LatinAmerica
         Dim MOD_TRUCK_WASH
         MOD_TRUCK_WASH = 0
         If SERV_TRUCK_OIL_CHG = 1 Then
-            If MKT_OIL_CHANGE_AVG > 0 Then
+            If Utilitarios.NZ(MKT_OIL_CHANGE_AVG, 0) > 0 Then
                 ' Volume equal to the market average gives 6, capped at 18, or three times the
                 ' average.
                 MOD_TRUCK_WASH = 6 * (OIL_CHANGE_VOL / MKT_OIL_CHANGE_AVG)
