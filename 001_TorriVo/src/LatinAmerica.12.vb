@@ -247,7 +247,7 @@ Partial Module LatinAmerica
         If WSH_VOL > 0 Then
             ' Sales equal to the average give 4, and the cap of 12 is reached at three times the
             ' average. When the average is 0 the wash adds nothing.
-            If MKT_WSH_VOL_AVG <> 0 Then ScoreHighQualityWash = 4 * (WSH_VOL / MKT_WSH_VOL_AVG)
+            If NZ(MKT_WSH_VOL_AVG, 0) <> 0 Then ScoreHighQualityWash = 4 * (WSH_VOL / MKT_WSH_VOL_AVG)
             If ScoreHighQualityWash > 12 Then ScoreHighQualityWash = 12
             ScoreTotalMerch_vol += ScoreHighQualityWash
         End If
@@ -270,7 +270,7 @@ Partial Module LatinAmerica
 
         ' This uses the same scale as the wash: 4 points per multiple of the average, capped at
         ' 12.
-        If MKT_OIL_CHANGE_AVG <> 0 Then Score_OilChange = 4 * (OIL_CHANGE_VOL / MKT_OIL_CHANGE_AVG)
+        If NZ(MKT_OIL_CHANGE_AVG, 0) <> 0 Then Score_OilChange = 4 * (OIL_CHANGE_VOL / MKT_OIL_CHANGE_AVG)
         If Score_OilChange > 12 Then Score_OilChange = 12
 
         ScoreTotalMerch_vol += Score_OilChange
