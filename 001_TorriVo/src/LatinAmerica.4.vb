@@ -232,7 +232,7 @@ Partial Module LatinAmerica
 
             ' If the market average is zero, the wash points stay 0. Otherwise 4 times the ratio,
             ' capped at 12, so 1.5 times the average adds 6.
-            If MKT_WSH_VOL_AVG <> 0 Then
+            If Utilitarios.NZ(MKT_WSH_VOL_AVG, 0) <> 0 Then
                 TempWshOils1 = (4 * (WSH_VOL / MKT_WSH_VOL_AVG))
             End If
 
@@ -252,7 +252,7 @@ Partial Module LatinAmerica
         ScoreADJ_Value = 0
         ' Same 4-times-ratio rule with a cap of 12 as the wash volume, but not conditional on the
         ' site having any oil changes.
-        If MKT_OIL_CHANGE_AVG <> 0 Then
+        If Utilitarios.NZ(MKT_OIL_CHANGE_AVG, 0) <> 0 Then
             ScoreADJ_Value = (4 * (OIL_CHANGE_VOL / MKT_OIL_CHANGE_AVG))
         End If
         If ScoreADJ_Value > 12 Then ScoreADJ_Value = 12
