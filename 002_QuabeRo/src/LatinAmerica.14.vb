@@ -206,7 +206,7 @@ Partial Public Module LatinAmerica
         If WSH_VOL > 0 Then
             ' Volume at the market average earns 4 points, capped at 12, which is three times the
             ' average.
-            If MKT_WSH_VOL_AVG <> 0 Then dblWashScore = CDbl(4 * (WSH_VOL / MKT_WSH_VOL_AVG))
+            If Class1.NZ(MKT_WSH_VOL_AVG, 0) <> 0 Then dblWashScore = CDbl(4 * (WSH_VOL / MKT_WSH_VOL_AVG))
             If dblWashScore > 12 Then dblWashScore = 12
             dblMerchScore = dblMerchScore + dblWashScore
         End If
