@@ -259,7 +259,7 @@ Partial Public Module LatinAmerica
         ' market average, reaching its cap of 12 at three times the average. A zero market average
         ' leaves the score at 0.
         If WSH_VOL > 0 Then
-            If MKT_WSH_VOL_AVG <> 0 Then
+            If NZ(MKT_WSH_VOL_AVG, 0) <> 0 Then
                 V_WSH_VOL_SCORE = 4 * (WSH_VOL / MKT_WSH_VOL_AVG)
             End If
 
@@ -287,7 +287,7 @@ Partial Public Module LatinAmerica
         V_OIL_CHANGE_INDEX = 0
         ' Unlike washes, oil changes are not gated on a positive volume. The cap of 12 is reached
         ' at three times the market average.
-        If MKT_OIL_CHANGE_AVG <> 0 Then
+        If NZ(MKT_OIL_CHANGE_AVG, 0) <> 0 Then
             V_OIL_CHANGE_INDEX = 4 * (OIL_CHANGE_VOL / MKT_OIL_CHANGE_AVG)
         End If
 
