@@ -253,15 +253,14 @@ Partial Public Module NA_VAR_SCRS
 
         ' The If, its continuation and the Else If form one logical line. The Else pairs with the
         ' P1_OFFR_ANS test, and the inner If has no Else, so a grade with a zero or negative price
-        ' adds nothing. When P1_OFFR_ANS = 0 the three market base price amounts are summed rather
-        ' than grade percentages.
-        If P1_OFFR_ANS = 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_Base_SF_Oct1_Prc_AMT _
+        ' adds nothing. When P1_OFFR_ANS = 0 the three market grade percentages are summed.
+        If P1_OFFR_ANS = 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_OCT1_Pct _
         Else If GAS_SF_OCT1_PRC_AMT > 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_OCT1_Pct
 
-        If P1_OFFR_ANS = 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_Base_SF_Oct2_Prc_AMT _
+        If P1_OFFR_ANS = 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_OCT2_Pct _
         Else If GAS_SF_OCT2_PRC_AMT > 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_OCT2_Pct
 
-        If P1_OFFR_ANS = 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_Base_SF_Oct3_Prc_AMT _
+        If P1_OFFR_ANS = 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_OCT3_Pct _
         Else If GAS_SF_OCT3_PRC_AMT > 0 Then Ropslf_SFGradesOffr = Ropslf_SFGradesOffr + MKT_Gas_OCT3_Pct
 
     End Function
@@ -281,13 +280,13 @@ Partial Public Module NA_VAR_SCRS
 
         Ropaut_AUGradesOffr = 0
 
-        If P1_OFFR_ANS = 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_Base_AM_Oct1_Prc_AMT _
+        If P1_OFFR_ANS = 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_OCT1_Pct _
         Else If GAS_AM_OCT1_PRC_AMT > 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_OCT1_Pct
 
-        If P1_OFFR_ANS = 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_Base_AM_Oct2_Prc_AMT _
+        If P1_OFFR_ANS = 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_OCT2_Pct _
         Else If GAS_AM_OCT2_PRC_AMT > 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_OCT2_Pct
 
-        If P1_OFFR_ANS = 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_Base_AM_Oct3_Prc_AMT _
+        If P1_OFFR_ANS = 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_OCT3_Pct _
         Else If GAS_AM_OCT3_PRC_AMT > 0 Then Ropaut_AUGradesOffr = Ropaut_AUGradesOffr + MKT_Gas_OCT3_Pct
 
     End Function
