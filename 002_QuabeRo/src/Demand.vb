@@ -34,9 +34,9 @@ Public Module Demand
         If Model = "JPCST" OrElse Model = "HOCST" Then
             ProdD = {"", "CST_DEMAND", "CST_DEMAND", "", ""}
         ElseIf Model = "NAGAS" Then
-            ProdD = {"", "GAS_DEMAND", "CST_DEMAND"}
+            ProdD = {"", "GAS_DEMAND", "CST_DEMAND", "", ""}
         ElseIf Model = "CLSUPER" Then
-            ProdD = {"", "SUPER_DEMAND"}
+            ProdD = {"", "SUPER_DEMAND", "", "", ""}
         Else
             ProdD = {"", "GAS_DEMAND", "DSL_DEMAND", "CST_DEMAND", "GNC_DEMAND"}
         End If
