@@ -253,6 +253,10 @@ Public Class EngineTests
         ' wine and liquor add 10.
         Assert.Equal(54, LaScores("HOURS_OPEN_MON_FRI", 24)(1, 2))
         Assert.Equal(64, LaScores("HOURS_OPEN_MON_FRI", 24, "CST_WINE_LIQUOR", 1)(1, 2))
+        ' 22 self-serve positions under the canopy and 22 in the open weigh 18*7 + 18*3.5 = 189,
+        ' capped at 126; all on grade 1 at a ratio of 50 they add 0.01*126*50*1.35 = 85.05: 166.85.
+        Exec("UPDATE MKT SET PRODUCT_RATIO_GAS_GRD1=50")
+        Assert.Equal(167, LaScores("ACCESSIBILITY_RATING", 4, "VISIBILITY_RATING", 4, "APPEARANCE_RATING", 4, "LOTFRONT", 10, "GAS_SELF_CANOPY_FP", 22, "GAS_SELF_NO_CANOPY_FP", 22, "GAS_OCT1_SFP", 44)(1, 1))
     End Sub
 
     <Fact>
