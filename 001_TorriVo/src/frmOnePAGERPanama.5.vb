@@ -152,6 +152,7 @@ Partial Public Class frmOnePAGERPanama
         pan.DrawToBitmap(bm, pan.ClientRectangle)
 
         Clipboard.SetDataObject(bm, True)
+        bm.Dispose()
     End Sub
     ''' <summary>
     ''' Prints one job per station. Each job shows its own print dialog and is followed by a
