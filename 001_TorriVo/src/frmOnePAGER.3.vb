@@ -162,6 +162,7 @@ Partial Public Class frmOnePAGER
 
         Panel1.DrawToBitmap(bmp, Panel1.ClientRectangle)
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
 
         Me.BackColor = Color.WhiteSmoke ' GAMBETA
 
