@@ -55,7 +55,6 @@ Partial Public Class frmOnePAGER
                             comboBCGa.SelectedValue = CStr(dr2.Item(comboBCGa.Tag))
                             ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         End If
-                        ToolTip1.SetToolTip(comboBCGa, comboBCGa.Text)
                         comboBCGa.SelectedValue = CStr(Honduras_Var.IIf(IsDBNull(dr.Item(comboBCGa.Tag)), 0, dr.Item(comboBCGa.Tag)))
                         comboBCGa.ForeColor = Drawing.Color.Chocolate
                     End If
