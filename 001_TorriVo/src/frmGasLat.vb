@@ -417,6 +417,7 @@ Partial Public Class frmGasLat
         Dim bmp As New Bitmap(TabPage1.ClientRectangle.Width, TabPage1.ClientRectangle.Height)
         TabPage1.DrawToBitmap(bmp, TabPage1.ClientRectangle)
         e.Graphics.DrawImage(bmp, 20, 20)
+        bmp.Dispose()
     End Sub
 
     Private Sub PrintPreviewToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintPreviewToolStripMenuItem.Click
