@@ -275,10 +275,13 @@ Public Class RecordTests
 
     <Fact>
     Public Sub OnePagerPrintFormFillsItsPages()
+        BD.QueryUpdate("UPDATE OUTL SET CST_CIGARRILLOS=1 WHERE OUTL_ID=8803")
         Dim f As New frmOnePAGERPanama
         f.iniID(8803)
         Open(f)
         Assert.Equal("Rec Tres", ByTag(f, "OUTL_NAME").Text)
+        ' The box labelled Cigarrillos shows the cigarette field.
+        Assert.True(f.CheckBox19.Checked)
         ' Print All: one page per outlet of the list, each filled in turn.
         f.GetType().GetField("dtPrintAll", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(f, BD.QueryView("SELECT OUTL_ID FROM OUTL WHERE OUTL_ID IN (8801, 8802) ORDER BY OUTL_ID"))
         Assert.True(PrintPage(f))
