@@ -90,8 +90,8 @@ Public Class frmQuadAllBrands
                     ' average CALC_VOL, each average taken over rows with CALC_VOL > 0. Example:
                     ' averages of 300 and 200 give 500, which is compared against an outlet's
                     ' CALC_VOL summed over both products.
-                    sSql = " (select sum(average)  from (select avg( CALC_VOL)  as average from VVSR  where REF_PROD=1 and CALC_VOL >0 UNION select avg( CALC_VOL) as average from VVSR  where REF_PROD=2 and CALC_VOL >0) as tab2) "
-                    mbrand = " (select sum(average)  from (select avg( CALC_VOL)  as average from VVSR  where REF_PROD=1 and CALC_VOL >0 UNION select avg( CALC_VOL) as average from VVSR  where REF_PROD=2 and CALC_VOL >0) as tab2) "
+                    sSql = " (select sum(average)  from (select avg( CALC_VOL)  as average from VVSR  where REF_PROD=1 and CALC_VOL >0 UNION ALL select avg( CALC_VOL) as average from VVSR  where REF_PROD=2 and CALC_VOL >0) as tab2) "
+                    mbrand = " (select sum(average)  from (select avg( CALC_VOL)  as average from VVSR  where REF_PROD=1 and CALC_VOL >0 UNION ALL select avg( CALC_VOL) as average from VVSR  where REF_PROD=2 and CALC_VOL >0) as tab2) "
 
                     Dim mn_sites_BR_prod = "(SELECT Count(*) FROM (select OUTL_ID,BR_NAME, sum(VVSR.CALC_VOL) as CALC_VOL,sum(VVSR.LOC_VOL) as LOC_VOL from VVSR  where  (VVSR.REF_PROD=1 or VVSR.REF_PROD=2) and VVSR.CALC_VOL>0 group by OUTL_ID,BR_NAME )  AS tab1  where tab1.BR_NAME= tab2.BRAND and tab1.CALC_VOL>" & sSql & " AND tab1.LOC_VOL<" & mbrand & ")"
                     ' Starts with "/" so it can be concatenated straight after a count subquery to
