@@ -570,7 +570,7 @@ Public Class frmQuad1
             Dim text As New TextObj(CStr(pt.Tag), pt.X, pt.Y + sc, CoordType.AxisXYScale, AlignH.Left, AlignV.Center)
 
             With text
-                .ZOrder = ZOrder.H_BehindAll
+                .ZOrder = ZOrder.E_BehindCurves
                 .FontSpec.Border.IsVisible = False
                 .FontSpec.Fill.IsVisible = False
                 .FontSpec.Size = 9.0
@@ -655,9 +655,10 @@ Public Class frmQuad1
         Dim SQLstr As String
         If ptfound = True Then
             Dim pair As PointPair = curve(iPt)
-            ' Only tags that parse as integers are looked up; "Name" and "ID & Name" tags end
+            ' Only tags that parse as integers are looked up; "Name", "ID & Name" and "CLIENT ID" tags end
             ' here. Points with no tag, including the reference lines, keep LOC_ID at 0 and query
             ' OUTL_ID 0.
+            If Labels.Text = "CLIENT ID" Then Exit Sub
             If pair.Tag IsNot Nothing AndAlso Not Integer.TryParse(CStr(pair.Tag), LOC_ID) Then Exit Sub
         Else
             Exit Sub
