@@ -290,7 +290,7 @@ Public Class frmQuadTM
                     ' volume. It has no TM filter, while the max/min figures are limited to the
                     ' selected TM and operation type.
                     Sql_Strg = "select (select avg(sum1) as `AVG_VOL` from (select sum(" & Vol_field & ") as sum1 from VVSR where (VVSR." & Vol_field & ">0) and (Ref_Prod=1 or Ref_Prod=2 ) group by OUTL_ID) as tab1) as Avg_Vol, max(Max_Vol) as Max_Vol , max(Max_LVol) as Max_LVol,  min(Min_Vol) as Min_Vol , min(Min_LVol) as Min_LVol, count(Max_Vol) as N_Outlt " & _
-                        " from (select sum(Calc_Vol) as Max_Vol , sum(" & Vol_field & ") as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol " & _
+                        " from (select sum(Calc_Vol) as Max_Vol , sum(Loc_Vol) as Max_LVol,  sum(Calc_Vol) as Min_Vol , sum(Loc_Vol) as Min_LVol " & _
                         "  From VVSR INNER JOIN OUTL ON VVSR.OUTL_ID = OUTL.OUTL_ID  where   OUTL.JEFE_ZONA_ID=" & cboTM.SelectedValue & " And VVSR." & Vol_field & ">0 And (Ref_Prod=1 or Ref_Prod=2) " & If(Tipo_Operacion.Text = "ALL", "", " And VVSR.Type_of_Operation=" & Tipo_Operacion.SelectedValue) & " " & _
                         " group by VVSR.OUTL_ID) as tab2"
 
@@ -595,8 +595,9 @@ Public Class frmQuadTM
                 'Point Found
                 Dim point As PointPair = curve(index)
                 ' The Tag holds the Labels column and is read here as an outlet ID, so the map
-                ' follows the outlet only when that column is OUTL_ID. A non-numeric tag throws
+                ' follows the outlet only when that column is OUTL_ID; a client ID ends here. A non-numeric tag throws
                 ' and the outer handler swallows it.
+                If Labels.Text = "Client ID" Then Exit Sub
                 selectedDriverID = point.Tag
             Else
                 Exit Sub
