@@ -349,6 +349,7 @@ Public Class RecordTests
         Assert.Equal("Outlet is a Hypermarket but no hypermarket type selected", Checked("LA", "TYPE_LOCATION=5"))
         Assert.Equal("", Checked("LA", "TYPE_LOCATION=5,HYPERMARKET_TYPE=1"))
         Assert.Contains("Outlet is open but no lot size depth indicated", Checked("LA", "TYPE_OF_OPERATION=1"))
+        Assert.DoesNotContain("no attendant hours", Checked("LA", "TYPE_OF_OPERATION=1,GAS_SELF_PUMPS=2,HOURS_ATTD_NOT_OFRD=24"))
     End Sub
 
     Private Const JapanClean As String = "LOT_FRONT_RANGE_LK=1,LOT_DEPTH_RANGE_LK=1,LOCATION_CORNER=1,ADDRESS=X,MON_FRI_HOURS=12,TYPE_OF_OPERATION=1,P1_VOL=100,TYPE_BUSINESS_LK=1,REGULAR_REGISTER_CNT=1,PRICE_EGG=1,SWEETS_OFFR=1,ACC_RATE=1,BUILDING_APPEARANCE_RATE=1,VIS_RATE=1,CLEANNESS_RATE=1,SALES_AREA_SIZE=1,APPARATUS_UTENSIL_RATE=1,DEDICATED_PARKING_CNT=1,NEATNESS_OF_ITEM_DISPLAY_RATE=1,OUT_OF_STOCK_RATING=1,INSIDE_PROMO_MERCH_RATE=1,PRICE_CARD_DISPLAY_RATE=1"
@@ -368,6 +369,7 @@ Public Class RecordTests
         Assert.Equal("", Checked("HO", HondurasClean))
         Assert.Equal("Store has selling area but  doesn't have any registers", Checked("HO", HondurasClean & ",NO_OF_REGISTERS=0"))
         Assert.Equal("Store is mid block location, but some of the following info is missing on the primary street: Thru lanes or Traffic", Checked("HO", HondurasClean & ",ADDRESS1_TRAFFIC=0"))
+        Assert.DoesNotContain("mid block", Checked("HO", HondurasClean & ",ACCESS_TYPE=2,ADDRESS1_TRAFFIC=0"))
         Assert.Equal("Store has no Price 3", Checked("HO", HondurasClean & ",PRICE_3=0"))
     End Sub
 End Class
