@@ -208,7 +208,7 @@ Partial Public Class frmRO_JP
     Dim lensval, spc As Integer
     For ix As Integer = 0 To dt_ROData.Rows.Count - 1
       dr_ROData = dt_ROData.Rows(ix)
-      If IsDBNull(mycomboicon.Text) Then
+      If Not IsNumeric(Split(mycomboicon.Text, "/")(0)) Then
         Exit For
       End If
       lensval = 0
