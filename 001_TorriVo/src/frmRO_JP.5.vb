@@ -22,8 +22,8 @@ Partial Public Class frmRO_JP
                 If cntl.Text.Length = 0 Then
                     cntl.Text = 0
                 End If
-                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Double.Parse(cntl.Text))) & ", "
-                dr_ROData.Item(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Double.Parse(cntl.Text)))
+                Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Val(cntl.Text))) & ", "
+                dr_ROData.Item(Strings.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Val(cntl.Text)))
             Else
                 Update_Str = Update_Str & cntl.Tag & "=" & Chr(34) & Replace(cntl.Text, Chr(34), Chr(34) & Chr(34)) & Chr(34) & ", "
                 Try
@@ -173,6 +173,8 @@ Partial Public Class frmRO_JP
                                 ElseIf innerCntl.Tag <> Nothing Then
                                     lstr = innerCntl.Tag
 
+                                Else
+                                    lstr = ""
                                 End If
                                 If lstr = Me.DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                     Me.TabControl1.SelectedIndex = myTabCount
@@ -185,6 +187,8 @@ Partial Public Class frmRO_JP
                                 lstr = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
                             ElseIf cntl.Tag <> Nothing Then
                                 lstr = cntl.Tag
+                            Else
+                                lstr = ""
                             End If
                             If lstr = Me.DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                 Me.TabControl1.SelectedIndex = myTabCount
