@@ -130,6 +130,7 @@ Partial Public Class frmRO_JP
             Str = "Create a New Template"
             o = "NewName"
             o = InputBox(sql, Str, o)
+            If o = "" Then Return
             If BD.QueryView("Select * from OUTL_TEMPLATE Where Plantilla_NAME='" & Replace(CStr(o), "'", "''") & "'").Rows.Count > 0 Then
                 dr = New DialogResult
                 dr = System.Windows.Forms.MessageBox.Show(Me, "Template Exist.  Do you want to replace it?  ", "Creating...", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
