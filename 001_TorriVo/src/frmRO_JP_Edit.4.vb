@@ -55,7 +55,7 @@ Partial Public Class frmRO_JP_Edit
         ElseIf TypeOf cntl Is RadioButton Then
             myRadioButton = CType(cntl, RadioButton)
             If myRadioButton.Tag <> "" Then
-                If myRadioButton.Tag.ToString.Substring(0, 1) = "" Then
+                If myRadioButton.Tag.ToString.Substring(0, 1) <> "" Then
                     If myRadioButton.Checked Then
                         Update_Str &= myRadioButton.Tag & "=1" & ", "
                         dr.Item(myRadioButton.Tag) = 1
@@ -97,6 +97,10 @@ Partial Public Class frmRO_JP_Edit
     Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save.Click
         Dim intUnitID As Integer
 
+        If txtOUTL_ID.Text.Length = 0 Then
+            MsgBox("El Numero de Tiendas no puede estar vacio")
+            Exit Sub
+        End If
         Try
             intUnitID = CInt(txtOUTL_ID.Text)
 
@@ -207,6 +211,8 @@ Partial Public Class frmRO_JP_Edit
                             Else
                                 If child_cntl.Tag <> Nothing Then
                                     Current_Tag = child_cntl.Tag
+                                Else
+                                    Current_Tag = ""
                                 End If
                             End If
 
@@ -221,6 +227,8 @@ Partial Public Class frmRO_JP_Edit
                         Else
                             If cntl.Tag <> Nothing Then
                                 Current_Tag = cntl.Tag
+                            Else
+                                Current_Tag = ""
                             End If
                         End If
 
