@@ -100,7 +100,9 @@ Public Class RecordTests
             If e.Key = "CLSUPER" Then CType(e.Value, frmRO_Super_CL).setEditForm()
             Open(e.Value)
             ByTag(e.Value, "OUTL_NAME").Text = "Rec " & e.Key
+            If e.Key = "JPCST" Then CType(ByTag(e.Value, "P1_OFFR_ANS"), RadioButton).Checked = True
             Dialogs.Answer(Sub() Click(e.Value, "Save_Click"))
+            If e.Key = "JPCST" Then Assert.Equal(1, CInt(Field("SELECT P1_OFFR_ANS FROM OUTL WHERE OUTL_ID=8801")))
             Assert.Equal("Rec " & e.Key, Field("SELECT OUTL_NAME FROM OUTL WHERE OUTL_ID=8801").ToString, True)
             Assert.Equal("5 1", Field("SELECT CONCAT(TYPE_OF_OPERATION, ' ', JEFE_ZONA_ID) FROM OUTL WHERE OUTL_ID=8801"))
             e.Value.Close()
