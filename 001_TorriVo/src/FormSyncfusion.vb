@@ -21,9 +21,8 @@ Public Class FormSyncfusion
         cboProducts.SelectedIndex = 0
         cboLabels.SelectedIndex = 1
 
-        ' The product number is the combo position plus one, so the combo order must match
-        ' Ref_Prod: index 0 gives 1, and the trailing union row at index 4 gives 5.
-        producto = cboProducts.SelectedIndex + 1
+        ' The product number is the combo's bound REF_PROD, so the trailing union row gives 5.
+        producto = CInt(cboProducts.SelectedValue)
 
         CboVariable.Items.Add("Facility")
         CboVariable.Items.Add("Merchandising")
@@ -53,7 +52,7 @@ Public Class FormSyncfusion
         Dim SALES_VOL_MAX As Integer
         Dim str_label As String
 
-        producto = cboProducts.SelectedIndex + 1
+        producto = CInt(cboProducts.SelectedValue)
         SALES_VOL_MAX = 0
         LOC_VOL_MAX = 0
 
