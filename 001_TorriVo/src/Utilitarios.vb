@@ -1174,6 +1174,7 @@ Module Utilitarios
             End If
         Catch Excepcion As Exception
             MsgBox("Error in Does OUTL Exist routine: " & vbCrLf & Excepcion.Message)
+            Throw
         End Try
 
     End Function
