@@ -212,6 +212,10 @@ Public Class AnalysisTests
         Assert.Equal("29700,27000,62", pts("Dealer"))
         Assert.Equal("29317,0 29317,29317 29317,43700", pts("LOC_VOL_AVG"))
         Assert.Equal("101", chart.Series("Company").Styles(0).Text)
+        Ctl(Of ComboBox)(f, "cboProducts").SelectedIndex = 3 ' Gas 7 DSl, after the three modeled products: 1 and 2 summed after closure.
+        Handler(f, "Button1_Click")
+        Assert.Equal("65300,57000,79 41600,39000,88", pts("Company"))
+        Assert.Equal("37500,0 37500,37500 37500,57000", pts("LOC_VOL_AVG"))
 
         Ctl(Of ComboBox)(f, "cboAction").SelectedIndex = 2 ' Picture
         Dim region As New ChartRegion With {.SeriesIndex = 1, .PointIndex = 0}
