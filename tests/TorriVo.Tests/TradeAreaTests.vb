@@ -294,6 +294,14 @@ Public Class TradeAreaTests
         Assert.Equal(" OUTL_ID=94001 or OUTL_ID=94002", WherePriceZones)
         f.PriceShowSelected("OUTL_ID=94001", 1, "94001")
         Assert.Equal(3, Open(Of frmAdjustPriceZones).DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+        ' A row added there is saved under the zone's outlet and keeps the ID it was given.
+        Dim adjust = Open(Of frmAdjustPriceZones)()
+        CType(adjust.DataGridView1.DataSource, DataTable).Rows.Add(Nothing, 94001, 94003, "SEC", 1, 50, 1, 1, "added")
+        Dim added = adjust.DataGridView1.Rows(adjust.DataGridView1.RowCount - 2)
+        added.Cells("ACTIVE1").Value = 1
+        added.Cells(0).Tag = "Change"
+        Dialogs.Answer(Sub() Handler(adjust, "Button1_Click"))
+        Assert.Equal(CInt(BD.QueryView("select ID from PZ where CIA_ID=94001 and COMMENTS='added'").Rows(0)(0)), CInt(added.Cells(0).Value))
         Handler(f, "ClearToolStripMenuItem_Click_1")
         Assert.Equal(2, Calls("PriceZonesClear").Count)
     End Sub
