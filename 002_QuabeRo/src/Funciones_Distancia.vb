@@ -326,14 +326,14 @@ Public Module Funciones_Distancia
     Public Sub Populate_Latlon_Reference_4_Tactica(ByVal OutletNum As Double, ByVal Latitud As Double, ByVal Longitud As Double, ByVal LatLonProd As Integer)
         BD.QueryUpdate("Delete  from LatLon_Reference;")
         BD.QueryUpdate("insert into LatLon_Reference (SITE_ID, LATY_NUM, LONX_NUM)  SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.LATY_NUM, VVSR_PROCESSING.LONX_NUM  FROM VVSR_PROCESSING  where ref_prod=" & LatLonProd & ";")
-        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud & "," & Longitud & ",LATY_NUM,LONX_NUM)")
+        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Longitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",LATY_NUM,LONX_NUM)")
         BD.QueryUpdate("UPDATE LatLon_Reference SET Distance = 0.0 where Distance is null")
     End Sub
     Public Sub Populate_Latlon_Reference_4_Tactica_without_prod(ByVal OutletNum As Double, ByVal Latitud As Double, ByVal Longitud As Double, ByVal LatLonProd As Integer)
         BD.QueryUpdate("Delete  from LatLon_Reference;")
         ' This version loads every distinct non-type-2 site and ignores LatLonProd and OutletNum.
         BD.QueryUpdate("insert into LatLon_Reference (SITE_ID, LATY_NUM, LONX_NUM)  SELECT distinct VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.LATY_NUM, VVSR_PROCESSING.LONX_NUM  FROM VVSR_PROCESSING  where Tac_Type<>2 ;")
-        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud & "," & Longitud & ",LATY_NUM,LONX_NUM)")
+        BD.ExecuteQuerytAlter("Update LatLon_Reference Set Distance = GetDistance(" & Latitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & Longitud.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",LATY_NUM,LONX_NUM)")
         BD.QueryUpdate("UPDATE LatLon_Reference SET Distance = 0.0 where Distance is null")
     End Sub
     Public Sub Populate_Latlon_Reference(ByVal OutletNum As Double, ByVal Latitud As Double, ByVal Longitud As Double, ByVal LatLonProd As Integer)
