@@ -34,8 +34,8 @@ Module Funciones_Distancia
                 ' null) are skipped in this pass, but they still take part in the pairing pass
                 ' below.
                 If (Not IS_It_Chained(dr_dist.Item("OUTL_ID"), tactic_ID)) Then
-                    ' The radius is chosen per outlet. For any other Model no branch runs, so
-                    ' distance_max keeps the previous outlet's value, or 0 on the first row.
+                    ' The radius is chosen per outlet. Models other than JPCST use 10, or 20 for
+                    ' TYPE_LOCATION 6.
                     If Model = "JPCST" Then
                         If dr_dist.Item("CI_CURVE") = 2 Then
                             distance_max = 12
@@ -44,7 +44,7 @@ Module Funciones_Distancia
                         Else
                             distance_max = 5
                         End If
-                    ElseIf Model = "LAGAS" Then
+                    Else
                         If dr_dist.Item("TYPE_LOCATION") = 6 Then
                             distance_max = 20
                         Else
