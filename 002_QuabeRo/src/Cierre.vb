@@ -138,7 +138,7 @@ Module Cierre
                 'CI_ Impact Calculation
                 'for single target outlet per tactic
                 Sql_Cierre = "UPDATE COM_IMP INNER JOIN VVSR_PROCESSING ON (COM_IMP.OUTL_ID = VVSR_PROCESSING.OUTL_ID) AND (COM_IMP.Ref_Prod = VVSR_PROCESSING.Ref_Prod)  " & _
-                         "SET VVSR_PROCESSING.CI_" & dr("OUTL_ID") & " =If((COM_IMP.CI_X*" & Str(GtmfStep) & "/" & Str(Sum_CI_X_M) & ")<Max_Contrib,Round(-COM_IMP.CI_X*" & Str(GtmfStep) & "/" & Str(Sum_CI_X_M) & ",4),-Max_Contrib)" & _
+                         "SET VVSR_PROCESSING.CI_" & dr("OUTL_ID") & " =VVSR_PROCESSING.CI_" & dr("OUTL_ID") & "+If((COM_IMP.CI_X*" & Str(GtmfStep) & "/" & Str(Sum_CI_X_M) & ")<Max_Contrib,Round(-COM_IMP.CI_X*" & Str(GtmfStep) & "/" & Str(Sum_CI_X_M) & ",4),-Max_Contrib)" & _
                          " , Not_Realized = If((COM_IMP.CI_X*" & Str(GtmfStep) & "/" & Str(Sum_CI_X_M) & ")<Max_Contrib,0,round((COM_IMP.CI_X*" & Str(GtmfStep) & "/" & Str(Sum_CI_X_M) & ")-COM_IMP.Max_Contrib,4));"
                 ' A neighbour's share is CI_X·GtmfStep/sum. If the share is below MAX_Contrib it
                 ' is subtracted in full. Otherwise the loss stops at MAX_Contrib and the excess
@@ -452,7 +452,7 @@ Module Cierre
                     Not_Realized = BD.QueryView(" Select Sum(Not_Realized) from COM_IMP;").Rows(0)(0)
 
                 End If
-                BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & dr("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Not_Realized & " Where (Ref_prod=" & dr("Ref_Prod") & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & dr("OUTL_ID") & ");")
+                BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & dr("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Str(Not_Realized) & " Where (Ref_prod=" & dr("Ref_Prod") & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & dr("OUTL_ID") & ");")
 
                 BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & dr("OUTL_ID") & "=0 where isnull(CI_" & dr("OUTL_ID") & ");")
 
