@@ -214,24 +214,24 @@ Module Cierre
             ' identical in every column.
             Sql_Cierre = "INSERT INTO COM_IMP ( OUTL_ID, CALC_VOL, Survey_Vol, Distance, Ref_Prod, CI_X, MAX_Contrib)   " & _
                                     "SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.CALC_VOL, VVSR_PROCESSING.Survey_VOL, if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR) AS Distance, VVSR_PROCESSING.Ref_Prod,  " & _
-                                    " Round(0.1*VVSR_PROCESSING.CALC_VOL*" & Gamma & "/POW(" & Pbr & "*3.14159," & Eta & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Alpha1 & "))/" & Afr & "))/" & Alpha2 & "*0.003,4) AS CI_X, " & _
+                                    " Round(0.1*VVSR_PROCESSING.CALC_VOL*" & Str(Gamma) & "/POW(" & Str(Pbr) & "*3.14159," & Str(Eta) & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Str(Alpha1) & "))/" & Str(Afr) & "))/" & Str(Alpha2) & "*0.003,4) AS CI_X, " & _
                                     "If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.4,4),Round(VVSR_PROCESSING.Survey_VOL*0.4,4)) as MAX_Contrib" & _
                                     " FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID  " & _
                                     " WHERE ((VVSR_PROCESSING.OUTL_ID<>" & TAC_dr("OUTL_ID") & ")  " & _
                                     " AND (VVSR_PROCESSING.Ref_Prod=1)   " & _
                                     " AND (VVSR_PROCESSING.Tac_Type<>3))  " & _
                                     " AND (CR.TACTIC_ID=0 OR CR.TACTIC_ID= " & MyTacID & " ) " & _
-                                    " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & MyClosureDistance & _
+                                    " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & Str(MyClosureDistance) & _
                                     " and CR.FR_OUTL_ID=" & TAC_dr("OUTL_ID") & " UNION " & _
                                     " SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.CALC_VOL, VVSR_PROCESSING.Survey_VOL, if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR) AS Distance, VVSR_PROCESSING.Ref_Prod,  " & _
-                                     " Round(0.1*" & Factor & "*VVSR_PROCESSING.CALC_VOL*" & Gamma & "/POW(" & Pbr & "*3.14159," & Eta & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Alpha1 & "))/" & Afr & "))/" & Alpha2 & "*0.003,4) AS CI_X, " & _
+                                     " Round(0.1*" & Str(Factor) & "*VVSR_PROCESSING.CALC_VOL*" & Str(Gamma) & "/POW(" & Str(Pbr) & "*3.14159," & Str(Eta) & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Str(Alpha1) & "))/" & Str(Afr) & "))/" & Str(Alpha2) & "*0.003,4) AS CI_X, " & _
                                      "If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.004,4),Round(VVSR_PROCESSING.Survey_VOL*0.004,4)) as MAX_Contrib" & _
                                      " FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID  " & _
                                      " WHERE ((VVSR_PROCESSING.OUTL_ID<>" & TAC_dr("OUTL_ID") & ")  " & _
                                      " AND (VVSR_PROCESSING.Ref_Prod=2)  " & _
                                      " AND (VVSR_PROCESSING.Tac_Type<>3))  " & _
                                      " AND (CR.TACTIC_ID=0 OR CR.TACTIC_ID= " & MyTacID & " ) " & _
-                                     " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & MyClosureDistance & _
+                                     " And if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)<" & Str(MyClosureDistance) & _
                                      " and CR.FR_OUTL_ID=" & TAC_dr("OUTL_ID")
             BD.QueryInsert(Sql_Cierre)
 
@@ -265,7 +265,7 @@ Module Cierre
 
             ' The closed outlet keeps Calc_Vol - Survey_Vol less what neighbours could not absorb.
             ' Across the column, this balances the neighbour entries up to 4-decimal rounding.
-            BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & TAC_dr.Item("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Not_Realized & " Where (Ref_prod=" & Prod & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & TAC_dr.Item("OUTL_ID") & ");")
+            BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & TAC_dr.Item("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Str(Not_Realized) & " Where (Ref_prod=" & Prod & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & TAC_dr.Item("OUTL_ID") & ");")
             ' These CI_ columns allow NULL. NULL is reset to 0 because one NULL would make the
             ' CALC_AFT_CIERRE sum NULL for that row.
             BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & TAC_dr.Item("OUTL_ID") & "=0 where isnull(CI_" & TAC_dr.Item("OUTL_ID") & ");")
@@ -573,7 +573,7 @@ Module Cierre
                 ' two COM_IMP rows.
                 Dim Sql_Cierre As String = "INSERT INTO COM_IMP ( OUTL_ID, CALC_VOL, Survey_Vol, Distance, Ref_Prod, CI_X, MAX_Contrib)   " & _
                 "SELECT VVSR_PROCESSING.OUTL_ID, VVSR_PROCESSING.CALC_VOL, VVSR_PROCESSING.Survey_VOL, if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR) AS Distance, VVSR_PROCESSING.Ref_Prod,  " & _
-                " Round(0.1*VVSR_PROCESSING.CALC_VOL*" & Gamma & "/POW(" & Pbr & "*3.14159," & Eta & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Alpha1 & "))/" & Afr & "))/" & Alpha2 & "*0.003,4) AS CI_X, " & _
+                " Round(0.1*VVSR_PROCESSING.CALC_VOL*" & Str(Gamma) & "/POW(" & Str(Pbr) & "*3.14159," & Str(Eta) & ")*POW(2.71828,(-(POW(if(CR.OVR_CR is null,CR.CONV_RATE,CR.OVR_CR)," & Str(Alpha1) & "))/" & Str(Afr) & "))/" & Str(Alpha2) & "*0.003,4) AS CI_X, " & _
                 "If(VVSR_PROCESSING.Survey_VOL=0,Round(VVSR_PROCESSING.Calc_VOL*0.4,4),Round(VVSR_PROCESSING.Survey_VOL*0.4,4)) as MAX_Contrib" & _
                 " FROM VVSR_PROCESSING INNER JOIN CR ON VVSR_PROCESSING.OUTL_ID = CR.TO_OUTL_ID  " & _
                 " WHERE ((VVSR_PROCESSING.OUTL_ID<>" & TAC_dr("OUTL_ID") & ")  " & _
@@ -603,7 +603,7 @@ Module Cierre
                 End If
                 ' The per-product split makes the closed outlet's column and its neighbours net to
                 ' about zero for this product.
-                BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & TAC_dr.Item("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Not_Realized & " Where (Ref_prod=" & TAC_dr("Ref_Prod") & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & TAC_dr.Item("OUTL_ID") & ");")
+                BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & TAC_dr.Item("OUTL_ID") & " =Calc_Vol - Survey_Vol" & "-" & Str(Not_Realized) & " Where (Ref_prod=" & TAC_dr("Ref_Prod") & ") And (Tac_Type > 0) And (VVSR_PROCESSING.OUTL_ID=" & TAC_dr.Item("OUTL_ID") & ");")
                 BD.QueryUpdate("Update VVSR_PROCESSING set CI_" & TAC_dr.Item("OUTL_ID") & "=0 where isnull(CI_" & TAC_dr.Item("OUTL_ID") & ");")
 
                 VVSR_dt.Columns.Clear()
