@@ -35,7 +35,8 @@ Public Module Jenks_ClassificationMethod
             breaks(j) = -1
         Next
 
-        ' Row 0 is read before the loop, so the query must return at least one row.
+        ' Row 0 is read before the loop; an empty table has nothing to classify.
+        If TDT.Rows.Count = 0 Then Exit Sub
         currentValue = CDbl(TDT.Rows(0).Item(Field_Name))
         Lastvalue = CDbl(TDT.Rows(0).Item(Field_Name))
         Dim m As Integer
