@@ -211,7 +211,8 @@ Module Utilitarios
                 tb.Rows.Clear()
                 tb.Columns.Clear()
 
-                MyStr = "Select  BR_NAME, Ref_Prod ,  Round(AVG(a1)) as '1', Round(AVG(a2)) as '2', Round(AVG(a3)) as '3', Round(AVG(a4)) as '4'" & _
+                Dim rndFn As String = If(I = 6 OrElse I = 11, "", "Round")
+                MyStr = "Select  BR_NAME, Ref_Prod ,  " & rndFn & "(AVG(a1)) as '1', " & rndFn & "(AVG(a2)) as '2', " & rndFn & "(AVG(a3)) as '3', " & rndFn & "(AVG(a4)) as '4'" & _
                      "  from (  SELECT VVSR_TAC.BR_NAME, VVSR_TAC.Ref_Prod, " & myOp(I) & " AS `The Value`," & _
                      "      IF(OUTL.Type_Of_Operation IN (1)," & MyOp(i) & ",Null) AS 'a1'," & _
                      "      IF(OUTL.TYPE_OF_OPERATION IN (2)," & MyOp(i) & ",Null) AS 'a2'," & _
@@ -227,10 +228,10 @@ Module Utilitarios
                     For m = 0 To tb.Rows.Count - 1
                         row1 = tb.Rows(m)
                         MyStr = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`)  VALUES ('" & row1(0) & "', '" & MyTables(i) & "', " & q & " , " & _
-                                NZ(row1(2), 0) & ", " & _
-                                NZ(row1(3), 0) & ", " & _
-                                NZ(row1(4), 0) & ", " & _
-                                NZ(row1(5), 0) & ", " & _
+                                Str(NZ(row1(2), 0)) & ", " & _
+                                Str(NZ(row1(3), 0)) & ", " & _
+                                Str(NZ(row1(4), 0)) & ", " & _
+                                Str(NZ(row1(5), 0)) & ", " & _
                                 NZ(row1(1), 0) & ") ;"
 
                         BD.QueryUpdate(MyStr)
