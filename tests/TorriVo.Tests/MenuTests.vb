@@ -134,7 +134,7 @@ Public Class MenuTests
     Public Sub CreateTypOpDataCountsAndAveragesEachBrandByTypeOfOperation()
         BD.QueryDelete("DELETE FROM VVSR_TAC WHERE BR_NAME='MNU_TYPOP'")
         Outlet(95101, type:=1) : Outlet(95102, type:=1) : Outlet(95103, type:=2)
-        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, BR_NAME, CALC_VOL) VALUES (0, 95101, 1, 'MNU_TYPOP', 100), (0, 95102, 1, 'MNU_TYPOP', 300), (0, 95103, 1, 'MNU_TYPOP', 500)")
+        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, BR_NAME, CALC_VOL, LOC_VOL) VALUES (0, 95101, 1, 'MNU_TYPOP', 100, 125), (0, 95102, 1, 'MNU_TYPOP', 300, 300), (0, 95103, 1, 'MNU_TYPOP', 500, 500)")
         Dialogs.Answer(Sub() Utilitarios.Create_ByTypeOP_Data())
         Dim n = BD.QueryView("SELECT `1`, `2`, `3` FROM N_OUTLETS_TYPE_OP WHERE BRAND='MNU_TYPOP'").Rows(0)
         Assert.Equal({2.0, 1.0, 0.0}, {CDbl(n(0)), CDbl(n(1)), CDbl(n(2))})
@@ -143,6 +143,8 @@ Public Class MenuTests
         Dim total = CDbl(BD.QueryView("SELECT Count(Calc_VOL) FROM VVSR_TAC WHERE CALC_VOL>0 AND Ref_Prod=1 AND TACTIC_ID=0").Rows(0)(0))
         Dim share = BD.QueryView("SELECT CODO FROM TYPE_OP_DATA WHERE BRAND='MNU_TYPOP' AND DATA='Outlet Share'").Rows(0)
         Assert.Equal(2 / total, CDbl(share(0)), 6)
+        ' Location effectiveness keeps its fraction: (0.8 + 1) / 2.
+        Assert.Equal(0.9, CDbl(BD.QueryView("SELECT CODO FROM TYPE_OP_DATA WHERE BRAND='MNU_TYPOP' AND DATA='Location Effectiveness'").Rows(0)(0)), 6)
     End Sub
 
     <Fact>
