@@ -198,6 +198,8 @@ Public Class EngineTests
         Try
             For Each mkt In {"NAGAS", "JPCST", "CLSUPER", "HOCST"}
                 Market(mkt)
+                ' The new outlet has no surveyed volume.
+                Exec("UPDATE OUTL_TAC SET P1_VOL=NULL WHERE OUTL_ID=96003")
                 Assert.True(Run(), mkt)
                 Dim scored = If(mkt = "NAGAS", 96001, 96003)
                 Assert.True(Vol(scored, "Fac_SCR") > 0 And Vol(scored, "Price_SCR") > 0, mkt)
