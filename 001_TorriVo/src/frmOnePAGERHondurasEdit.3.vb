@@ -110,7 +110,7 @@ Partial Public Class frmOnePAGERHondurasEdit
 
             myRadioButton = cntl
             If myRadioButton.Tag <> "" Then
-                If myRadioButton.Tag.ToString.Substring(0, 1) <> "" Then Exit Sub
+                If myRadioButton.Tag.ToString.Substring(0, 1) = "*" Then Exit Sub
                 If myRadioButton.Checked Then
                     Update_Str += myRadioButton.Tag & "=1, "
                 Else
