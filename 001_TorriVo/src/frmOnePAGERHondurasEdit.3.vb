@@ -268,7 +268,7 @@ Partial Public Class frmOnePAGERHondurasEdit
                         For Each xcntl In cntl.Controls
                             If Strings.Left(xcntl.Tag, 1) = "#" Then
                                 strCompFldName = Strings.Right(xcntl.Tag, Len(xcntl.Tag) - 1).ToString
-                            Else : If xcntl.Tag <> Nothing Then strCompFldName = xcntl.Tag
+                            Else : strCompFldName = "" : If xcntl.Tag <> Nothing Then strCompFldName = xcntl.Tag
                             End If
                             If strCompFldName = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                                 tabControl1.SelectedIndex = i
@@ -278,7 +278,7 @@ Partial Public Class frmOnePAGERHondurasEdit
                     Else
                         If Strings.Left(cntl.Tag, 1) = "#" Then
                             strCompFldName = Strings.Right(cntl.Tag, Len(cntl.Tag) - 1).ToString
-                        Else : If cntl.Tag <> Nothing Then strCompFldName = cntl.Tag
+                        Else : strCompFldName = "" : If cntl.Tag <> Nothing Then strCompFldName = cntl.Tag
                         End If
                         If strCompFldName = DataGridView1.Item(1, e.RowIndex).Value.ToString Then
                             tabControl1.SelectedIndex = i
