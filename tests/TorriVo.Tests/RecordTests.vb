@@ -101,6 +101,7 @@ Public Class RecordTests
             Open(e.Value)
             ByTag(e.Value, "OUTL_NAME").Text = "Rec " & e.Key
             If e.Key = "JPCST" Then CType(ByTag(e.Value, "P1_OFFR_ANS"), RadioButton).Checked = True
+            If e.Key = "HOCST" Then ByTag(e.Value, "#SEATS").Text = "n/a" ' A number box left with a note.
             Dialogs.Answer(Sub() Click(e.Value, "Save_Click"))
             If e.Key = "JPCST" Then Assert.Equal(1, CInt(Field("SELECT P1_OFFR_ANS FROM OUTL WHERE OUTL_ID=8801")))
             Assert.Equal("Rec " & e.Key, Field("SELECT OUTL_NAME FROM OUTL WHERE OUTL_ID=8801").ToString, True)
