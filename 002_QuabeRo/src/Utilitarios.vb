@@ -243,9 +243,10 @@ Public Module Utilitarios
             End If
 
         Catch ex As Exception
-            ' After the message, the function returns False, so an error reads as "does not
+            ' After the message, the error goes on to the caller, so it never reads as "does not
             ' exist".
             MsgBox("Error in Does OUTL Exist routine: " & vbCrLf & ex.Message)
+            Throw
         End Try
     End Function
     ''' <summary>
