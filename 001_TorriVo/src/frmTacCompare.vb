@@ -23,8 +23,8 @@ Public Class frmTacCompare
         cboProduct.SelectedValue = ActiveProduct
         ToolTip1.ShowAlways = True
         ' Set up ToolTip parameters
-        ToolTip1.ReshowDelay = 10
         ToolTip1.AutomaticDelay = 100
+        ToolTip1.ReshowDelay = 10
 
         ' Set up the ToolTip text for the Button.
         ToolTip1.SetToolTip(Button1, "Refresh Report")
