@@ -34,10 +34,9 @@ Public Class Tactica_frm
         End If
         '---- Tool tips ------
         ToolTip1.ShowAlways = True
-        ' Setting AutomaticDelay next recomputes ReshowDelay as one fifth of its value, 20 ms.
-        ToolTip1.ReshowDelay = 10
-        'time takes for a tooltip move to new tooltip area
         ToolTip1.AutomaticDelay = 100
+        'time takes for a tooltip move to new tooltip area
+        ToolTip1.ReshowDelay = 10
         ToolTip1.SetToolTip(Me.Button1, "Refresh Report")
         ToolTip1.SetToolTip(Me.Button2, "Copy to Clipboard")
         'Auto translates all objects in the form
