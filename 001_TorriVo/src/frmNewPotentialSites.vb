@@ -112,7 +112,7 @@ Public Class frmNewPotentialSites
         ' While the combo is still being bound, SelectedValue can be the whole DataRowView instead
         ' of the Level1 text. Loading subfolders then would query with the wrong text.
         If TypeOf (cboFolder.SelectedValue) Is DataRowView Then Exit Sub
-        Call Utilitarios.FillComboBox(cboSubfolder, BCGbd.BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 like '" & SqlText(cboFolder.SelectedValue) & "' and level2 <> '' order by Level2"), True, "")
+        Call Utilitarios.FillComboBox(cboSubfolder, BCGbd.BD.QueryView("select distinct Level2, Level2 from TACTIC where  TACTIC_ID>0 AND Level1 = '" & SqlText(cboFolder.SelectedValue) & "' and level2 <> '' order by Level2"), True, "")
 
     End Sub
 
