@@ -338,7 +338,7 @@ Public Class frmNewPotentialSites
                                 If Utilitarios.NZ(dr_DTData(dc_col.ColumnName), rightNow) <> rightNow Then Update_Str = Update_Str & dc_colBase.ColumnName & "='" & Utilitarios.AssembleDate(dr_DTData(dc_col.ColumnName)) & "',"
                             Else
                                 ' A template value of "-1" is not copied.
-                                If Utilitarios.NZ(dr_DTData(dc_col.ColumnName).ToString, "-1") <> "-1" Then Update_Str = Update_Str & dc_colBase.ColumnName & "='" & SqlText(dr_DTData(dc_col.ColumnName)) & "',"
+                                If Utilitarios.NZ(dr_DTData(dc_col.ColumnName), "-1").ToString <> "-1" Then Update_Str = Update_Str & dc_colBase.ColumnName & "='" & SqlText(dr_DTData(dc_col.ColumnName)) & "',"
                             End If
                             ' Removing the matched column keeps it from being matched again.
                             ' DTSchema is built once per call, so the removal holds for later
