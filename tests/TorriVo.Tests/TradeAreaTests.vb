@@ -263,6 +263,20 @@ Public Class TradeAreaTests
             o.Close()
         End Sub)
         Assert.Equal("2000", edited)
+        ' A new count keeps its territory and order.
+        Dim t As New frmTraffic
+        t.setLatLon(3, 3)
+        t.Show()
+        t.cboSite1.SelectedIndex = 1
+        t.cboPrimSec1.SelectedIndex = 0
+        t.ComboDORVANEX1.SelectedIndex = 0
+        t.txtStreet.Text = "TA new"
+        t.txtTerritorio.Text = "7"
+        t.txtOrder.Text = "2"
+        Dialogs.Answer(Sub() Handler(t, "butsave_Click"))
+        Dim saved = Convert.ToString(BD.QueryView("select concat(TC_TERRITORY, ' ', TC_ORDER) from FLUJOS where StreetName='TA new'").Rows(0)(0))
+        BD.QueryDelete("delete from FLUJOS where StreetName='TA new'")
+        Assert.Equal("7 2", saved)
     End Sub
 
     <Fact>
