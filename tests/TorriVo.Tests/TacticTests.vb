@@ -478,6 +478,13 @@ Public Class TacticTests
         Dim row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value = "TACBR1")
         Assert.Equal(100.0, CDbl(row.Cells("MS").Value), 2)
         Assert.Equal(100 - 1400 * 100 / 2400, CDbl(row.Cells("MS Diff").Value), 2)
+        ' Diesel, tactic 7101 compared: TACBR1's new build 7103 is that whole market.
+        f.cboTactic1.SelectedValue = "7102"
+        f.cboTactic2.SelectedValue = "7101"
+        f.cboProduct.SelectedValue = "2"
+        Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        row = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells(0).Value = "TACBR1")
+        Assert.Equal({100.0, 1}, {CDbl(row.Cells("MS").Value), CDbl(row.Cells("ME").Value)})
         f.Close()
     End Sub
 
