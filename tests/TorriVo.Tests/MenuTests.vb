@@ -1,5 +1,5 @@
 Imports TorriVo
-''' <summary>The Market, Query and Support menus of the main window (issue 5).</summary>
+''' <summary>The Market, Query and Support menus of the main window.</summary>
 Public Class MenuTests
     Private Shared Sub Outlet(id As Integer, Optional lat As Double = 10.5, Optional lon As Double = -66.9, Optional type As Integer = 1)
         BD.QueryDelete("DELETE FROM OUTL WHERE OUTL_ID=" & id)

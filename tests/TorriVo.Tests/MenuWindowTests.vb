@@ -1,6 +1,6 @@
 Imports System.Reflection
 Imports TorriVo
-''' <summary>The Market, Query and Support menu items of the main window (issue 5), through its handlers.</summary>
+''' <summary>The Market, Query and Support menu items of the main window, through its handlers.</summary>
 Public Class MenuWindowTests
     Private Shared Function NewWindow() As Object
         Return Activator.CreateInstance(GetType(frmQueryBuilder).Assembly.GetType("TorriVo.DORVANEXBrowser"))
