@@ -173,9 +173,7 @@ Partial Public Class frmRO_Super_CL
                 If cntl.Text.Length = 0 Then
                     cntl.Text = 0
                 End If
-                Dim parsedValue As Double = 0
-                Double.TryParse(CStr(cntl.Text), parsedValue)
-                Update_Str &= Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, parsedValue)) & ", "
+                Update_Str &= Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(Honduras_Var.IIf(IsDBNull(cntl.Text) Or cntl.Text.trim = "", 0, Numero_SQL(cntl.Text))) & ", "
             Else
                 Update_Str &= cntl.Tag & "=""" & CStr(cntl.Text).Replace("""", """""") & """, "
             End If
