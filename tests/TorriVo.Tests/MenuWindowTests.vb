@@ -71,12 +71,12 @@ Public Class MenuWindowTests
     Public Sub CalculateBAScoresTheBrandAgainstTheMarket()
         BD.QueryDelete("DELETE FROM VVSR WHERE BR_NAME='TERPEL'")
         BD.QueryDelete("DELETE FROM VVSR_TAC WHERE BR_NAME='TERPEL'")
-        BD.QueryInsert("INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol) VALUES (95901, 1, 'TERPEL', 1000), (95902, 1, 'TERPEL', 3000), (95901, 2, 'TERPEL', 500)")
-        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol, CALC_VOL, Fac_SCR) VALUES (1, 95901, 1, 'TERPEL', 1000, 1000, 50), (1, 95902, 1, 'TERPEL', 3000, 3000, 50), (1, 95901, 2, 'TERPEL', 500, 500, 50)")
+        BD.QueryInsert("INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol) VALUES (95901, 1, 'TERPEL', 1000), (95902, 1, 'TERPEL', 3000), (95903, 1, 'TERPEL', 20000), (95901, 2, 'TERPEL', 500)")
+        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol, CALC_VOL, Fac_SCR) VALUES (1, 95901, 1, 'TERPEL', 1000, 1000, 50), (1, 95902, 1, 'TERPEL', 3000, 3000, 50), (1, 95903, 1, 'TERPEL', 20000, 20000, 50), (1, 95901, 2, 'TERPEL', 500, 500, 50)")
         Dialogs.Answer(Sub() Click(NewWindow(), "CalculateBAToolStripMenuItem_Click"))
         For Each k In {1, 2}
             Dim mkt = BD.QueryView("SELECT Sum(Survey_Vol), Count(OUTL_ID) FROM VVSR WHERE Survey_Vol>0 AND Ref_Prod=" & k).Rows(0)
-            Dim vol = If(k = 1, 4000.0, 500.0), n = If(k = 1, 2, 1)
+            Dim vol = If(k = 1, 24000.0, 500.0), n = If(k = 1, 3, 1)
             Dim share = 100 * vol / CDbl(mkt(0)), eff = Math.Min(32, 16 * (vol / CDbl(mkt(0))) / (n / CDbl(mkt(1))))
             Dim ba = BD.QueryView("SELECT Total_Vol, N_Sites, MS, Mkt_Efft, BA_SCR FROM BA_CALC_TB WHERE BR_NAME='TERPEL' AND Ref_Prod=" & k).Rows(0)
             Assert.Equal({vol, n}, {CDbl(ba(0)), CDbl(ba(1))})
@@ -84,6 +84,12 @@ Public Class MenuWindowTests
             Assert.Equal(eff / 16, CDbl(ba(3)), 3)
             ' One site: the plain ba score, 8.5 x sqrt(10 x share + 10) + market efficiency.
             If n = 1 Then Assert.Equal(Math.Round(8.5 * Math.Sqrt(10 * share + 10) + eff), CDbl(ba(4)))
+            ' Several sites: 20 x (mean volume ratio - 2 standard errors over all the sites) + 0.8 x ba.
+            If n = 3 Then
+                Dim ratios = {1000.0, 3000.0, 20000.0}.Select(Function(v) v / (CDbl(mkt(0)) / CDbl(mkt(1)))).ToArray()
+                Dim se = Math.Sqrt(ratios.Sum(Function(r) (r - ratios.Average()) ^ 2) / 2) / Math.Sqrt(3)
+                Assert.Equal(Math.Round(20 * (ratios.Average() - 2 * se) + 0.8 * (8.5 * Math.Sqrt(10 * share + 10) + eff)), CDbl(ba(4)))
+            End If
         Next
     End Sub
 
