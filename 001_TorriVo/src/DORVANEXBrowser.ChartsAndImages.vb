@@ -40,14 +40,14 @@ Partial Public Class DORVANEXBrowser
                     ' Mkt_Eff / 16 stores the plain share ratio, which is at most 2 because of the
                     ' cap. Note that this branch stores ba unscaled (about 174 in the example), a
                     ' different scale from the other branch.
-                    ExecuteQuerytAlter(("INSERT INTO BA_CALC_TB ( Ref_Prod, BR_NAME, Total_Vol, Avg_Vol, N_Sites, MS, OS, Mkt_Efft, BA_SCR ) Values (" & k & ", """ & row("BR_NAME") & """, " & row("BVol") & ", " & row("MVol") & ", " & row("NSites") & ", " & row("Mkt_Shr") & ", " & row("Out_Shr") & ", " & row("Mkt_Eff") / 16 & ", " & Math.Round(row("ba"), 0) & ");"))
+                    ExecuteQuerytAlter(("INSERT INTO BA_CALC_TB ( Ref_Prod, BR_NAME, Total_Vol, Avg_Vol, N_Sites, MS, OS, Mkt_Efft, BA_SCR ) Values (" & k & ", """ & row("BR_NAME") & """, " & Str(row("BVol")) & ", " & row("MVol") & ", " & row("NSites") & ", " & Str(row("Mkt_Shr")) & ", " & Str(row("Out_Shr")) & ", " & Str(row("Mkt_Eff") / 16) & ", " & Math.Round(row("ba"), 0) & ");"))
                 Else
                     ' Continuing the example, brd_con 0.9 and ba 173.7 give 20 × 0.9 + 80 × 1.737
                     ' ≈ 157.
                     row("ba_scr") = 20 * row("brd_con") + 80 * (row("ba") / 100)
                     ' row("MVol") reads the "mvol" alias because DataRow lookup by name falls back
                     ' to a case-insensitive match.
-                    ExecuteQuerytAlter(("INSERT INTO BA_CALC_TB ( Ref_Prod, BR_NAME, Total_Vol, Avg_Vol, N_Sites, MS, OS, Mkt_Efft, BA_SCR ) Values (" & k & ", """ & row("BR_NAME") & """, " & row("BVol") & ", " & row("MVol") & ", " & row("NSites") & ", " & row("Mkt_Shr") & ", " & row("Out_Shr") & ", " & row("Mkt_Eff") / 16 & ", " & Math.Round(row("ba_scr"), 0) & ");"))
+                    ExecuteQuerytAlter(("INSERT INTO BA_CALC_TB ( Ref_Prod, BR_NAME, Total_Vol, Avg_Vol, N_Sites, MS, OS, Mkt_Efft, BA_SCR ) Values (" & k & ", """ & row("BR_NAME") & """, " & Str(row("BVol")) & ", " & row("MVol") & ", " & row("NSites") & ", " & Str(row("Mkt_Shr")) & ", " & Str(row("Out_Shr")) & ", " & Str(row("Mkt_Eff") / 16) & ", " & Math.Round(row("ba_scr"), 0) & ");"))
                 End If
             Next
 

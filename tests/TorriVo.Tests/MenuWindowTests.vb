@@ -73,7 +73,14 @@ Public Class MenuWindowTests
         BD.QueryDelete("DELETE FROM VVSR_TAC WHERE BR_NAME='TERPEL'")
         BD.QueryInsert("INSERT INTO VVSR (OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol) VALUES (95901, 1, 'TERPEL', 1000), (95902, 1, 'TERPEL', 3000), (95903, 1, 'TERPEL', 20000), (95901, 2, 'TERPEL', 500)")
         BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, BR_NAME, Survey_Vol, CALC_VOL, Fac_SCR) VALUES (1, 95901, 1, 'TERPEL', 1000, 1000, 50), (1, 95902, 1, 'TERPEL', 3000, 3000, 50), (1, 95903, 1, 'TERPEL', 20000, 20000, 50), (1, 95901, 2, 'TERPEL', 500, 500, 50)")
-        Dialogs.Answer(Sub() Click(NewWindow(), "CalculateBAToolStripMenuItem_Click"))
+        ' Under a culture with a decimal comma, as on a Colombian machine.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-CO")
+        Try
+            Dialogs.Answer(Sub() Click(NewWindow(), "CalculateBAToolStripMenuItem_Click"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         For Each k In {1, 2}
             Dim mkt = BD.QueryView("SELECT Sum(Survey_Vol), Count(OUTL_ID) FROM VVSR WHERE Survey_Vol>0 AND Ref_Prod=" & k).Rows(0)
             Dim vol = If(k = 1, 24000.0, 500.0), n = If(k = 1, 3, 1)
