@@ -267,7 +267,7 @@ Public Class Entor_Gen
         "PRODS.Abreviacion AS Prod, " & _
         " VVSR.CALC_VOL AS `Vol Actual`," & _
         " VVSR.Price_SCR AS `Var Price`, OUTL.GAS_ATTD_GRD1_PRICE AS Corriente, OUTL.GAS_ATTD_GRD2_PRICE AS Super, " & _
-        " OUTL.GAS_Self_GRD1_PRICE AS `Corr AS`, OUTL.GAS_Self_GRD3_PRICE AS `Super AS`, " & _
+        " OUTL.GAS_Self_GRD1_PRICE AS `Corr AS`, OUTL.GAS_Self_GRD2_PRICE AS `Super AS`, " & _
         " OUTL.DSL_ATTD_GRD1_PRICE AS ACPM, OUTL.DSL_SELF_GRD1_PRICE AS `ACPM AS`, OUTL.CNG_PRICE AS GNV, " & _
         " Round(LatLon_Reference.Distance,2) AS Dist " & _
         " FROM ((VVSR INNER JOIN LatLon_Reference ON VVSR.OUTL_ID = LatLon_Reference.SITE_ID)" & _

@@ -78,6 +78,13 @@ Public Class AnalysisTests
                 Assert.Contains(screen, opened)
             Next
             Assert.Contains("EDS: 101", Application.OpenForms.OfType(Of Entor_Gen).Single().Text)
+            ' The price view of the convenience-store product: the self-service Super column is grade 2.
+            BD.QueryUpdate("UPDATE OUTL SET GAS_Self_GRD2_PRICE=9300 WHERE OUTL_ID=103")
+            Dim ta = Application.OpenForms.OfType(Of Entor_Gen).Single()
+            ta.Entornos.SelectedIndex = 3
+            ta.Producto.SelectedIndex = 2
+            BD.QueryUpdate("UPDATE OUTL SET GAS_Self_GRD2_PRICE=0 WHERE OUTL_ID=103")
+            Assert.Equal("103;9,300 | 104; | ;9,300", Grid(ta, "DataGridView1", "STORE ID", "Super AS"))
             Assert.Equal("MARKET", Application.OpenForms.OfType(Of frmTreeView).Last().DataGridView1.Rows.Cast(Of DataGridViewRow).Last().Cells(0).Value)
 
             Dim dataVisualization As Boolean ' Shown modal: closed once it is seen.
