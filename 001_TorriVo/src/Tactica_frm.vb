@@ -86,9 +86,9 @@ Public Class Tactica_frm
                 " Count(VVSR_TAC.CALC_AFT_CIERRE) AS N_Sites, " & _
                 " (select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ") AND TACTIC_ID=" & mytacticid & ") AS Mkt_Tot_Vol," & _
                 " (select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ") AS Mkt_N_Sites,  " & _
-                " Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1)AND TACTIC_ID=" & mytacticid & ")*100 AS MS,  " & _
+                " Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ")*100 AS MS,  " & _
                 " Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ")*100 AS OS,  " & _
-                " (Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & "))/(Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1)AND TACTIC_ID=" & mytacticid & ")) AS ME  " & _
+                " (Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & "))/(Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" & cboProduct.SelectedValue & ")AND TACTIC_ID=" & mytacticid & ")) AS ME  " & _
                 " FROM(VVSR_TAC) WHERE( ((VVSR_TAC.CALC_AFT_CIERRE) > 0) And((VVSR_TAC.Ref_Prod) = " & cboProduct.SelectedValue & ") AND TACTIC_ID=" & mytacticid & ") GROUP BY VVSR_TAC.BR_Name, VVSR_TAC.Ref_Prod  " & _
                 " ORDER BY VVSR_TAC.Ref_Prod;"
         End If
