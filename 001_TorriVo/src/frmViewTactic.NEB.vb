@@ -309,10 +309,13 @@ Partial Public Class frmViewTactic
             myrow("OS Aft") = 100
             myrow("OS Diff") = 0.0
 
-            myrow("ME Bef") = 1.0
-            myrow("ME Aft") = 1.0
+            ' Product 5's query has no ME columns.
+            If mydata.Columns.Contains("ME Bef") Then
+                myrow("ME Bef") = 1.0
+                myrow("ME Aft") = 1.0
 
-            myrow("ME Diff") = 0
+                myrow("ME Diff") = 0
+            End If
             mydata.Rows.Add(myrow)
             Dim perce As DataGridViewImageColumn
             With DataGridView1
