@@ -38,7 +38,7 @@ Partial Public Class frmViewTactic
 
             ' Product 5 combines Ref_Prod 1 and 2 in every numerator and denominator, so its
             ' shares are taken against the two products together. This branch adds no per-brand
-            ' 'All' rows.
+            ' 'All' rows, and its rows pair before and after within one product.
             If cboProduct.SelectedValue = 5 Then
                 ' Each query builds a full outer join from two halves. The left join keeps every
                 ' brand and type of operation seen in the baseline. The right join, filtered on
@@ -71,7 +71,7 @@ Partial Public Class frmViewTactic
           "	Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" + CStr(mytacticid) + "  and Calc_vol>0" & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
-          "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " & _
+          "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name and tab1.Ref_Prod=tab2.Ref_Prod	 " & _
           "	UNION	 " & _
           "	select tab2.BR_Name as Brand, tab2.TYPE_OF_Operation, tab2.Ref_Prod,	 " & _
           "	tab1.NEDS as 'EDS Bef', tab2.NEDS as 'EDS Aft', tab2.NEDS -  if(tab1.NEDS is null,0, tab1.NEDS ) as 'EDS Diff',	 " & _
@@ -94,7 +94,7 @@ Partial Public Class frmViewTactic
           "	Where  (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" + CStr(mytacticid) + "  and Calc_vol>0	 " & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
-          "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " & _
+          "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name and tab1.Ref_Prod=tab2.Ref_Prod " & _
           "	where tab1.BR_Name is null	" & _
           ") as tab3 left join LK on (LK.LK_GRP_NAME ='" + test + "' and LK.BASE_CODE=tab3.TYPE_OF_OPERATION) "
 

@@ -257,12 +257,14 @@ Public Class TacticTests
         Dim f = Results(Function(v) v.rbNEB)
         Assert.Equal({2.0, 1400, 700, 58.33, 66.67, 0.87}, Cells(f.DataGridView1, "TACBR1", "EDS Aft", "Tot Vol Aft", "Avg Vol Aft", "MS Aft", "OS Aft", "ME Aft"))
         ' Gasoline and diesel together, whose query has no ME columns: the grid still fills, the base
-        ' case volumes before and the tactic's after, per product.
+        ' case volumes before and the tactic's after, per product. CIMA's outlet is kept as it is.
         f.cboProduct.SelectedValue = "5"
+        BD.QueryInsert("INSERT INTO VVSR_TAC (TACTIC_ID, OUTL_ID, Ref_Prod, BR_NAME, TYPE_OF_OPERATION, CALC_VOL, CALC_AFT_CIERRE) SELECT 7101, OUTL_ID, Ref_Prod, BR_NAME, TYPE_OF_OPERATION, CALC_VOL, CALC_VOL FROM VVSR_TAC WHERE TACTIC_ID=0 AND BR_NAME='CIMA'")
         Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        BD.QueryDelete("DELETE FROM VVSR_TAC WHERE TACTIC_ID=7101 AND BR_NAME='CIMA'")
         Assert.Empty(Dialogs.Shown)
         Dim vols = Function(brand As String) f.DataGridView1.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells("Brand").Value = brand).Select(Function(r) Convert.ToString(r.Cells("Tot Vol Bef").Value) & "/" & Convert.ToString(r.Cells("Tot Vol Aft").Value)).OrderBy(Function(v) v)
-        Assert.Equal({"20200/", "5500/"}, vols("CIMA"))
+        Assert.Equal({"20200/20200", "5500/5500"}, vols("CIMA"))
         Assert.Equal({"/1400", "/200"}, vols("TACBR1"))
         f.Close()
     End Sub
