@@ -117,8 +117,7 @@ Partial Public Class frmOnePAGERHondurasEdit
 
     Private Function DLookup_Array(ByVal Nombre_Array As String) As Array
 
-        ' This five-entry default is returned whenever no Case assigns CMatriz, including every
-        ' Portuguese request.
+        ' This five-entry default is returned whenever no Case assigns CMatriz.
         Dim CMatriz() As String = {"", "", "", "", _
                                    "Mall"}
 
@@ -353,6 +352,36 @@ Partial Public Class frmOnePAGERHondurasEdit
             Dim CST_STORE_TYPE() As String = {" ", "Loja Conv.", "Snack Shop", "Stand-Alone"}
             Dim CST_GONDOLAS_SIZE() As String = {" ", "Pequeno", "Medio", "Grande"}
             Dim WSH_FAC_TYPE() As String = {"Nenhum", "Manual", "Automatica"}
+            Select Case Nombre_Array
+                Case "TYPE_OF_OPERATION"
+                    CMatriz = TYPE_ADDRESS1
+                Case "DSL_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                    CMatriz = CST_PED_RATE
+                Case "TYPE_LOCATION"
+                    CMatriz = TYPE_LOCATION
+                Case "HYPERMARKET_TYPE"
+                    CMatriz = HYPERMARKET_TYPE
+                Case "SITE_LOCATION"
+                    CMatriz = SITE_LOCATION
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                    CMatriz = ADDRESS1_BARRIER
+                Case "NEAR_FAR_CORNER"
+                    CMatriz = NEAR_FAR_CORNER
+                Case "FORECOURT_LAYOUT", "Disposicion_Islas_GNV"
+                    CMatriz = FORECOURT_LAYOUT
+                Case "PAYMENT_LOCATION"
+                    CMatriz = PAYMENT_LOCATION
+                Case "LOTFRONT"
+                    CMatriz = LOTFRONTLINE
+                Case "LOTDEPTH"
+                    CMatriz = LOTRIGHTDEPTH
+                Case "CST_STORE_TYPE"
+                    CMatriz = CST_STORE_TYPE
+                Case "CST_GONDOLAS_SIZE"
+                    CMatriz = CST_GONDOLAS_SIZE
+                Case "WSH_FAC_TYPE"
+                    CMatriz = WSH_FAC_TYPE
+            End Select
 
         End If
         Return CMatriz
