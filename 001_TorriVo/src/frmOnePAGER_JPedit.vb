@@ -313,6 +313,36 @@ Partial Public Class frmOnePAGER_JPedit
             Dim ArrayStoreType() As String = {" ", "Loja Conv.", "Snack Shop", "Stand-Alone"}
             Dim ArrayGondolaSize() As String = {" ", "Pequeno", "Medio", "Grande"}
             Dim ArrayWAshType() As String = {"Nenhum", "Manual", "Automatica"}
+            Select Case Nombre_Array
+                Case "TYPE_OF_OPERATION"
+                    DLookup_Array = ArrayBusinessType
+                Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                    DLookup_Array = ArrayAppearanceRating
+                Case "TYPE_LOCATION"
+                    DLookup_Array = ArrayStationType
+                Case "HYPERMARKET_TYPE"
+                    DLookup_Array = ArrayHypermarketType
+                Case "SITE_LOCATION"
+                    DLookup_Array = ArraySiteLocation
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                    DLookup_Array = ArrayBarrier
+                Case "NEAR_FAR_CORNER"
+                    DLookup_Array = ArrayForecourtShape
+                Case "FORECOURT_LAYOUT", "CNG_LAYOUT"
+                    DLookup_Array = ArrayForecourtLayout
+                Case "PAYMENT_LOCATION"
+                    DLookup_Array = ArrayPaymentLocation
+                Case "LOTFRONT"
+                    DLookup_Array = ArrayLotFront
+                Case "LOTDEPTH"
+                    DLookup_Array = ArrayAcessibilityRating
+                Case "CST_STORE_TYPE"
+                    DLookup_Array = ArrayStoreType
+                Case "CST_GONDOLAS_SIZE"
+                    DLookup_Array = ArrayGondolaSize
+                Case "WSH_FAC_TYPE"
+                    DLookup_Array = ArrayWAshType
+            End Select
 
         End If
     End Function
