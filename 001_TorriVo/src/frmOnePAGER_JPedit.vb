@@ -155,15 +155,33 @@ Partial Public Class frmOnePAGER_JPedit
                 Case "CST_INSIDE_APPEARANCE"
                     Dim Values() As String = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                     DLookup_Array = Values
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
                     Dim ArrayValores1() As String = {"None", "Total", "Partial"}
+                    DLookup_Array = ArrayValores1
+                Case "NEAR_FAR_CORNER"
                     Dim ArrayValores3() As String = {"None", "NEAR", "FAR"}
+                    DLookup_Array = ArrayValores3
+                Case "FORECOURT_LAYOUT"
                     Dim ArrayValores4() As String = {"None", "Paralelo", "Four Square", "SG Fila Unica", "SG Multiplas Filas", "Outros"}
+                    DLookup_Array = ArrayValores4
+                Case "PAYMENT_LOCATION"
                     Dim ArrayValores5() As String = {"None", "Pump Island", "Sales Office"}
+                    DLookup_Array = ArrayValores5
+                Case "LOTFRONT"
                     Dim ArrayValores6() As String = {"None", "20M or Less", "21-30M", "31-40M", "41-60M", "61-100M", "More than 100M"}
+                    DLookup_Array = ArrayValores6
+                Case "LOTDEPTH"
                     Dim ArrayValores7() As String = {"None", "Less than 40", "40-80", "81-120M", "121-160", "More than 160"}
+                    DLookup_Array = ArrayValores7
+                Case "CST_STORE_TYPE"
                     Dim ArrayValores8() As String = {"None", "C. Store", "Snack Shop", "Stand-Alone"}
+                    DLookup_Array = ArrayValores8
+                Case "CST_GONDOLAS_SIZE"
                     Dim ArrayValores9() As String = {"None", "Small", "Medium", "Large"}
+                    DLookup_Array = ArrayValores9
+                Case "WSH_FAC_TYPE"
                     Dim ArrayValores10() As String = {"None", "Manual", "Automatic"}
+                    DLookup_Array = ArrayValores10
             End Select
 
         ElseIf Language = "Spanish" Then
