@@ -20,7 +20,7 @@ Partial Public Class RO_JP
             Update_Str = Update_Str & RegCombo.Tag & "=""" & Replace(RegCombo.Text, """", """""") & """, "
             dr_ROData.Item(RegCombo.Tag) = RegCombo.Text
 
-        ElseIf TypeOf cntl Is Windows.Forms.TextBox Then
+        ElseIf TypeOf cntl Is Windows.Forms.TextBox AndAlso cntl.Tag <> "" AndAlso cntl.Tag <> "#" Then
             If Microsoft.VisualBasic.Left(cntl.Tag, 1) = "#" Then
                 Update_Str = Update_Str + Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1) + "=" + Str(IIf(IsDBNull(cntl.Text) Or (cntl.Text = "") Or Not IsNumeric(cntl.Text), 0, cntl.Text)) + ", "
                 dr_ROData(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Str(IIf(IsDBNull(cntl.Text) Or (cntl.Text = "") Or Not IsNumeric(cntl.Text), 0, cntl.Text))

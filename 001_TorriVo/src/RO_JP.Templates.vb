@@ -36,7 +36,7 @@ Partial Public Class RO_JP
                                 Dim cbo = DirectCast(cntl_in_Group, System.Windows.Forms.ComboBox)
                                 DR.Item(cbo.Tag) = cbo.Text
 
-                            ElseIf TypeOf (cntl_in_Group) Is TextBox Then
+                            ElseIf TypeOf (cntl_in_Group) Is TextBox AndAlso cntl_in_Group.Tag <> "" AndAlso cntl_in_Group.Tag <> "#" Then
 
                                 If Microsoft.VisualBasic.Left(cntl_in_Group.Tag, 1) = "#" Then
                                     ' Drops the "#" and stores Val of the text. For example, Tag
@@ -83,7 +83,7 @@ Partial Public Class RO_JP
                                 DR.Item(cbo.Tag) = cbo.Text
                             End If
 
-                        ElseIf TypeOf (cntl) Is TextBox Then
+                        ElseIf TypeOf (cntl) Is TextBox AndAlso cntl.Tag <> "" AndAlso cntl.Tag <> "#" Then
 
                             If Microsoft.VisualBasic.Left(cntl.Tag, 1) = "#" Then
                                 DR(Microsoft.VisualBasic.Right(cntl.Tag, Len(cntl.Tag) - 1)) = Val(cntl.Text)
