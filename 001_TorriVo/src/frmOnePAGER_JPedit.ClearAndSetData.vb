@@ -160,7 +160,7 @@ Partial Public Class frmOnePAGER_JPedit
                 dr(cntl.Tag) = comboBox_.Text
             End If
             '################# TEXTBOX
-        ElseIf TypeOf cntl Is TextBox Then
+        ElseIf TypeOf cntl Is TextBox AndAlso cntl.Tag <> "" AndAlso cntl.Tag <> "#" Then
             If Strings.Left(cntl.Tag, 1) = "#" Then
                 ' An empty numeric box is written as 0 rather than an empty value.
                 Update_Str = Update_Str & Strings.Right(cntl.Tag, Len(cntl.Tag) - 1) & "=" & Str(IIf(IsDBNull(cntl.Text) Or cntl.Text = "", 0, cntl.Text)) & ", "
