@@ -197,15 +197,33 @@ Partial Public Class frmOnePagerHonduras
                 Case "CST_INSIDE_APPEARANCE"
                     Dim aCST_INSIDE_APPEARANCE As String() = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                     cadena = aCST_INSIDE_APPEARANCE
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
                     Dim aLocationDetail As String() = {"None", "Total", "Partial"}
+                    cadena = aLocationDetail
+                Case "NEAR_FAR_CORNER"
                     Dim aFAR_NEAR_CORNER As String() = {"None", "NEAR", "FAR"}
+                    cadena = aFAR_NEAR_CORNER
+                Case "FORECOURT_LAYOUT"
                     Dim aFORMAT As String() = {"None", "Paralelo", "Four Square", "SG Fila Unica", "SG Multiplas Filas", "Outros"}
+                    cadena = aFORMAT
+                Case "PAYMENT_LOCATION"
                     Dim aWASH_TYPE As String() = {"None", "Pump Island", "Sales Office"}
+                    cadena = aWASH_TYPE
+                Case "LOTFRONT"
                     Dim aSITE_SELLING_AREA As String() = {"None", "20M or Less", "21-30M", "31-40M", "41-60M", "61-100M", "More than 100M"}
+                    cadena = aSITE_SELLING_AREA
+                Case "CST_SELLING_AREA"
                     Dim aCST_GONDOLAS_FT As String() = {"None", "Less than 40", "40-80", "81-120M", "121-160", "More than 160"}
+                    cadena = aCST_GONDOLAS_FT
+                Case "CST_OUTL_TYPE"
                     Dim aSTORE_SIZE As String() = {"None", "C. OUTL", "Snack Shop", "Stand-Alone"}
+                    cadena = aSTORE_SIZE
+                Case "CST_GONDOLAS_SIZE"
                     Dim aVOLUME As String() = {"None", "Small", "Medium", "Large"}
+                    cadena = aVOLUME
+                Case "WSH_FAC_TYPE"
                     Dim aCASHIER_OPERATION As String() = {"None", "Manual", "Automatic"}
+                    cadena = aCASHIER_OPERATION
 
             End Select
         ElseIf Language = "Spanish" Then
@@ -291,6 +309,36 @@ Partial Public Class frmOnePagerHonduras
             Dim aSTORE_SIZE As String() = {" ", "Loja Conv.", "Snack Shop", "Stand-Alone"}
             Dim aSTORE_SIZE1 As String() = {" ", "Pequeno", "Medio", "Grande"}
             Dim aCASHIER_OPERATION As String() = {"Nenhum", "Manual", "Automatica"}
+            Select Case Nombre_Array
+                Case "TYPE_OF_OPERATION"
+                    cadena = aType_Tenancy
+                Case "DSL_ACCESS_RATE", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                    cadena = aRate_Por
+                Case "TYPE_LOCATION"
+                    cadena = aLOCATION
+                Case "HYPERMARKET_TYPE"
+                    cadena = aHypermarket_type
+                Case "SITE_LOCATION"
+                    cadena = aLOCATION_Detail
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                    cadena = aLocationDetail
+                Case "NEAR_FAR_CORNER"
+                    cadena = aFAR_NEAR_CORNER
+                Case "FORECOURT_LAYOUT"
+                    cadena = aFORMAT
+                Case "PAYMENT_LOCATION"
+                    cadena = aSITE_SELLING_AREA_type
+                Case "LOTFRONT"
+                    cadena = aSITE_SELLING_AREA
+                Case "CST_SELLING_AREA"
+                    cadena = aCST_GONDOLAS_FT
+                Case "CST_OUTL_TYPE"
+                    cadena = aSTORE_SIZE
+                Case "CST_GONDOLAS_SIZE"
+                    cadena = aSTORE_SIZE1
+                Case "WSH_FAC_TYPE"
+                    cadena = aCASHIER_OPERATION
+            End Select
         End If
         Return cadena
     End Function
