@@ -125,7 +125,7 @@ Partial Public Class frmOnePAGERHondurasEdit
         If (Language = "English") Then
             Select Case Nombre_Array
 
-                Case "TYPE_OF_OPERATION"
+                Case "TYPE_LOCATION"
                     Dim TOPERATION() As String = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                     CMatriz = TOPERATION
 
@@ -146,11 +146,13 @@ Partial Public Class frmOnePAGERHondurasEdit
                     Dim HYPERMARKET_TYPE() As String = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
                     CMatriz = HYPERMARKET_TYPE
 
-                Case "TYPE_LOCATION"
+                Case "SITE_LOCATION"
                     Dim TYPE_LOCATION() As String = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
                     CMatriz = TYPE_LOCATION
 
+                Case "TYPE_OF_OPERATION"
                     Dim TYPE_ADDRESS1() As String = {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const."}
+                    CMatriz = TYPE_ADDRESS1
 
                 Case "CST_INSIDE_APPEARANCE"
                     Dim INSIDEA() As String = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}

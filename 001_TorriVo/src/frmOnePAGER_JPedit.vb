@@ -132,7 +132,7 @@ Partial Public Class frmOnePAGER_JPedit
         If Language = "English" Then
 
             Select Case Nombre_Array
-                Case "TYPE_OF_OPERATION"
+                Case "TYPE_LOCATION"
                     Dim Values() As String = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                     DLookup_Array = Values
                 Case "DSL_ACCESS_RATE"
@@ -147,10 +147,12 @@ Partial Public Class frmOnePAGER_JPedit
                 Case "HYPERMARKET_TYPE"
                     Dim Values() As String = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
                     DLookup_Array = Values
-                Case "TYPE_LOCATION"
+                Case "SITE_LOCATION"
                     Dim Values() As String = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
                     DLookup_Array = Values
+                Case "TYPE_OF_OPERATION"
                     Dim Values2() As String = {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const."}
+                    DLookup_Array = Values2
 
                 Case "CST_INSIDE_APPEARANCE"
                     Dim Values() As String = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}

@@ -175,7 +175,7 @@ Partial Public Class frmOnePagerHonduras
         Dim cadena As Array = {"", "", "", "", "Mall"}
         If Language = "English" Then
             Select Case Nombre_Array
-                Case "TYPE_OF_OPERATION"
+                Case "TYPE_LOCATION"
                     Dim aTipo As String() = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                     cadena = aTipo
                 Case "DSL_ACCESS_RATE"
@@ -190,10 +190,12 @@ Partial Public Class frmOnePagerHonduras
                 Case "HYPERMARKET_TYPE"
                     Dim aHYPERMARKET_TYPE As String() = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
                     cadena = aHYPERMARKET_TYPE
-                Case "TYPE_LOCATION"
+                Case "SITE_LOCATION"
                     Dim aLOCATION As String() = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
                     cadena = aLOCATION
+                Case "TYPE_OF_OPERATION"
                     Dim aType_Tenancy As String() = {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const."}
+                    cadena = aType_Tenancy
                 Case "CST_INSIDE_APPEARANCE"
                     Dim aCST_INSIDE_APPEARANCE As String() = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                     cadena = aCST_INSIDE_APPEARANCE

@@ -21,7 +21,7 @@ Partial Public Class frmRO_JP_Edit
         Select Case MainModule.Language
             Case "English"
                 Select Case Nombre_Array
-                    Case "TYPE_OF_OPERATION"
+                    Case "TYPE_LOCATION"
                         strArray = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                     Case "DSL_ACCESS_RATE"
                         strArray = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
@@ -31,7 +31,7 @@ Partial Public Class frmRO_JP_Edit
                         strArray = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                     Case "HYPERMARKET_TYPE"
                         strArray = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
-                    Case "TYPE_LOCATION"
+                    Case "SITE_LOCATION"
                         strArray = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
                     Case "CST_INSIDE_APPEARANCE"
                         strArray = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}

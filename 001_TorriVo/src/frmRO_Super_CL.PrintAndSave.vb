@@ -18,13 +18,13 @@ Partial Public Class frmRO_Super_CL
         DLookup_Array = {"", "", "", "", "Mall"}
         If Language = "English" Then
             Select Case Nombre_Array
-                Case "TYPE_OF_OPERATION"
+                Case "TYPE_LOCATION"
                     DLookup_Array = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                 Case "DSL_ACCESS_RATE", "VISIBILITY_RATING", "CST_PED_RATE", "CST_INSIDE_APPEARANCE"
                     DLookup_Array = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                 Case "HYPERMARKET_TYPE"
                     DLookup_Array = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
-                Case "TYPE_LOCATION"
+                Case "SITE_LOCATION"
                     DLookup_Array = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
             End Select
         ElseIf Language = "Spanish" Then
