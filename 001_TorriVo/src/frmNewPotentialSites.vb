@@ -199,7 +199,7 @@ Public Class frmNewPotentialSites
             If DataGridView1.Rows(i).Cells("Select").Value = 1 Or DataGridView1.Rows(i).Cells("Select").Value = True Then
                 ' An empty cell becomes NULL because DBNull.ToString is "". Booleans go in
                 ' unquoted as True/False.
-                BCGbd.BD.QueryInsert("replace into NEW_SITES (outl_id, name, laty_num, lonx_num, AccesToPrimary, AccessTo3rd, PrimaryAddress, PrimaryBarrier, PrimaryGAS,PrimaryDSL,PrimaryGNV,SecondaryAddress,SecondaryBarrier, SecondaryGAS,SecondaryDSL,SecondaryGNV,P1_BR_NAME,P3_BR_NAME,P4_BR_NAME,Template) values (" & DataGridView1.Rows(i).Cells("OUTL_ID").Value _
+                BCGbd.BD.QueryInsert("replace into NEW_SITES (outl_id, name, laty_num, lonx_num, AccesToPrimary, AccessTo3rd, PrimaryAddress, PrimaryBarrier, PrimaryGAS,PrimaryDSL,PrimaryGNV,SecondaryAddress,SecondaryBarrier, SecondaryGAS,SecondaryDSL,SecondaryGNV,P1_BR_NAME,P4_BR_NAME,P3_BR_NAME,Template) values (" & DataGridView1.Rows(i).Cells("OUTL_ID").Value _
                                      & ",'" & SqlText(DataGridView1.Rows(i).Cells("Name").Value) _
                                      & "','" & DataGridView1.Rows(i).Cells("lat").Value _
                                      & "','" & DataGridView1.Rows(i).Cells("lon").Value _

@@ -533,13 +533,15 @@ Public Class TacticTests
         Dim row = f.DataGridView1.Rows(0)
         row.Cells("Name").Value = "Tac Site"
         row.Cells("FUEL Brand").Value = "TACBR1"
+        row.Cells("GNV Brand").Value = "TACGNV"
+        row.Cells("CST Brand").Value = "TACCST"
         row.Cells("Template").Value = "TacTemplate"
         row.Cells("Select").Value = 1
         f.txtName.Text = "TacTest Site"
         f.cboFolder.Text = "TacFolder"
         Dialogs.Answer(Sub() Run(f, "Button1_Click"))
         Dim site = row.Cells("OUTL_ID").Value
-        Assert.Equal("Tac Site", Value("SELECT name FROM NEW_SITES WHERE outl_id=" & site))
+        Assert.Equal("Tac Site TACGNV TACCST", Value("SELECT CONCAT_WS(' ', name, P4_BR_NAME, P3_BR_NAME) FROM NEW_SITES WHERE outl_id=" & site))
         Assert.Equal("2 Tac Site TACBR1 6", Value("SELECT CONCAT(o.Tac_Type,' ',o.OUTL_NAME,' ',o.P1_BR_NAME,' ',o.GAS_SELF_PUMPS) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='TacTest Site' AND o.OUTL_ID=" & site))
         f.Close()
     End Sub
