@@ -199,7 +199,7 @@ Public Class frmNewPotentialSites
             If DataGridView1.Rows(i).Cells("Select").Value = 1 Or DataGridView1.Rows(i).Cells("Select").Value = True Then
                 ' An empty cell becomes NULL because DBNull.ToString is "". Booleans go in
                 ' unquoted as True/False.
-                BCGbd.BD.QueryInsert("replace into NEW_SITES (outl_id, name, laty_num, lonx_num, AccesToPrimary, AccessTo3rd, PrimaryAddress, PrimaryBarrier, PrimaryGAS,PrimaryDSL,PrimaryGNV,SecondaryAddress,SecondaryBarrier, SecondaryGAS,SecondaryDSL,SecondaryGNV,P1_BR_NAME,P4_BR_NAME,P3_BR_NAME,Template) values (" & DataGridView1.Rows(i).Cells("OUTL_ID").Value _
+                BCGbd.BD.QueryInsert("replace into NEW_SITES (outl_id, name, laty_num, lonx_num, AccesToPrimary, AccessTo3rd, PrimaryAddress, PrimaryBarrier, PrimaryThruLanes, PrimaryGAS,PrimaryDSL,PrimaryGNV,SecondaryAddress,SecondaryBarrier, SecondaryThruLanes, SecondaryGAS,SecondaryDSL,SecondaryGNV,P1_BR_NAME,P4_BR_NAME,P3_BR_NAME,Template) values (" & DataGridView1.Rows(i).Cells("OUTL_ID").Value _
                                      & ",'" & SqlText(DataGridView1.Rows(i).Cells("Name").Value) _
                                      & "','" & DataGridView1.Rows(i).Cells("lat").Value _
                                      & "','" & DataGridView1.Rows(i).Cells("lon").Value _
@@ -207,11 +207,13 @@ Public Class frmNewPotentialSites
                                      & "," & IIf(DataGridView1.Rows(i).Cells("Access to 3rd St.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("Access to 3rd St.").Value) _
                                      & ",'" & SqlText(DataGridView1.Rows(i).Cells("Primary Address").Value) _
                                      & "'," & IIf(DataGridView1.Rows(i).Cells("Barrier Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("Barrier Pri.").Value) _
+                                     & "," & IIf(DataGridView1.Rows(i).Cells("Thru Lanes Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("Thru Lanes Pri.").Value) _
                                      & "," & IIf(DataGridView1.Rows(i).Cells("GAS Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("GAS Pri.").Value) _
                                      & "," & IIf(DataGridView1.Rows(i).Cells("DSL Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("DSL Pri.").Value) _
                                      & "," & IIf(DataGridView1.Rows(i).Cells("GNV Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("GNV Pri.").Value) _
                                      & ",'" & SqlText(DataGridView1.Rows(i).Cells("Secondary Address").Value) _
                                      & "'," & IIf(DataGridView1.Rows(i).Cells("Barrier Sec.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("Barrier Sec.").Value) _
+                                     & "," & IIf(DataGridView1.Rows(i).Cells("Thru Lanes Sec.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("Thru Lanes Sec.").Value) _
                                      & "," & IIf(DataGridView1.Rows(i).Cells("GAS Sec.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("GAS Sec.").Value) _
                                      & "," & IIf(DataGridView1.Rows(i).Cells("DSL Sec.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("DSL Sec.").Value) _
                                      & "," & IIf(DataGridView1.Rows(i).Cells("GNV Sec.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("GNV Sec.").Value) _

@@ -535,13 +535,15 @@ Public Class TacticTests
         row.Cells("FUEL Brand").Value = "TACBR1"
         row.Cells("GNV Brand").Value = "TACGNV"
         row.Cells("CST Brand").Value = "TACCST"
+        row.Cells("Thru Lanes Pri.").Value = 3
+        row.Cells("Thru Lanes Sec.").Value = 2
         row.Cells("Template").Value = "TacTemplate"
         row.Cells("Select").Value = 1
         f.txtName.Text = "TacTest Site"
         f.cboFolder.Text = "TacFolder"
         Dialogs.Answer(Sub() Run(f, "Button1_Click"))
         Dim site = row.Cells("OUTL_ID").Value
-        Assert.Equal("Tac Site TACGNV TACCST", Value("SELECT CONCAT_WS(' ', name, P4_BR_NAME, P3_BR_NAME) FROM NEW_SITES WHERE outl_id=" & site))
+        Assert.Equal("Tac Site TACGNV TACCST 3 2", Value("SELECT CONCAT_WS(' ', name, P4_BR_NAME, P3_BR_NAME, PrimaryThruLanes, SecondaryThruLanes) FROM NEW_SITES WHERE outl_id=" & site))
         Assert.Equal("2 Tac Site TACBR1 6", Value("SELECT CONCAT(o.Tac_Type,' ',o.OUTL_NAME,' ',o.P1_BR_NAME,' ',o.GAS_SELF_PUMPS) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='TacTest Site' AND o.OUTL_ID=" & site))
         f.Close()
     End Sub
