@@ -232,9 +232,8 @@ Partial Public Class frmTreeView
     End Sub
     ''' <summary>
     ''' Menu item order comes from the designer's AddRange: 0 is Checkboxes Off, 1 is Checkboxes On,
-    ''' 2 is Mapa, 3 is Foto, 4 is Datos. Right-clicking an outlet does not change estacion. Mapa,
-    ''' Foto and Datos act on the outlet last left-clicked, and they are shown only after such a
-    ''' click.
+    ''' 2 is Mapa, 3 is Foto, 4 is Datos. Mapa, Foto and Datos act on the outlet last clicked,
+    ''' left or right, and they are shown only after an outlet has been left-clicked.
     ''' </summary>
     Private Sub TreeView1_NodeMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.TreeNodeMouseClickEventArgs) Handles TreeView1.NodeMouseClick
         Dim j As Integer
@@ -255,6 +254,7 @@ Partial Public Class frmTreeView
             Me.TreeView1.ContextMenuStrip = Me.MyMenu2
             Me.MyMenu2.Items(0).Visible = True
             Me.MyMenu2.Items(1).Visible = True
+            estacion = CDbl(Mid(e.Node.Text, 1, InStr(1, e.Node.Text, "/") - 1))
 
 
         ElseIf (e.Button = Windows.Forms.MouseButtons.Right And e.Node.Level = 3) Then

@@ -243,6 +243,12 @@ Public Class RecordTests
         Dim f = Application.OpenForms.OfType(Of frmGasLat).Last()
         Assert.Equal("ALFA Centro", ByTag(f, "OUTL_NAME").Text)
         f.Close()
+        ' Right-clicking another outlet makes it the one the menu acts on.
+        tree.GetType().GetMethod("TreeView1_NodeMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tree, {tree, New TreeNodeMouseClickEventArgs(node.Parent.Nodes("102"), MouseButtons.Right, 1, 0, 0)})
+        Dialogs.Answer(Sub() Click(tree, "DatosToolStripMenuItem_Click"))
+        f = Application.OpenForms.OfType(Of frmGasLat).Last()
+        Assert.Equal("ALFA Norte", ByTag(f, "OUTL_NAME").Text)
+        f.Close()
         tree.Close()
     End Sub
 
