@@ -929,10 +929,10 @@ Module Utilitarios
         Select Case MainModule.Language
             Case "English"
                 Select Case Nombre_Array
-                    Case "TYPE_OF_OPERATION"
+                    Case "TYPE_LOCATION"
                         Dim TypeOperation() As String = New String(6) {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
                         DLookup_Array = TypeOperation
-                    Case "DSL_ACCESS_RATE"
+                    Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "APPEARANCE_RATING", "ACCESSIBILITY_RATING"
                         Dim DslAccessRate() As String = New String(5) {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                         DLookup_Array = DslAccessRate
                     Case "VISIBILITY_RATING"
@@ -944,22 +944,42 @@ Module Utilitarios
                     Case "HYPERMARKET_TYPE"
                         Dim HypermarketType() As String = New String(5) {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
                         DLookup_Array = HypermarketType
-                    Case "TYPE_LOCATION"
+                    Case "SITE_LOCATION"
                         Dim TypeLocation() As String = New String(6) {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
                         DLookup_Array = TypeLocation
+                    Case "TYPE_OF_OPERATION"
                         Dim OperationTypes() As String = New String(6) {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const."}
+                        DLookup_Array = OperationTypes
                     Case "CST_INSIDE_APPEARANCE"
                         Dim InsideAppearance() As String = New String(5) {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                         DLookup_Array = InsideAppearance
+                    Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
                         Dim AddressBarrier() As String = New String(2) {"None", "Total", "Partial"}
+                        DLookup_Array = AddressBarrier
+                    Case "NEAR_FAR_CORNER"
                         Dim NearFar() As String = New String(2) {"None", "NEAR", "FAR"}
+                        DLookup_Array = NearFar
+                    Case "FORECOURT_LAYOUT", "Disposicion_Islas_GNV"
                         Dim ForecourtLayout() As String = New String(5) {"None", "Paralelo", "Four Square", "SG Fila Unica", "SG Multiplas Filas", "Outros"}
+                        DLookup_Array = ForecourtLayout
+                    Case "PAYMENT_LOCATION"
                         Dim PaymentLocation() As String = New String(2) {"None", "Pump Island", "Sales Office"}
+                        DLookup_Array = PaymentLocation
+                    Case "LOTFRONT", "LOTDEPTH"
                         Dim LotSize() As String = New String(6) {"None", "20M or Less", "21-30M", "31-40M", "41-60M", "61-100M", "More than 100M"}
+                        DLookup_Array = LotSize
+                    Case "CST_SELLING_AREA"
                         Dim SellingArea() As String = New String(5) {"None", "Less than 40", "40-80", "81-120M", "121-160", "More than 160"}
+                        DLookup_Array = SellingArea
+                    Case "CST_STORE_TYPE"
                         Dim StoreType() As String = New String(3) {"None", "C. Store", "Snack Shop", "Stand-Alone"}
+                        DLookup_Array = StoreType
+                    Case "CST_GONDOLAS_SIZE"
                         Dim GondolaSize() As String = New String(3) {"None", "Small", "Medium", "Large"}
+                        DLookup_Array = GondolaSize
+                    Case "WSH_FAC_TYPE"
                         Dim WashType() As String = New String(2) {"None", "Manual", "Automatic"}
+                        DLookup_Array = WashType
                 End Select
             Case "Spanish"
                 Ratings = New String(5) {"N/A", "Inferior", "Debajo Prom", "Promedio", "Mejor Prom", "Superior"}

@@ -211,9 +211,9 @@ Module Utilitarios1
 
         If Language = "English" Then
             Select Case Nombre_Array
-                Case "TYPE_OF_OPERATION"
+                Case "TYPE_LOCATION"
                     X_Array = {"None", "CBD", "City Street", "Rural Rd.", "Mall", "HiperMarket", "Highway"}
-                Case "DSL_ACCESS_RATE"
+                Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "APPEARANCE_RATING", "ACCESSIBILITY_RATING"
                     X_Array = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                 Case "VISIBILITY_RATING"
                     X_Array = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
@@ -221,20 +221,40 @@ Module Utilitarios1
                     X_Array = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
                 Case "HYPERMARKET_TYPE"
                     X_Array = {"None", "Grande", "Pequeno", "Atacadista", "Especialista", "Other"}
-                Case "TYPE_LOCATION"
+                Case "SITE_LOCATION"
                     X_Array = {"None", "Inside", "Corner", "T-Intersection", "At Location", "Off Streeet", "Especify"}
+                Case "TYPE_OF_OPERATION"
                     Dim tmp = {"None", "Arrendatario", "Compania", "Distribuidor", "Other", "Closed", "U. Const."}
+                    X_Array = tmp
                 Case "CST_INSIDE_APPEARANCE"
                     X_Array = {"None", "Inferior", "< Avg", "Avg", "> Avg", "Superior"}
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
                     Dim A_Scr2 = {"None", "Total", "Partial"}
+                    X_Array = A_Scr2
+                Case "NEAR_FAR_CORNER"
                     Dim B_Scr1 = {"None", "NEAR", "FAR"}
+                    X_Array = B_Scr1
+                Case "FORECOURT_LAYOUT", "Disposicion_Islas_GNV"
                     Dim FLayout = {"None", "Paralelo", "Four Square", "SG Fila Unica", "SG Multiplas Filas", "Outros"}
+                    X_Array = FLayout
+                Case "PAYMENT_LOCATION"
                     Dim LocBomba = {"None", "Pump Island", "Sales Office"}
+                    X_Array = LocBomba
+                Case "LOTFRONT", "LOTDEPTH"
                     Dim vol_o = {"None", "20M or Less", "21-30M", "31-40M", "41-60M", "61-100M", "More than 100M"}
+                    X_Array = vol_o
+                Case "CST_SELLING_AREA"
                     Dim vol_r = {"None", "Less than 40", "40-80", "81-120M", "121-160", "More than 160"}
+                    X_Array = vol_r
+                Case "CST_STORE_TYPE"
                     Dim SubMarket = {"None", "C. Store", "Snack Shop", "Stand-Alone"}
+                    X_Array = SubMarket
+                Case "CST_GONDOLAS_SIZE"
                     Dim Size = {"None", "Small", "Medium", "Large"}
+                    X_Array = Size
+                Case "WSH_FAC_TYPE"
                     Dim trans = {"None", "Manual", "Automatic"}
+                    X_Array = trans
 
             End Select
 

@@ -14,7 +14,7 @@ Partial Public Class frmGasLat_Edit
             Case "English"
                 Select Case Nombre_Array
 
-                    Case "TYPE_OF_OPERATION"
+                    Case "TYPE_LOCATION"
                         'Case 1 To 8
                         Dim DLookup_Array_1(6) As String
                         ' Index 0 is the value a combo shows after clear, since clear selects
@@ -29,7 +29,7 @@ Partial Public Class frmGasLat_Edit
 
                         DLookup_Array = DLookup_Array_1
 
-                    Case "DSL_ACCESS_RATE"
+                    Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "APPEARANCE_RATING", "ACCESSIBILITY_RATING"
                         'Case 9 To 13
                         Dim DLookup_Array_2(5) As String
                         DLookup_Array_2(0) = "None"
@@ -76,7 +76,7 @@ Partial Public Class frmGasLat_Edit
 
                         DLookup_Array = DLookup_Array_5
 
-                    Case "TYPE_LOCATION"
+                    Case "SITE_LOCATION"
                         'Case 20 To 21
                         Dim DLookup_Array_6(6) As String
                         DLookup_Array_6(0) = "None"
@@ -89,6 +89,7 @@ Partial Public Class frmGasLat_Edit
 
                         DLookup_Array = DLookup_Array_6
 
+                    Case "TYPE_OF_OPERATION"
                         Dim DLookup_Array_4(6) As String
                         DLookup_Array_4(0) = "None"
                         DLookup_Array_4(1) = "Arrendatario"
@@ -98,6 +99,7 @@ Partial Public Class frmGasLat_Edit
                         DLookup_Array_4(5) = "Closed"
                         DLookup_Array_4(6) = "U. Const."
 
+                        DLookup_Array = DLookup_Array_4
 
                     Case "CST_INSIDE_APPEARANCE"
                         'Case 22 To 34
