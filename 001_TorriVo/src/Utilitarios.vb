@@ -1101,6 +1101,36 @@ Module Utilitarios
                 Dim StoreTypePt() As String = New String(3) {" ", "Loja Conv.", "Snack Shop", "Stand-Alone"}
                 Dim GondolaSizePt() As String = New String(3) {" ", "Pequeno", "Medio", "Grande"}
                 Dim WashTypePt() As String = New String(2) {"Nenhum", "Manual", "Automatica"}
+                Select Case Nombre_Array
+                    Case "TYPE_OF_OPERATION"
+                        DLookup_Array = OperationTypesPt
+                    Case "TYPE_LOCATION"
+                        DLookup_Array = TypeLocationPt
+                    Case "HYPERMARKET_TYPE"
+                        DLookup_Array = HypermarketPt
+                    Case "SITE_LOCATION"
+                        DLookup_Array = SiteLocationPt
+                    Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                        DLookup_Array = RatingsPt
+                    Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                        DLookup_Array = BarrierPt
+                    Case "NEAR_FAR_CORNER"
+                        DLookup_Array = NearFarPt
+                    Case "FORECOURT_LAYOUT", "Disposicion_Islas_GNV"
+                        DLookup_Array = LayoutPt
+                    Case "PAYMENT_LOCATION"
+                        DLookup_Array = PaymentLocationPt
+                    Case "LOTFRONT", "LOTDEPTH"
+                        DLookup_Array = LotSizePt
+                    Case "CST_SELLING_AREA"
+                        DLookup_Array = SellingAreaPt
+                    Case "CST_STORE_TYPE"
+                        DLookup_Array = StoreTypePt
+                    Case "CST_GONDOLAS_SIZE"
+                        DLookup_Array = GondolaSizePt
+                    Case "WSH_FAC_TYPE"
+                        DLookup_Array = WashTypePt
+                End Select
         End Select
 
     End Function

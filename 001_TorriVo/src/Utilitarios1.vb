@@ -393,6 +393,36 @@ Module Utilitarios1
             Dim Size = {" ", "Pequeno", "Medio", "Grande"}
 
             Dim trans = {"Nenhum", "Manual", "Automatica"}
+            Select Case Nombre_Array
+                Case "TYPE_OF_OPERATION"
+                    X_Array = L_Ops
+                Case "TYPE_LOCATION"
+                    X_Array = Delimitacao
+                Case "HYPERMARKET_TYPE"
+                    X_Array = Tipo_Hipermercado
+                Case "SITE_LOCATION"
+                    X_Array = SiteLocation
+                Case "DSL_ACCESS_RATE", "CNG_ACCESS_RATE", "GNV_Accesibilidad", "VISIBILITY_RATING", "CST_PED_RATE", "APPEARANCE_RATING", "CST_INSIDE_APPEARANCE", "ACCESSIBILITY_RATING"
+                    X_Array = Apperance
+                Case "ADDRESS1_BARRIER", "ADDRESS2_BARRIER"
+                    X_Array = OLC_Barrier
+                Case "NEAR_FAR_CORNER"
+                    X_Array = Bay_Location
+                Case "FORECOURT_LAYOUT", "Disposicion_Islas_GNV"
+                    X_Array = FC_Layout
+                Case "PAYMENT_LOCATION"
+                    X_Array = LocBomba
+                Case "LOTFRONT", "LOTDEPTH"
+                    X_Array = vol_o
+                Case "CST_SELLING_AREA"
+                    X_Array = vol_r
+                Case "CST_STORE_TYPE"
+                    X_Array = SubMarket
+                Case "CST_GONDOLAS_SIZE"
+                    X_Array = Size
+                Case "WSH_FAC_TYPE"
+                    X_Array = trans
+            End Select
 
 
         End If
