@@ -49,7 +49,7 @@ Module Ole_Operations
 
         strColumn &= strHold.Substring(((dt.Columns.Count - 1) Mod intOffSet), 1)
 
-        myRange = String.Format("A2:{0}{1}", strColumn, (dt.Rows.Count + 1))
+        myRange = String.Format("A2:{0}{1}", strColumn, (dt.Rows.Count + 2))
         obXlsheet.Range(myRange).Value2 = arData
 
         obXlsheet = Nothing
