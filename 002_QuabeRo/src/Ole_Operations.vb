@@ -151,7 +151,7 @@ Module Ole_Operations
                         ' literal.
                         Dim brandName As String = MySqlHelper.EscapeString(dr.Item(0).ToString())
 
-                        Sql_Strg = " INSERT INTO N_OUTLETS_TYPE_OP (Brand, Data, Product, `1`,`2`,`3`,`4`) VALUES ('" & brandName & "', 'Number of Outlets', " & k & " , " & NZ(dr.Item(2), 0) & ", " & NZ(dr.Item(3), 0) & ", " & NZ(dr.Item(4), 0) & ", " & NZ(dr.Item("a5"), 0) & ") "
+                        Sql_Strg = " INSERT INTO N_OUTLETS_TYPE_OP (Brand, Data, Product, `1`,`2`,`3`,`4`,`Brand Total`) VALUES ('" & brandName & "', 'Number of Outlets', " & k & " , " & NZ(dr.Item(2), 0) & ", " & NZ(dr.Item(3), 0) & ", " & NZ(dr.Item(4), 0) & ", " & NZ(dr.Item(5), 0) & ", " & NZ(dr.Item("a5"), 0) & ") "
 
                         BCGbd.BD.QueryUpdate(Sql_Strg)
 
