@@ -162,8 +162,9 @@ Public Class EngineTests
         Exec("DELETE FROM VVSR WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM OUTL WHERE OUTL_ID BETWEEN 96001 AND 96009", "DELETE FROM D WHERE DMD_ID BETWEEN 96001 AND 96009",
              "DELETE FROM TACTIC WHERE TACTIC_ID=9601", "INSERT INTO TACTIC (TACTIC_ID, TACTIC_DESC, LEVEL1, LEVEL2, RAN) VALUES (9601,'engine test','Engine','Tests',0)")
         Dim base = Gas(False)
-        ' 103's volume steps (Loc, Fac, Brand, Price, Oper Vol, rounded) and price score, per product.
-        Dim steps = Function(from As String) BD.QueryView("SELECT Round(LOC_VOL), Round(FL_VOL), Round(BRD_VOL), Round(PRICE_VOL), Round(OPER_VOL), Price_SCR FROM " & from & " OUTL_ID=103 ORDER BY Ref_Prod").Rows.Cast(Of DataRow).Select(Function(r) r.ItemArray.Select(Function(v) CDbl(v)).ToArray()).ToArray()
+        ' 103's volume steps (Loc, Fac, Brand, Price, Oper Vol, rounded), price score and surveyed
+        ' volume, per product.
+        Dim steps = Function(from As String) BD.QueryView("SELECT Round(LOC_VOL), Round(FL_VOL), Round(BRD_VOL), Round(PRICE_VOL), Round(OPER_VOL), Price_SCR, Survey_Vol FROM " & from & " OUTL_ID=103 ORDER BY Ref_Prod").Rows.Cast(Of DataRow).Select(Function(r) r.ItemArray.Select(Function(v) CDbl(v)).ToArray()).ToArray()
         ' 103's gasoline price from its value to the same value: the engine scores 103 as the base
         ' case does, its demand from the market's demand points, no volume moves and each of its
         ' products keeps the base case's steps.
