@@ -278,24 +278,25 @@ Partial Public Class frmViewTactic
 
 
             ' The MARKET sums skip rows whose T Oper is 'All'. Those per-brand rows already repeat
-            ' the figures of their type rows and would double the totals.
+            ' the figures of their type rows and would double the totals. Rows with an empty T Oper
+            ' are counted.
             myrow(0) = "MARKET"
-            myrow("EDS Bef") = mydata.Compute("Sum(`EDS Bef`)", "[T Oper] <> 'All'")
-            myrow("EDS Aft") = mydata.Compute("Sum(`EDS Aft`)", "[T Oper] <> 'All'")
-            myrow("EDS Diff") = mydata.Compute("Sum(`EDS Diff`)", "[T Oper] <> 'All'")
+            myrow("EDS Bef") = mydata.Compute("Sum(`EDS Bef`)", "IsNull([T Oper], '') <> 'All'")
+            myrow("EDS Aft") = mydata.Compute("Sum(`EDS Aft`)", "IsNull([T Oper], '') <> 'All'")
+            myrow("EDS Diff") = mydata.Compute("Sum(`EDS Diff`)", "IsNull([T Oper], '') <> 'All'")
 
-            myrow("Tot Vol Bef") = mydata.Compute("Sum(`Tot Vol Bef`)", "[T Oper] <> 'All'")
-            myrow("Tot Vol Aft") = mydata.Compute("Sum(`Tot Vol Aft`)", "[T Oper] <> 'All'")
+            myrow("Tot Vol Bef") = mydata.Compute("Sum(`Tot Vol Bef`)", "IsNull([T Oper], '') <> 'All'")
+            myrow("Tot Vol Aft") = mydata.Compute("Sum(`Tot Vol Aft`)", "IsNull([T Oper], '') <> 'All'")
 
-            myrow("Tot Vol Diff") = mydata.Compute("Sum(`Tot Vol Diff`)", "[T Oper] <> 'All'")
+            myrow("Tot Vol Diff") = mydata.Compute("Sum(`Tot Vol Diff`)", "IsNull([T Oper], '') <> 'All'")
 
             ' These are unweighted means of the group averages. Groups averaging 10 over 1 outlet
             ' and 30 over 9 outlets give 20, not the outlet-weighted 28.
-            myrow("AVG Vol Bef") = mydata.Compute("AVG(`AVG Vol Bef`)", "[T Oper] <> 'All'")
-            myrow("AVG Vol Aft") = mydata.Compute("AVG(`AVG Vol Aft`)", "[T Oper] <> 'All'")
+            myrow("AVG Vol Bef") = mydata.Compute("AVG(`AVG Vol Bef`)", "IsNull([T Oper], '') <> 'All'")
+            myrow("AVG Vol Aft") = mydata.Compute("AVG(`AVG Vol Aft`)", "IsNull([T Oper], '') <> 'All'")
 
 
-            myrow("AVG Vol Diff") = mydata.Compute("AVG(`AVG Vol Diff`)", "[T Oper] <> 'All'")
+            myrow("AVG Vol Diff") = mydata.Compute("AVG(`AVG Vol Diff`)", "IsNull([T Oper], '') <> 'All'")
             ' The market holds all of the volume and all of the outlets. Its shares are therefore
             ' set to 100, its differences to 0 and its efficiency to 1, instead of being computed.
             myrow("MS Bef") = 100

@@ -256,6 +256,9 @@ Public Class TacticTests
     Public Sub ResultNetworkEffectsCompareTheBrandBeforeAndAfter()
         Dim f = Results(Function(v) v.rbNEB)
         Assert.Equal({2.0, 1400, 700, 58.33, 66.67, 0.87}, Cells(f.DataGridView1, "TACBR1", "EDS Aft", "Tot Vol Aft", "Avg Vol Aft", "MS Aft", "OS Aft", "ME Aft"))
+        ' The market row counts every type of operation, also one without a label (the new builds' 0).
+        Dim market = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Brand").Value = "MARKET")
+        Assert.Equal({3.0, 2400}, {CDbl(market.Cells("EDS Aft").Value), CDbl(market.Cells("Tot Vol Aft").Value)})
         ' Gasoline and diesel together, whose query has no ME columns: the grid still fills, the base
         ' case volumes before and the tactic's after, per product. CIMA's outlet is kept as it is.
         f.cboProduct.SelectedValue = "5"
