@@ -68,7 +68,7 @@ Partial Public Class frmViewTactic
           "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" + CStr(mytacticid) + ")*100 AS MS,	 " & _
           "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" + CStr(mytacticid) + ")*100 AS OS	 " & _
           "	From VVSR_TAC	 " & _
-          "	Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" + CStr(mytacticid) + "  and Calc_vol>0" & _
+          "	Where (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" + CStr(mytacticid) + "  and CALC_AFT_CIERRE>0" & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
           "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name and tab1.Ref_Prod=tab2.Ref_Prod	 " & _
@@ -91,7 +91,7 @@ Partial Public Class frmViewTactic
           "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and  (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" + CStr(mytacticid) + ")*100 AS MS,	 " & _
           "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=1 or Ref_Prod=2) AND TACTIC_ID=" + CStr(mytacticid) + ")*100 AS OS	 " & _
           "	From VVSR_TAC	 " & _
-          "	Where  (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" + CStr(mytacticid) + "  and Calc_vol>0	 " & _
+          "	Where  (Ref_Prod=1 or Ref_Prod=2) and Tactic_ID=" + CStr(mytacticid) + "  and CALC_AFT_CIERRE>0	 " & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
           "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name and tab1.Ref_Prod=tab2.Ref_Prod " & _
@@ -134,7 +134,7 @@ Partial Public Class frmViewTactic
           "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ") AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS MS,	 " & _
           "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS OS	 " & _
           "	From VVSR_TAC	 " & _
-          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + "  and Calc_vol>0" & _
+          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + "  and CALC_AFT_CIERRE>0" & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
           "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " & _
@@ -157,7 +157,7 @@ Partial Public Class frmViewTactic
           "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS MS,	 " & _
           "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS OS	 " & _
           "	From VVSR_TAC	 " & _
-          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + " and Calc_vol>0" & _
+          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + " and CALC_AFT_CIERRE>0" & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
           "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " & _
@@ -185,7 +185,7 @@ Partial Public Class frmViewTactic
           "from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ") AND TACTIC_ID=" + CStr(mytacticid) + ")*100 AS MS, " & _
           "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC " & _
           "where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "   )*100 AS OS " & _
-          "From VVSR_TAC Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + "  and Calc_vol>0 " & _
+          "From VVSR_TAC Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + "  and CALC_AFT_CIERRE>0 " & _
           "Group By Ref_Prod,BR_Name Order By BR_Name   )  as tab2 on tab1.br_name=tab2.br_name " & _
           "UNION " & _
           "select tab2.BR_Name as Brand, '', tab2.Ref_Prod, " & _
@@ -204,7 +204,7 @@ Partial Public Class frmViewTactic
           "Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE)  " & _
           "from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + " )*100 AS MS, " & _
           "Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE)  from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "  )*100 AS OS " & _
-          "From VVSR_TAC Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + " and Calc_vol>0 " & _
+          "From VVSR_TAC Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + " and CALC_AFT_CIERRE>0 " & _
           "Group By Ref_Prod,BR_Name Order By BR_Name) " & _
           "as tab2 on tab1.br_name=tab2.br_name " & _
           "where tab1.BR_Name is null " & _
@@ -235,7 +235,7 @@ Partial Public Class frmViewTactic
           "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ") AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS MS,	 " & _
           "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS OS	 " & _
           "	From VVSR_TAC	 " & _
-          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + "  and Calc_vol>0" & _
+          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + "  and CALC_AFT_CIERRE>0" & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
           "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name	 " & _
@@ -258,7 +258,7 @@ Partial Public Class frmViewTactic
           "	Sum(VVSR_TAC.CALC_AFT_CIERRE)/(select sum(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS MS,	 " & _
           "	Count(VVSR_TAC.CALC_AFT_CIERRE)/(select count(CALC_AFT_CIERRE) from VVSR_TAC where CALC_AFT_CIERRE>0 and (Ref_Prod=" + CStr(cboProduct.SelectedValue) + ")AND TACTIC_ID=" + CStr(mytacticid) + "	)*100 AS OS	 " & _
           "	From VVSR_TAC	 " & _
-          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + " and Calc_vol>0" & _
+          "	Where Ref_Prod=" + CStr(cboProduct.SelectedValue) + " and Tactic_ID=" + CStr(mytacticid) + " and CALC_AFT_CIERRE>0" & _
           "	Group By Ref_Prod,BR_Name, TYPE_OF_Operation	 " & _
           "	Order By BR_Name, TYPE_OF_Operation	 " & _
           "	)  as tab2 on tab1.TYPE_OF_Operation= tab2.TYPE_OF_Operation and tab1.br_name=tab2.br_name " & _

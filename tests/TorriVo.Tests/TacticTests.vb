@@ -259,6 +259,11 @@ Public Class TacticTests
         ' The market row counts every type of operation, also one without a label (the new builds' 0).
         Dim market = f.DataGridView1.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("Brand").Value = "MARKET")
         Assert.Equal({3.0, 2400}, {CDbl(market.Cells("EDS Aft").Value), CDbl(market.Cells("Tot Vol Aft").Value)})
+        ' An outlet that sells nothing after the tactic (its model volume kept) is not counted after it.
+        BD.QueryUpdate("UPDATE VVSR_TAC SET CALC_AFT_CIERRE=0 WHERE TACTIC_ID=7101 AND OUTL_ID=7102")
+        Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        BD.QueryUpdate("UPDATE VVSR_TAC SET CALC_AFT_CIERRE=CALC_VOL WHERE TACTIC_ID=7101 AND OUTL_ID=7102")
+        Assert.DoesNotContain("TACBR2", Column(f.DataGridView1, "Brand"))
         ' Gasoline and diesel together, whose query has no ME columns: the grid still fills, the base
         ' case volumes before and the tactic's after, per product. CIMA's outlet is kept as it is.
         f.cboProduct.SelectedValue = "5"
