@@ -212,7 +212,7 @@ Module Utilitarios
                 tb.Columns.Clear()
 
                 Dim rndFn As String = If(I = 6 OrElse I = 11, "", "Round")
-                MyStr = "Select  BR_NAME, Ref_Prod ,  " & rndFn & "(AVG(a1)) as '1', " & rndFn & "(AVG(a2)) as '2', " & rndFn & "(AVG(a3)) as '3', " & rndFn & "(AVG(a4)) as '4'" & _
+                MyStr = "Select  BR_NAME, Ref_Prod ,  " & rndFn & "(AVG(a1)) as '1', " & rndFn & "(AVG(a2)) as '2', " & rndFn & "(AVG(a3)) as '3', " & rndFn & "(AVG(a4)) as '4', SUM(a1), SUM(a2), SUM(a3), SUM(a4)" & _
                      "  from (  SELECT VVSR_TAC.BR_NAME, VVSR_TAC.Ref_Prod, " & myOp(I) & " AS `The Value`," & _
                      "      IF(OUTL.Type_Of_Operation IN (1)," & MyOp(i) & ",Null) AS 'a1'," & _
                      "      IF(OUTL.TYPE_OF_OPERATION IN (2)," & MyOp(i) & ",Null) AS 'a2'," & _
@@ -237,12 +237,12 @@ Module Utilitarios
                         BD.QueryUpdate(MyStr)
                         'Sacamos Outlet Share y market Share
                         If i = 3 Then
-                            total = BD.QueryView("Select Count(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & q & " And TACTIC_ID=0").Rows(0).Item(0)
+                            total = BD.QueryView("Select Sum(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & q & " And TACTIC_ID=0").Rows(0).Item(0)
                             MyStr = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`)  VALUES ('" & row1(0) & "', 'Market Share', " & q & " , " & _
-                            NZ(row1(2), 0) / total & ", " & _
-                            NZ(row1(3), 0) / total & ", " & _
-                            NZ(row1(4), 0) / total & ", " & _
-                            NZ(row1(5), 0) / total & ", " & _
+                            NZ(row1(6), 0) / total & ", " & _
+                            NZ(row1(7), 0) / total & ", " & _
+                            NZ(row1(8), 0) / total & ", " & _
+                            NZ(row1(9), 0) / total & ", " & _
                             NZ(row1(1), 0) & ") ;"
 
                             BD.QueryUpdate(MyStr)

@@ -116,7 +116,7 @@ Public Module Utilitarios
                 ' type. A type with no outlets gives NULL. Round stores each average as a whole
                 ' number, except the effectiveness ratios at 6 and 11, which keep their fraction.
                 Dim rndFn As String = If(Dtid0 = 6 OrElse Dtid0 = 11, "", "Round")
-                sqlstr = "Select  BR_NAME, Ref_Prod ,  " & rndFn & "(AVG(a1)) as '1', " & rndFn & "(AVG(a2)) as '2', " & rndFn & "(AVG(a3)) as '3', " & rndFn & "(AVG(a4)) as '4' " &
+                sqlstr = "Select  BR_NAME, Ref_Prod ,  " & rndFn & "(AVG(a1)) as '1', " & rndFn & "(AVG(a2)) as '2', " & rndFn & "(AVG(a3)) as '3', " & rndFn & "(AVG(a4)) as '4', SUM(a1), SUM(a2), SUM(a3), SUM(a4) " &
                 " from (" &
                 "  SELECT VVSR_TAC.BR_NAME, VVSR_TAC.Ref_Prod, " & Value(Dtid0) & " AS `The Value`,  " &
                 "    IF(OUTL.Type_Of_Operation IN (1)," & Value(Dtid0) & ",Null) AS 'a1',  " &
@@ -141,12 +141,12 @@ Public Module Utilitarios
                             ' Market Share
                             ' Market Effectiveness
                             ' Total Market Volume
-                            sumval = BD.QueryView("Select Count(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & dtid & " And TACTIC_ID=0").Rows(0).Item(0)
-                            ' Market Share is the rounded average volume of the type divided by
-                            ' the outlet count. For example, an average of 1500 over 200 outlets
-                            ' gives 7.5.
+                            sumval = BD.QueryView("Select Sum(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & dtid & " And TACTIC_ID=0").Rows(0).Item(0)
+                            ' Market Share is the type's volume of the brand divided by the
+                            ' product's total volume, a fraction like the Outlet Share. For
+                            ' example, 1500 out of 6000 gives 0.25.
                             sqlstr = " INSERT INTO TYPE_OP_DATA (Brand, Data, Product, CODO,COCO, DODO, OTHER, `Brand Total`) " &
-                    " VALUES ('" & MySqlHelper.EscapeString(dtrow(0).ToString()) & "', 'Market Share', " & dtid & " , " & (Class1.NZ(dtrow(2), 0) / sumval) & ", " & (Class1.NZ(dtrow(3), 0) / sumval) & ", " & (Class1.NZ(dtrow(4), 0) / sumval) & ", " & (Class1.NZ(dtrow(5), 0) / sumval) & ", " & Class1.NZ(dtrow(1), 0) & ") ;"
+                    " VALUES ('" & MySqlHelper.EscapeString(dtrow(0).ToString()) & "', 'Market Share', " & dtid & " , " & (Class1.NZ(dtrow(6), 0) / sumval) & ", " & (Class1.NZ(dtrow(7), 0) / sumval) & ", " & (Class1.NZ(dtrow(8), 0) / sumval) & ", " & (Class1.NZ(dtrow(9), 0) / sumval) & ", " & Class1.NZ(dtrow(1), 0) & ") ;"
                             Call BD.QueryUpdate(sqlstr)
                             ' CntVal is an Integer, so the overall average volume is rounded to a
                             ' whole number when it is assigned.

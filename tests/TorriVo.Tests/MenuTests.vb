@@ -143,6 +143,9 @@ Public Class MenuTests
         Dim total = CDbl(BD.QueryView("SELECT Count(Calc_VOL) FROM VVSR_TAC WHERE CALC_VOL>0 AND Ref_Prod=1 AND TACTIC_ID=0").Rows(0)(0))
         Dim share = BD.QueryView("SELECT CODO FROM TYPE_OP_DATA WHERE BRAND='MNU_TYPOP' AND DATA='Outlet Share'").Rows(0)
         Assert.Equal(2 / total, CDbl(share(0)), 6)
+        ' Market share is the type's volume over the product's: 400 of all.
+        Dim volume = CDbl(BD.QueryView("SELECT Sum(Calc_VOL) FROM VVSR_TAC WHERE CALC_VOL>0 AND Ref_Prod=1 AND TACTIC_ID=0").Rows(0)(0))
+        Assert.Equal(400 / volume, CDbl(BD.QueryView("SELECT CODO FROM TYPE_OP_DATA WHERE BRAND='MNU_TYPOP' AND DATA='Market Share'").Rows(0)(0)), 6)
         ' Location effectiveness keeps its fraction: (0.8 + 1) / 2.
         Assert.Equal(0.9, CDbl(BD.QueryView("SELECT CODO FROM TYPE_OP_DATA WHERE BRAND='MNU_TYPOP' AND DATA='Location Effectiveness'").Rows(0)(0)), 6)
     End Sub
