@@ -195,7 +195,7 @@ Module Ole_Operations
 
                 ' Total product volume over all brands. It is the denominator for market share, so
                 ' 300 of 6000 gives 5.
-                a = BCGbd.BD.QueryView("Select sum(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & k & " And TACTIC_ID=0").Rows(0).Item(0)
+                a = NZ(BCGbd.BD.QueryView("Select sum(Calc_VOL) From VVSR_TAC Where CALC_VOL>0 And Ref_Prod=" & k & " And TACTIC_ID=0").Rows(0).Item(0), 0)
                 For m = 0 To dt.Rows.Count - 1
                     Dim dr As DataRow = dt.Rows.Item(m)
                     If a > 0 Then
