@@ -842,9 +842,10 @@ Public Class Tactica_frm
 
             ' Removes the trailing "or ", leaving for example " OUTL_ID= 12 or  OUTL_ID= 15 ".
             mifilter = mifilter.Substring(0, mifilter.Length - 3)
+            ' GASOLINE & DIESEL (5) has no rows of its own: as in the grid, it takes products 1 and 2.
             Dim myquery As String = "Select LATY_NUM, LONX_NUM  " & _
                 " From VVSR_TAC " & _
-                " Where(TACTIC_ID = " & cboTactic.SelectedValue & ") and ref_prod = '" & cboProduct.SelectedValue & "' and ( " & mifilter & ")"
+                " Where(TACTIC_ID = " & cboTactic.SelectedValue & ") and " & IIf(cboProduct.Text = "GASOLINE & DIESEL", "(ref_prod = 1 or ref_prod = 2)", "ref_prod = '" & cboProduct.SelectedValue & "'") & " and ( " & mifilter & ")"
 
             Dim dt As DataTable = QueryView(myquery)
             If dt.Rows.Count > 0 Then

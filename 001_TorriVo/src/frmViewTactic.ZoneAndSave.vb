@@ -78,7 +78,8 @@ Partial Public Class frmViewTactic
             ' " OUTL_ID= 12 ".
             StoSenCond = StoSenCond.Substring(0, StoSenCond.Length - 3)
             ' Doubling apostrophes keeps a product code that contains one inside the SQL literal.
-            Dim strSelect As String = "Select LATY_NUM, LONX_NUM   From VVSR_TAC  Where(TACTIC_ID = " & SqlNumber(cboTactic.SelectedValue) & ") and ref_prod = '" & Replace(CStr(cboProduct.SelectedValue), "'", "''") & "' and ( " & StoSenCond & ")"
+            ' GASOLINE & DIESEL (5) has no rows of its own: as in the grid, it takes products 1 and 2.
+            Dim strSelect As String = "Select LATY_NUM, LONX_NUM   From VVSR_TAC  Where(TACTIC_ID = " & SqlNumber(cboTactic.SelectedValue) & ") and " & If(cboProduct.Text = "GASOLINE & DIESEL", "(ref_prod = 1 or ref_prod = 2)", "ref_prod = '" & Replace(CStr(cboProduct.SelectedValue), "'", "''") & "'") & " and ( " & StoSenCond & ")"
             Dim dtPP = BD.QueryView(strSelect)
             Dim offset As Object()
             If dtPP.Rows.Count > 0 Then

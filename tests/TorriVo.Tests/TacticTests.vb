@@ -291,6 +291,14 @@ Public Class TacticTests
         Dim save = Opened(Of frmSavePolygonos)()
         Assert.False(f.butSave.Visible)
         save.Close()
+        ' Gasoline and diesel together: the zone is drawn from the outlet's rows of both products.
+        f.cboProduct.SelectedValue = "5"
+        Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        f.chbSelect.Checked = True
+        f.DataGridView1.Rows(0).Cells("Select").Value = 1
+        Utilities2.webBrowser.Document.Calls.Clear()
+        Dialogs.Answer(Sub() Run(f, "butDrawSelectedZone_Click"))
+        Assert.Contains("zoomToPolyPtsHull()", MapCalls())
         f.Close()
     End Sub
 
