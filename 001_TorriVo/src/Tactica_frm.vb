@@ -783,8 +783,9 @@ Public Class Tactica_frm
             DataGridView1.Columns("Select").Width = 20
             butDrawSelectedZone.Visible = True
         Else
+            ' Populate_Shares and ShowTacticForm clear the columns with Select left checked, and
             ' Columns.Remove throws ArgumentException if no column is named "Select".
-            DataGridView1.Columns.Remove("Select")
+            If DataGridView1.Columns.Contains("Select") Then DataGridView1.Columns.Remove("Select")
 
             webBrowser.Document.InvokeScript("disableMarkerAnimation")
             butDrawSelectedZone.Visible = False

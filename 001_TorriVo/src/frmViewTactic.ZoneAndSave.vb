@@ -24,7 +24,8 @@ Partial Public Class frmViewTactic
             Me.DataGridView1.Columns("Select").Width = 20
             Me.butDrawSelectedZone.Visible = True
         Else
-            Me.DataGridView1.Columns.Remove("Select")
+            ' The Shares and NEB reports clear the columns with Select left checked, so it may be gone.
+            If Me.DataGridView1.Columns.Contains("Select") Then Me.DataGridView1.Columns.Remove("Select")
             webBrowser.Document.InvokeScript("disableMarkerAnimation")
             Me.butDrawSelectedZone.Visible = False
         End If
