@@ -114,15 +114,15 @@ Public Class Tactica_frm
             " if(isnull(`Brand_TAC`.`n_sites`),0,`Brand_TAC`.`n_sites`)- if(isnull(`Brand`.`n_sites`),0,`Brand`.`n_sites`)  AS `EDS Diff`, " & _
             " if(isnull(`Brand`.`n_sites`),0,`Brand`.`n_sites`) as `N_EDS_Base`, " & _
             " if(`Brand`.Total_Vol is null, 0, `Brand`.Total_Vol) as `Base_Total_Vol`, " & _
-            " round(Brand_TAC.OS,2) as `OS`, round(`Brand_TAC`.`OS`-if(isnull(`Brand`.`os`),0,`Brand`.`os`),2) AS `OS Diff`," & _
+            " round(Brand_TAC.OS,2) as `OS`, round(if(isnull(`Brand_TAC`.`OS`),0,`Brand_TAC`.`OS`)-if(isnull(`Brand`.`os`),0,`Brand`.`os`),2) AS `OS Diff`," & _
             " `Brand_TAC`.Total_VOL as `Tot Vol`, " & _
-            " `Brand_TAC`.Total_VOL - if(`Brand`.`Total_Vol` is null,0,`Brand`.`Total_Vol`) as `Tot Vol Diff`, " & _
+            " if(isnull(`Brand_TAC`.Total_VOL),0,`Brand_TAC`.Total_VOL) - if(`Brand`.`Total_Vol` is null,0,`Brand`.`Total_Vol`) as `Tot Vol Diff`, " & _
             " round(Brand_TAC.Avg_Vol,0) AS `Avg Vol`, " & _
-            " round(`Brand_TAC`.`Avg_Vol`-if(isnull(`Brand`.`avg_vol`),0,`Brand`.`avg_vol`),0) AS `Vol Diff`, " & _
-            " round(Brand_TAC.MS,2) as `MS`, round(`Brand_TAC`.`MS`-if(isnull(`Brand`.`MS`),0,`Brand`.`MS`),2) AS `MS Diff`," & _
-            " round(Brand_TAC.Mkt_Efft,2) as `ME`, round((`Brand_TAC`.`Mkt_Efft`-if(isnull(`Brand`.`mkt_efft`),0,`Brand`.`mkt_efft`)),2) AS `ME Diff` " & _
+            " round(if(isnull(`Brand_TAC`.`Avg_Vol`),0,`Brand_TAC`.`Avg_Vol`)-if(isnull(`Brand`.`avg_vol`),0,`Brand`.`avg_vol`),0) AS `Vol Diff`, " & _
+            " round(Brand_TAC.MS,2) as `MS`, round(if(isnull(`Brand_TAC`.`MS`),0,`Brand_TAC`.`MS`)-if(isnull(`Brand`.`MS`),0,`Brand`.`MS`),2) AS `MS Diff`," & _
+            " round(Brand_TAC.Mkt_Efft,2) as `ME`, round((if(isnull(`Brand_TAC`.`Mkt_Efft`),0,`Brand_TAC`.`Mkt_Efft`)-if(isnull(`Brand`.`mkt_efft`),0,`Brand`.`mkt_efft`)),2) AS `ME Diff` " & _
             " FROM Brand_TAC right JOIN Brand ON (Brand_TAC.BR_Name = Brand.BR_NAME) AND (Brand_TAC.Ref_Prod = Brand.Ref_Prod)" & _
-            " WHERE (((Brand_TAC.Ref_Prod)=" & cboProduct.SelectedValue & " )) ;"
+            " WHERE (((Brand.Ref_Prod)=" & cboProduct.SelectedValue & " )) ;"
         Results = queryDataTable(myquerry)
         'Adds Total Row
         myrow = Results.NewRow()
@@ -132,14 +132,14 @@ Public Class Tactica_frm
         myrow(5) = 100
         myrow(6) = 0
         myrow(7) = Results.Compute("Sum(`Tot Vol`)", "`Tot Vol`>0")
-        myrow(8) = Results.Compute("Sum(`Tot Vol Diff`)", "`Tot Vol`>0")
+        myrow(8) = Results.Compute("Sum(`Tot Vol Diff`)", "")
         ' The market average is total volume over total outlets. For example, 50000 / 100 = 500.
         ' Volume is summed only over brands with positive tactic volume, but outlets are summed
         ' over all rows.
         myrow(9) = Results.Compute("Sum(`Tot Vol`)", "`Tot Vol`>0") / Results.Compute("Sum(`N EDS`)", "")
         ' The tactic market average minus the base market average. For example, 50000/100 -
         ' 48000/100 = 20.
-        myrow(10) = Results.Compute("Sum(`Tot Vol`)", "`Tot Vol`>0") / Results.Compute("Sum(`N EDS`)", "") - Results.Compute("Sum(Base_Total_Vol)", "`Tot Vol`>0") / Results.Compute("Sum(N_EDS_Base)", "")
+        myrow(10) = Results.Compute("Sum(`Tot Vol`)", "`Tot Vol`>0") / Results.Compute("Sum(`N EDS`)", "") - Results.Compute("Sum(Base_Total_Vol)", "") / Results.Compute("Sum(N_EDS_Base)", "")
         ' The whole market holds 100% of volume and of outlets, so MS and OS are 100, their diffs
         ' are 0, and its efficiency (volume share over outlet share) is 1.0. A brand with 30% of
         ' volume from 20% of outlets has an efficiency of 1.5.
