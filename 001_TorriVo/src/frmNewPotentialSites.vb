@@ -101,11 +101,11 @@ Public Class frmNewPotentialSites
     ''' <summary>
     ''' Turns a value into text for a quoted SQL literal: null or DBNull gives "", and backslashes
     ''' and single quotes are doubled. Example: O'Ne\il becomes O''Ne\\il. % and _ are not escaped,
-    ''' so they still act as wildcards inside LIKE.
+    ''' so they still act as wildcards inside LIKE. Numbers keep a decimal point under any culture.
     ''' </summary>
     Private Function SqlText(value As Object) As String
         If value Is Nothing OrElse IsDBNull(value) Then Return ""
-        Return CStr(value).Replace("\", "\\").Replace("'", "''")
+        Return Convert.ToString(value, Globalization.CultureInfo.InvariantCulture).Replace("\", "\\").Replace("'", "''")
     End Function
 
     Private Sub cboFolder_SelectedValueChanged(sender As Object, e As EventArgs) Handles cboFolder.SelectedValueChanged
@@ -201,8 +201,8 @@ Public Class frmNewPotentialSites
                 ' unquoted as True/False.
                 BCGbd.BD.QueryInsert("replace into NEW_SITES (outl_id, name, laty_num, lonx_num, AccesToPrimary, AccessTo3rd, PrimaryAddress, PrimaryBarrier, PrimaryThruLanes, PrimaryGAS,PrimaryDSL,PrimaryGNV,SecondaryAddress,SecondaryBarrier, SecondaryThruLanes, SecondaryGAS,SecondaryDSL,SecondaryGNV,P1_BR_NAME,P4_BR_NAME,P3_BR_NAME,Template) values (" & DataGridView1.Rows(i).Cells("OUTL_ID").Value _
                                      & ",'" & SqlText(DataGridView1.Rows(i).Cells("Name").Value) _
-                                     & "','" & DataGridView1.Rows(i).Cells("lat").Value _
-                                     & "','" & DataGridView1.Rows(i).Cells("lon").Value _
+                                     & "','" & SqlText(DataGridView1.Rows(i).Cells("lat").Value) _
+                                     & "','" & SqlText(DataGridView1.Rows(i).Cells("lon").Value) _
                                      & "'," & IIf(DataGridView1.Rows(i).Cells("Access 2 Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("Access 2 Pri.").Value) _
                                      & "," & IIf(DataGridView1.Rows(i).Cells("Access to 3rd St.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(i).Cells("Access to 3rd St.").Value) _
                                      & ",'" & SqlText(DataGridView1.Rows(i).Cells("Primary Address").Value) _
@@ -358,8 +358,8 @@ Public Class frmNewPotentialSites
             ' ACCESS_TO_3RD_STREET, which has none, so the SET list stays valid.
             Update_Str = Update_Str & "Tac_Type ='2', "
             Update_Str = Update_Str & "OUTL_NAME='" & SqlText(DataGridView1.Rows(rowI).Cells("Name").Value) & "',"
-            Update_Str = Update_Str & "LONX_NUM=" & DataGridView1.Rows(rowI).Cells("lon").Value & ","
-            Update_Str = Update_Str & "LATY_NUM=" & DataGridView1.Rows(rowI).Cells("Lat").Value & ","
+            Update_Str = Update_Str & "LONX_NUM=" & SqlText(DataGridView1.Rows(rowI).Cells("lon").Value) & ","
+            Update_Str = Update_Str & "LATY_NUM=" & SqlText(DataGridView1.Rows(rowI).Cells("Lat").Value) & ","
             Update_Str = Update_Str & "ADDRESS1_TRAFFIC=" & If(DataGridView1.Rows(rowI).Cells("GAS Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(rowI).Cells("GAS Pri.").Value) & ","
             Update_Str = Update_Str & "ADDRESS2_TRAFFIC=" & If(DataGridView1.Rows(rowI).Cells("GAS Sec.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(rowI).Cells("GAS Sec.").Value) & ","
             Update_Str = Update_Str & "DSL_ADR1_AADT_TRAFF=" & If(DataGridView1.Rows(rowI).Cells("DSL Pri.").Value.ToString.Length = 0, "NULL", DataGridView1.Rows(rowI).Cells("DSL Pri.").Value) & ","

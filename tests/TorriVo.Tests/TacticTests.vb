@@ -542,7 +542,7 @@ Public Class TacticTests
 
     <Fact>
     Public Sub NewPotentialSiteBecomesANewBuildOfANewTactic()
-        BD.QueryInsert("INSERT IGNORE INTO OUTL_TEMPLATE (Plantilla_NAME, GAS_SELF_PUMPS) VALUES ('TacTemplate',6)")
+        BD.QueryInsert("INSERT IGNORE INTO OUTL_TEMPLATE (Plantilla_NAME, GAS_SELF_PUMPS, CNG_CANOPY_SFP) VALUES ('TacTemplate',6,1.5)")
         ' The map calls setNewNBsites(latitude, longitude) for a point clicked with the new sites on.
         Dialogs.Answer(Sub() browser.Value.setNewNBsites("10.05", "-84.05"))
         Dim f = Opened(Of frmNewPotentialSites)()
@@ -557,10 +557,17 @@ Public Class TacticTests
         row.Cells("Select").Value = 1
         f.txtName.Text = "TacTest Site"
         f.cboFolder.Text = "TacFolder"
-        Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        ' Saved under a culture with a decimal comma, as on a Colombian machine.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("es-CO")
+        Try
+            Dialogs.Answer(Sub() Run(f, "Button1_Click"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
         Dim site = row.Cells("OUTL_ID").Value
-        Assert.Equal("Tac Site TACGNV TACCST 3 2", Value("SELECT CONCAT_WS(' ', name, P4_BR_NAME, P3_BR_NAME, PrimaryThruLanes, SecondaryThruLanes) FROM NEW_SITES WHERE outl_id=" & site))
-        Assert.Equal("2 Tac Site TACBR1 6", Value("SELECT CONCAT(o.Tac_Type,' ',o.OUTL_NAME,' ',o.P1_BR_NAME,' ',o.GAS_SELF_PUMPS) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='TacTest Site' AND o.OUTL_ID=" & site))
+        Assert.Equal("Tac Site TACGNV TACCST 3 2 10.05", Value("SELECT CONCAT_WS(' ', name, P4_BR_NAME, P3_BR_NAME, PrimaryThruLanes, SecondaryThruLanes, ROUND(laty_num, 2)) FROM NEW_SITES WHERE outl_id=" & site))
+        Assert.Equal("2 Tac Site TACBR1 6 1.5 -84.05", Value("SELECT CONCAT(o.Tac_Type,' ',o.OUTL_NAME,' ',o.P1_BR_NAME,' ',o.GAS_SELF_PUMPS,' ',o.CNG_CANOPY_SFP,' ',ROUND(o.LONX_NUM, 2)) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='TacTest Site' AND o.OUTL_ID=" & site))
         f.Close()
     End Sub
 
