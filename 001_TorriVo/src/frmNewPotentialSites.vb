@@ -397,10 +397,11 @@ Public Class frmNewPotentialSites
     Private Sub chbShowAll_CheckedChanged(sender As Object, e As EventArgs) Handles chbShowAll.CheckedChanged
         Try
             If chbShowAll.Checked Then
-                ' Every stored site is appended with NewOne = 0. A site already in the grid makes
-                ' Rows.Add throw, and the catch shows the message; rows added before it stay.
+                ' Every stored site is appended with NewOne = 0. A site already in the grid (one
+                ' saved while its row stays) is skipped, as its id may be there only once.
                 Dim dt_NewSites As DataTable = BCGbd.BD.QueryView("select * from NEW_SITES")
                 For i = 0 To dt_NewSites.Rows.Count - 1
+                    If workTable.Select("OUTL_ID=" & dt_NewSites.Rows(i)("OUTL_ID")).Length > 0 Then Continue For
                     Dim dr As DataRow = workTable.NewRow
                     dr("OUTL_ID") = dt_NewSites.Rows(i)("OUTL_ID")
                     dr("Name") = dt_NewSites.Rows(i)("Name")

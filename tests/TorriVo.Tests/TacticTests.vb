@@ -568,6 +568,10 @@ Public Class TacticTests
         Dim site = row.Cells("OUTL_ID").Value
         Assert.Equal("Tac Site TACGNV TACCST 3 2 10.05", Value("SELECT CONCAT_WS(' ', name, P4_BR_NAME, P3_BR_NAME, PrimaryThruLanes, SecondaryThruLanes, ROUND(laty_num, 2)) FROM NEW_SITES WHERE outl_id=" & site))
         Assert.Equal("2 Tac Site TACBR1 6 1.5 -84.05", Value("SELECT CONCAT(o.Tac_Type,' ',o.OUTL_NAME,' ',o.P1_BR_NAME,' ',o.GAS_SELF_PUMPS,' ',o.CNG_CANOPY_SFP,' ',ROUND(o.LONX_NUM, 2)) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='TacTest Site' AND o.OUTL_ID=" & site))
+        ' Show All, with the saved site still in the grid, adds the other stored sites beside it.
+        BD.QueryInsert("INSERT INTO NEW_SITES (outl_id, name) VALUES (" & site + 1 & ",'Tac Stored')")
+        Dialogs.Answer(Sub() f.chbShowAll.Checked = True)
+        Assert.Equal({"Tac Site", "Tac Stored"}, Column(f.DataGridView1, "Name").Where(Function(n) n.StartsWith("Tac")))
         f.Close()
     End Sub
 
