@@ -238,7 +238,7 @@ Partial Public Class RO_JP
             objSaveTacFrm = New Save_Tac_Frm
             objSaveTacFrm.ShowDialog(Me)
             If Not Tactic_File_Name = "" Then 'return from the save form
-                Create_Alter_EDS()
+                If Not Create_Alter_EDS() Then Exit Sub
                 New_Tactic_File = False
             End If
             Me.Close()

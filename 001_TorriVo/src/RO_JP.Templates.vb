@@ -6,7 +6,7 @@ Partial Public Class RO_JP
     ''' Builds one new OUTL_TAC row from every tab page. Each control's Tag names the target column,
     ''' and a Tag starting with "#" marks a numeric column.
     ''' </summary>
-    Private Sub Create_Alter_EDS()
+    Private Function Create_Alter_EDS() As Boolean
         Dim DT As DataTable
         ' The query supplies the table's columns. Rows already stored for this tactic come back as
         ' well, but only the new row is added here.
@@ -122,14 +122,16 @@ Partial Public Class RO_JP
 
 
             DT.Rows.Add(DR)
-            BD.UpdateDataTable(DT, "OUTL_TAC")
+            If BD.UpdateDataTable(DT, "OUTL_TAC") Then Return True
+            MsgBox(BD.LastError)
 
         Catch ex As Exception
-            ' Any failure is only shown to the user. If it happens before the row is added,
-            ' nothing is written.
+            ' Any failure is shown to the user and returns False, so the caller keeps the form
+            ' open. If it happens before the row is added, nothing is written.
             MsgBox(ex.Message)
         End Try
-    End Sub
+        Return False
+    End Function
 
     Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Entor_Gen.Show()

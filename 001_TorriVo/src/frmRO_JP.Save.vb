@@ -260,7 +260,7 @@ Partial Public Class frmRO_JP
                 Exit Sub
             End If
             If Tactic_File_Name <> "" Then
-                Create_Alter_EDS()
+                If Not Create_Alter_EDS() Then Exit Sub
 
                 New_Tactic_File = False
                 REFRES_TACTIC_TREE()

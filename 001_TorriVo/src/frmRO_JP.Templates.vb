@@ -3,7 +3,7 @@ Imports BCGbd
 Partial Public Class frmRO_JP
     Inherits frmParent
 
-    Private Sub Create_Alter_EDS()
+    Private Function Create_Alter_EDS() As Boolean
         Dim SQL As String = "insert into OUTL_TAC ("
         Dim SQL2 As String = " values ("
 
@@ -103,15 +103,14 @@ Partial Public Class frmRO_JP
             SQL = SQL & "TACTIC_ID)"
             SQL2 = SQL2 & New_Tactic_id & ")"
 
-            BD.QueryInsert(SQL & SQL2)
-
+            If BD.QueryInsert(SQL & SQL2) > 0 Then Return True
+            MsgBox(BD.LastError)
 
         Catch expt As Exception
             MsgBox(expt.Message)
-            Return
         End Try
-
-    End Sub
+        Return False
+    End Function
 
     Private Sub ToolStripButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
         Entor_Gen.iniID(myOutlID)

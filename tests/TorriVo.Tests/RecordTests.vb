@@ -229,6 +229,20 @@ Public Class RecordTests
         Dialogs.Answer(Sub() Click(f, "Create_Alter_Tac_Click"))
         timer.Dispose()
         Assert.Equal("Rec Alterada 1234 1", Field("SELECT CONCAT_WS(' ', o.OUTL_NAME, o.ADDRESS1_TRAFFIC, o.TAC_TYPE) FROM OUTL_TAC o JOIN TACTIC t ON t.TACTIC_ID=o.TACTIC_ID WHERE t.TACTIC_DESC='Rec Honduras' AND o.OUTL_ID=8801"))
+        ' Japan's record with a note in a number box: its insert fails, and the form stays open with the edit.
+        Market("JPCST")
+        Dim jp As New frmRO_JP
+        jp.iniID(101)
+        Open(jp)
+        ByTag(jp, "#Years_Store_open").Text = "n/a"
+        jp.Tipo_Tactica.SelectedIndex = 1
+        Dialogs.WhenOpen(Of Save_Tac_Frm)(Sub() Dialogs.Answer(Sub() Click(jp, "CreateTactic_Click")),
+                                          Sub(s)
+                                              s.Save_Name_Box.Text = "Rec JP"
+                                              s.Save.PerformClick()
+                                          End Sub)
+        Assert.False(jp.IsDisposed)
+        Dialogs.Answer(Sub() jp.Close(), DialogResult.Yes)
         BD.QueryDelete("DELETE FROM TACTIC WHERE TACTIC_DESC LIKE 'Rec %'")
     End Sub
 
