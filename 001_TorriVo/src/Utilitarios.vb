@@ -266,7 +266,7 @@ Module Utilitarios
     End Sub
     Public Sub mysqlexecutexx(ByVal strSQL As String, ByVal Conn_str As String)
         Dim myCMD As New MySql.Data.MySqlClient.MySqlCommand
-        Dim myConnection As New MySql.Data.MySqlClient.MySqlConnection("Provider=Microsoft.Jet.mysql.4.0;Data Source=" & Conn_str)
+        Dim myConnection As New MySql.Data.MySqlClient.MySqlConnection(BD.getConnecionString)
         myConnection.Open()
         myCMD.Connection = myConnection
 
@@ -1165,7 +1165,7 @@ Module Utilitarios
     End Function
 
     Function DoesTableExist(ByVal tblName As String, ByVal cnnStr As String) As Boolean
-        Dim cnn As New MySql.Data.MySqlClient.MySqlConnection("Provider=Microsoft.Jet.mysql.4.0;Data Source=" & cnnStr)
+        Dim cnn As New MySql.Data.MySqlClient.MySqlConnection(BD.getConnecionString)
         Dim tblSchema As DataTable
         Dim restricts(3) As String
         cnn.Open()
