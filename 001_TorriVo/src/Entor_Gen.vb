@@ -388,6 +388,7 @@ Public Class Entor_Gen
             .Columns.Clear()
             .DataSource = myDataSet.Tables(0)
         End With
+        IndiceI = Indice
 
         With DataGridView1
 
@@ -582,9 +583,7 @@ Public Class Entor_Gen
     ''' </summary>
     Private Sub DataGridView1_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.ColumnHeaderMouseClick
         Try
-            ' The view is taken from IndiceI, which only the refresh button sets. After a change
-            ' made through the combos it still holds the view from the last refresh, or 0 if the
-            ' button was never pressed.
+            ' The view is taken from IndiceI, the view that Populate_Grid last put in the grid.
             If IndiceI = 0 Then
                 With DataGridView1
                     .EnableHeadersVisualStyles = False
