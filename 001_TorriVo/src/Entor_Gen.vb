@@ -578,11 +578,16 @@ Public Class Entor_Gen
     End Sub
     ''' <summary>
     ''' Repaints the header colours, the row numbers and the cell colours after a header click, so
-    ''' the numbering follows the new row order. The comparison still uses whatever row is last at
-    ''' that moment.
+    ''' the numbering follows the new row order. The comparison uses the averages row wherever the
+    ''' sort put it, and that row is left unnumbered.
     ''' </summary>
     Private Sub DataGridView1_ColumnHeaderMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView1.ColumnHeaderMouseClick
         Try
+            ' A sort can move the averages row, so it is found by its Brand.
+            Dim a As Integer = DataGridView1.Rows.Count - 1
+            For f = 0 To DataGridView1.Rows.Count - 1
+                If "Averages".Equals(DataGridView1.Item("Brand", f).Value) Then a = f
+            Next
             ' The view is taken from IndiceI, the view that Populate_Grid last put in the grid.
             If IndiceI = 0 Then
                 With DataGridView1
@@ -613,15 +618,15 @@ Public Class Entor_Gen
                     .Columns(18).HeaderCell.Style.BackColor = Color.Black
                     .Columns(18).HeaderCell.Style.ForeColor = Color.White
                     .Columns(18).ToolTipText = "operation"
-                    For f = 0 To .Rows.Count - 2
-                        .Rows(f).Cells(0).Value = f + 1
+                    For f = 0 To .Rows.Count - 1
+                        If f <> a Then .Rows(f).Cells(0).Value = If(f < a, f + 1, f)
                     Next
                     'volumen loc
                     For c = 6 To 10
-                        For f = 0 To .RowCount - 2
+                        For f = 0 To .RowCount - 1
                             With .Item(c, f)
                                 ' marca[columna de volumen, registro]
-                                If IsNumeric(.Value) Then
+                                If IsNumeric(.Value) And f <> a Then
                                     If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c - 1, f).Value, 0) Then
                                         ' anterior [diferencia de columna de atras, mismo registro]
                                         .Style.ForeColor = Color.Red
@@ -644,9 +649,9 @@ Public Class Entor_Gen
                                     If c = DataGridView1.ColumnCount - 1 Then
                                         Exit For
                                     End If
-                                    If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, a).Value, 0) Then
                                         .Style.ForeColor = Color.Red
-                                    ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, a).Value, 0) Then
                                         .Style.ForeColor = Color.Blue
                                     Else : .Style.ForeColor = Color.Black
                                     End If
@@ -658,8 +663,8 @@ Public Class Entor_Gen
             Else
                 'pintar todo
                 With DataGridView1
-                    For f = 0 To .Rows.Count - 2
-                        .Rows(f).Cells(0).Value = f + 1
+                    For f = 0 To .Rows.Count - 1
+                        If f <> a Then .Rows(f).Cells(0).Value = If(f < a, f + 1, f)
                     Next
                     For c = 6 To .ColumnCount - 1
                         For f = 0 To .RowCount - 1
@@ -671,13 +676,13 @@ Public Class Entor_Gen
                                     If c = DataGridView1.ColumnCount - 1 Then
                                         Exit For
                                     End If
-                                    If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    If Utilitarios.NZ(.Value, 0) < Utilitarios.NZ(DataGridView1.Item(c, a).Value, 0) Then
                                         If IndiceI = 3 And c > 6 Then
                                             .Style.ForeColor = Color.Blue
                                         Else
                                             .Style.ForeColor = Color.Red
                                         End If
-                                    ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, DataGridView1.Rows.Count - 1).Value, 0) Then
+                                    ElseIf Utilitarios.NZ(.Value, 0) > Utilitarios.NZ(DataGridView1.Item(c, a).Value, 0) Then
                                         If IndiceI = 3 And c > 6 Then
                                             .Style.ForeColor = Color.Red
                                         Else
