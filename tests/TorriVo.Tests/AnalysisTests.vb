@@ -78,13 +78,22 @@ Public Class AnalysisTests
                 Assert.Contains(screen, opened)
             Next
             Assert.Contains("EDS: 101", Application.OpenForms.OfType(Of Entor_Gen).Single().Text)
+            Dim ta = Application.OpenForms.OfType(Of Entor_Gen).Single()
+            Dim click = New DataGridViewCellMouseEventArgs(1, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+            Handler(ta, "DataGridView1_ColumnHeaderMouseClick", click) ' General view: Vol Actual (10) before the scores.
+            Assert.Equal(",Residential Support", ta.DataGridView1.Columns(10).ToolTipText & "," & ta.DataGridView1.Columns(11).ToolTipText)
             ' The price view of the convenience-store product: the self-service Super column is grade 2.
             BD.QueryUpdate("UPDATE OUTL SET GAS_Self_GRD2_PRICE=9300 WHERE OUTL_ID=103")
-            Dim ta = Application.OpenForms.OfType(Of Entor_Gen).Single()
             ta.Entornos.SelectedIndex = 3
             ta.Producto.SelectedIndex = 2
             BD.QueryUpdate("UPDATE OUTL SET GAS_Self_GRD2_PRICE=0 WHERE OUTL_ID=103")
             Assert.Equal("103;9,300 | 104; | ;9,300", Grid(ta, "DataGridView1", "STORE ID", "Super AS"))
+            ' A header click sorts (the averages row first by id) and repaints the view shown, against the averages row.
+            ta.DataGridView1.Sort(ta.DataGridView1.Columns("STORE ID"), ComponentModel.ListSortDirection.Ascending)
+            Handler(ta, "DataGridView1_ColumnHeaderMouseClick", click)
+            Assert.Equal(";;9,300 | 1;103;9,300 | 2;104;", Grid(ta, "DataGridView1", "Row", "STORE ID", "Super AS"))
+            Assert.Equal(Color.Black, ta.DataGridView1.Item("Super AS", 1).Style.ForeColor)
+            Assert.Equal("", ta.DataGridView1.Columns(10).ToolTipText)
             Assert.Equal("MARKET", Application.OpenForms.OfType(Of frmTreeView).Last().DataGridView1.Rows.Cast(Of DataGridViewRow).Last().Cells(0).Value)
 
             Dim dataVisualization As Boolean ' Shown modal: closed once it is seen.
