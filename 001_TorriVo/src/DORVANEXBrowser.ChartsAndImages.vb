@@ -135,7 +135,7 @@ Partial Public Class DORVANEXBrowser
                     ' If the join fails, for example because the bitmap is too large to allocate,
                     ' the whole capture ends and nothing is saved.
                     If JoinImagesHorizontaltest1(ImageAbajo, Imageyz, screenABAJO) Then
-
+                        Imageyz = ImageAbajo
                     Else
                         MsgBox("imagen muy ancha.. intente de nuevo")
                         Exit Sub
