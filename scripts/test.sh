@@ -6,6 +6,8 @@
 set -euo pipefail
 cd "$(dirname "$0")/.."
 export MONO_IOMAP=all
+# One X server for the whole run: starting one per class raced with the last one's exit.
+if [ -z "${TORRIVO_XVFB:-}" ]; then TORRIVO_XVFB=1 exec xvfb-run -a bash "$0" "$@"; fi
 exec 9>/tmp/torrivo-test.lock
 flock 9
 bash scripts/db.sh torrivo_test
@@ -14,7 +16,7 @@ dotnet build TorriVo.slnx -nologo -v:q
 # The tests run in their output folder; the program's C:\DORVANEX is the folder C:/DORVANEX there.
 mkdir -p tests/TorriVo.Tests/bin/Debug/net48/C:/DORVANEX
 run() {
-  xvfb-run -a dotnet test tests/TorriVo.Tests/TorriVo.Tests.vbproj --no-build -nologo --blame-hang-timeout 3min --blame-hang-dump-type none "$@"
+  dotnet test tests/TorriVo.Tests/TorriVo.Tests.vbproj --no-build -nologo --blame-hang-timeout 3min --blame-hang-dump-type none "$@"
 }
 if [ $# -gt 0 ]; then run "$@"; exit; fi
 rc=0
