@@ -87,8 +87,8 @@ Public Class AnalysisTests
             ta.Entornos.SelectedIndex = 3
             ta.Producto.SelectedIndex = 2
             BD.QueryUpdate("UPDATE OUTL SET GAS_Self_GRD2_PRICE=0 WHERE OUTL_ID=103")
-            ' 103 and 104 tie on the price score, so their order is the database's: compare them in id order.
-            Assert.Equal("103;9,300 | 104; | ;9,300", String.Join(" | ", Grid(ta, "DataGridView1", "STORE ID", "Super AS").Split({" | "}, StringSplitOptions.None).OrderBy(Function(r) r, StringComparer.Ordinal)))
+            ' 103 and 104 tie on the price score, so their order is the database's; the averages row stays last.
+            Assert.Contains(Grid(ta, "DataGridView1", "STORE ID", "Super AS"), {"103;9,300 | 104; | ;9,300", "104; | 103;9,300 | ;9,300"})
             ' A header click sorts (the averages row first by id) and repaints the view shown, against the averages row.
             ta.DataGridView1.Sort(ta.DataGridView1.Columns("STORE ID"), ComponentModel.ListSortDirection.Ascending)
             Handler(ta, "DataGridView1_ColumnHeaderMouseClick", click)
